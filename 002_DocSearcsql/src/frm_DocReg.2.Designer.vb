@@ -1,0 +1,51 @@
+Partial Class frm_DocReg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents Label6 As Label
+    Friend WithEvents cbx_DocKind As ComboBox
+    Friend WithEvents Infomsg2 As Label
+    Friend WithEvents LB_IndexText As Label
+    Friend WithEvents txb_ScanFilePath As TextBox
+    Friend WithEvents lb_inputfile As Label
+    Friend WithEvents grp_ScanDoc As GroupBox
+    Friend WithEvents txb_Item8S As TextBox
+    Friend WithEvents txb_Item7S As TextBox
+    Friend WithEvents txb_Item6S As TextBox
+    Friend WithEvents txb_Item5S As TextBox
+    Friend WithEvents txb_Item4S As TextBox
+    Friend WithEvents txb_Item3S As TextBox
+    Friend WithEvents txb_Item2S As TextBox
+    Friend WithEvents txb_Item1S As TextBox
+    Friend WithEvents dtp_KeyItem1 As DateTimePicker
+    Friend WithEvents dtp_KeyItem8 As DateTimePicker
+    Friend WithEvents lb_KeyItem8 As TextBox
+    Friend WithEvents txb_KeyItem8 As TextBox
+    Friend WithEvents dtp_KeyItem7 As DateTimePicker
+    Friend WithEvents lb_KeyItem4 As TextBox
+    Friend WithEvents dtp_KeyItem6 As DateTimePicker
+    Friend WithEvents txb_KeyItem7 As TextBox
+    Friend WithEvents lb_KeyItem7 As TextBox
+    Friend WithEvents dtp_KeyItem5 As DateTimePicker
+    Friend WithEvents cbx_KeyItem8 As ComboBox
+    Friend WithEvents txb_KeyItem6 As TextBox
+    Friend WithEvents dtp_KeyItem4 As DateTimePicker
+    Friend WithEvents lb_KeyItem6 As TextBox
+    Friend WithEvents dtp_KeyItem3 As DateTimePicker
+    Friend WithEvents txb_KeyItem5 As TextBox
+    Friend WithEvents lb_KeyItem3 As TextBox
+    Friend WithEvents dtp_KeyItem2 As DateTimePicker
+    Friend WithEvents lb_KeyItem5 As TextBox
+    Friend WithEvents txb_KeyItem4 As TextBox
+    Friend WithEvents lb_KeyItem1 As TextBox
+    Friend WithEvents lb_KeyItem2 As TextBox
+    Friend WithEvents cbx_KeyItem7 As ComboBox
+    Friend WithEvents txb_KeyItem3 As TextBox
+    Friend WithEvents cbx_KeyItem6 As ComboBox
+    Friend WithEvents cbx_KeyItem5 As ComboBox
+    Friend WithEvents cbx_KeyItem4 As ComboBox
+    Friend WithEvents txb_KeyItem2 As TextBox
+    Friend WithEvents cbx_KeyItem3 As ComboBox
+    Friend WithEvents cbx_KeyItem2 As ComboBox
+    Friend WithEvents txb_KeyItem1 As TextBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class frm_DocSearch
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents cbx_StorageName As System.Windows.Forms.ComboBox
+    Friend WithEvents Cbx_SyokoName As System.Windows.Forms.ComboBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cbx_FolderName As System.Windows.Forms.ComboBox
+    Friend WithEvents cbx_CabinetName As System.Windows.Forms.ComboBox
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents cbx_DocKind As System.Windows.Forms.ComboBox
+    Friend WithEvents LB_IndexText As System.Windows.Forms.Label
+    Friend WithEvents txb_DocRegDateE As System.Windows.Forms.TextBox
+    Friend WithEvents txb_DocRegDateS As System.Windows.Forms.TextBox
+    Friend WithEvents dtp_DocRegDateE As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_DocRegDateS As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents lB_Birthday As System.Windows.Forms.Label
+    Friend WithEvents lb_regdbpath As System.Windows.Forms.Label
+    Friend WithEvents btn_move_m As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_move As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_move_e As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_UPdate_m As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_UPdate As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_UPdate_e As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_delete_m As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_delete As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_delete_e As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents chk_Continu As System.Windows.Forms.CheckBox
+    Friend WithEvents InfoMsg1 As System.Windows.Forms.Label
+    Friend WithEvents btn_BindOpen_m As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_BindOpen As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_BindOpen_e As System.Windows.Forms.PictureBox
+    Friend WithEvents ErrMsg1 As System.Windows.Forms.Label
+    Friend WithEvents CHK_AND As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents InfoMsg2 As System.Windows.Forms.Label
+    Friend WithEvents btn_Rtn_m As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_Rtn As System.Windows.Forms.PictureBox
+    Friend WithEvents grp_ScanDoc As System.Windows.Forms.GroupBox
+    Friend WithEvents btn_Clear_m As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_Clear As System.Windows.Forms.PictureBox
+    Friend WithEvents txb_Item8E As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Item8S As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Item6E As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Item6S As System.Windows.Forms.TextBox
+End Class

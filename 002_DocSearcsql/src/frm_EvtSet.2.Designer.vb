@@ -1,0 +1,57 @@
+Partial Class frm_EvtSet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label11 As Label
+    Friend WithEvents txb_StorageRootPath As TextBox
+    Friend WithEvents txb_ScanFolderPath As TextBox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents Label76 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txb_Litem6 As TextBox
+    Friend WithEvents txb_Litem5 As TextBox
+    Friend WithEvents txb_Pitem6 As TextBox
+    Friend WithEvents txb_Pitem5 As TextBox
+    Friend WithEvents btn_SetLicense As Button
+    Friend WithEvents lb_license_ErrMsg As Label
+    Friend WithEvents InfoMsg1 As Label
+    Friend WithEvents ErrMsg1 As Label
+    Friend WithEvents btn_Set_m As PictureBox
+    Friend WithEvents btn_Set As PictureBox
+    Friend WithEvents Label66 As Label
+    Friend WithEvents txb_Litem4 As TextBox
+    Friend WithEvents txb_Litem3 As TextBox
+    Friend WithEvents txb_Litem2 As TextBox
+    Friend WithEvents txb_Litem1 As TextBox
+    Friend WithEvents Label78 As Label
+    Friend WithEvents txb_Pitem4 As TextBox
+    Friend WithEvents txb_Pitem3 As TextBox
+    Friend WithEvents txb_Pitem2 As TextBox
+    Friend WithEvents txb_Pitem1 As TextBox
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label86 As Label
+    Friend WithEvents FolderBrowserDialog1 As FolderBrowserDialog
+    Friend WithEvents FolderBrowserDialog2 As FolderBrowserDialog
+    Friend WithEvents FolderBrowserDialog3 As FolderBrowserDialog
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txb_envfolder As TextBox
+    Friend WithEvents txb_logfolder As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents FolderBrowserDialog4 As FolderBrowserDialog
+    Friend WithEvents lk_EmptyDayNum As LinkLabel
+    Friend WithEvents btn_Rtn_m As PictureBox
+    Friend WithEvents btn_Rtn As PictureBox
+    Friend WithEvents lb_CreateFolder As Label
+    Friend WithEvents Label70 As Label
+    Friend WithEvents cbx_StorageName As ComboBox
+    Friend WithEvents cbx_FolderName As ComboBox
+    Friend WithEvents cbx_CabinetName As ComboBox
+    Friend WithEvents cbx_SyokoName As ComboBox
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button16 As Button
+    Friend WithEvents Button24 As Button
+End Class

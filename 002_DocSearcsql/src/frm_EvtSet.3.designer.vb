@@ -1,0 +1,50 @@
+Partial Class frm_EvtSet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents btn_FolderDelete As Button
+    Friend WithEvents btn_FolderCreate As Button
+    Friend WithEvents btn_envfolder As Button
+    Friend WithEvents btn_logfolder As Button
+    Friend WithEvents btn_StorageRootPath As Button
+    Friend WithEvents btn_ScanFolderPath As Button
+    Friend WithEvents lb_RegPathErr As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents chk_NewVersion As CheckBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents txb_SaveOpelogDates As TextBox
+    Friend WithEvents txb_dataFolder_Path As TextBox
+    Friend WithEvents Label27 As Label
+    Friend WithEvents btn_DataFolderPath As Button
+    Friend WithEvents Label19 As Label
+    Friend WithEvents txb_BackUpRootPath As TextBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents btn_BackUpRootPath As Button
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Chk_EmpPop As CheckBox
+    Friend WithEvents lb_licenseInfomsg As Label
+    Friend WithEvents chk_SaveLogin As CheckBox
+    Friend WithEvents Label90 As Label
+    Friend WithEvents btn_iniCopy As PictureBox
+    Friend WithEvents btn_iniCopy_m As PictureBox
+    Friend WithEvents ErrMsg2 As Label
+    Friend WithEvents btn_Restore_m As PictureBox
+    Friend WithEvents btn_Restore As PictureBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents txb_PdfEditPgmPath As TextBox
+    Friend WithEvents btn_PdfEditPgmPath As Button
+    Friend WithEvents Label17 As Label
+    Friend WithEvents btn_EditPgmEx As Button
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents rbt_NetWork As RadioButton
+    Friend WithEvents rbt_Standalone As RadioButton
+    Friend WithEvents Label9 As Label
+    Friend WithEvents txb_SQLServerHostName As TextBox
+    Friend WithEvents txb_保守開始日 As TextBox
+    Friend WithEvents dtp_保守開始日 As DateTimePicker
+    Friend WithEvents Label21 As Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class frm_SearchItemEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents lbx_Item8 As System.Windows.Forms.ListBox
+    Friend WithEvents lbx_Item7 As System.Windows.Forms.ListBox
+    Friend WithEvents lbx_Item6 As System.Windows.Forms.ListBox
+    Friend WithEvents lbx_Item5 As System.Windows.Forms.ListBox
+    Friend WithEvents lbx_Item4 As System.Windows.Forms.ListBox
+    Friend WithEvents lbx_Item3 As System.Windows.Forms.ListBox
+    Friend WithEvents lbx_Item2 As System.Windows.Forms.ListBox
+    Friend WithEvents lbx_Item1 As System.Windows.Forms.ListBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox24 As System.Windows.Forms.GroupBox
+    Friend WithEvents lb_ItemName1 As System.Windows.Forms.Label
+    Friend WithEvents cbx_Item1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbx_Item2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbx_Item3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbx_Item4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbx_Item5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbx_Item6 As System.Windows.Forms.ComboBox
+    Friend WithEvents lb_ItemName8 As System.Windows.Forms.Label
+    Friend WithEvents cbx_Item7 As System.Windows.Forms.ComboBox
+    Friend WithEvents lb_ItemName7 As System.Windows.Forms.Label
+    Friend WithEvents cbx_Item8 As System.Windows.Forms.ComboBox
+    Friend WithEvents lb_ItemName6 As System.Windows.Forms.Label
+    Friend WithEvents lb_ItemName2 As System.Windows.Forms.Label
+    Friend WithEvents lb_ItemName5 As System.Windows.Forms.Label
+    Friend WithEvents lb_ItemName3 As System.Windows.Forms.Label
+    Friend WithEvents lb_ItemName4 As System.Windows.Forms.Label
+    Friend WithEvents lb_DocKindMsg As System.Windows.Forms.Label
+    Friend WithEvents cbx_DocKind As System.Windows.Forms.ComboBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents SavedMsg2 As System.Windows.Forms.Label
+    Friend WithEvents btn_SaveDocKind_m As System.Windows.Forms.PictureBox
+    Friend WithEvents btn_SaveDocKind As System.Windows.Forms.PictureBox
+    Friend WithEvents grp_PreView As System.Windows.Forms.GroupBox
+    Friend WithEvents txb_Item1S As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Item8S As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Item7S As System.Windows.Forms.TextBox
+    Friend WithEvents dtp_KeyItem1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txb_Item6S As System.Windows.Forms.TextBox
+    Friend WithEvents dtp_KeyItem8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txb_Item5S As System.Windows.Forms.TextBox
+    Friend WithEvents lb_KeyItem8 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Item4S As System.Windows.Forms.TextBox
+    Friend WithEvents txb_KeyItem8 As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Item3S As System.Windows.Forms.TextBox
+    Friend WithEvents dtp_KeyItem7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txb_Item2S As System.Windows.Forms.TextBox
+    Friend WithEvents lb_KeyItem4 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp_KeyItem6 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txb_KeyItem7 As System.Windows.Forms.TextBox
+    Friend WithEvents lb_KeyItem7 As System.Windows.Forms.TextBox
+    Friend WithEvents dtp_KeyItem5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Cbx_KeyItem8 As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class frm_SearchItemEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents cbx_Setalign8 As ComboBox
+    Friend WithEvents cbx_Setalign7 As ComboBox
+    Friend WithEvents cbx_Setalign6 As ComboBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents cbx_Setalign5 As ComboBox
+    Friend WithEvents cbx_Setalign4 As ComboBox
+    Friend WithEvents cbx_Setalign3 As ComboBox
+    Friend WithEvents cbx_Setalign2 As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents cbx_Setalign1 As ComboBox
+    Friend WithEvents cbx_SetImode8 As ComboBox
+    Friend WithEvents cbx_SetImode7 As ComboBox
+    Friend WithEvents cbx_SetImode6 As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents cbx_SetImode5 As ComboBox
+    Friend WithEvents cbx_SetImode4 As ComboBox
+    Friend WithEvents cbx_SetImode3 As ComboBox
+    Friend WithEvents cbx_SetImode2 As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents cbx_SetImode1 As ComboBox
+    Friend WithEvents cbx_SetType8 As ComboBox
+    Friend WithEvents cbx_SetType7 As ComboBox
+    Friend WithEvents cbx_SetType6 As ComboBox
+    Friend WithEvents cbx_SetType5 As ComboBox
+    Friend WithEvents cbx_SetType4 As ComboBox
+    Friend WithEvents cbx_SetType3 As ComboBox
+    Friend WithEvents cbx_SetType2 As ComboBox
+    Friend WithEvents cbx_SetType1 As ComboBox
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents txb_chr1 As TextBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents GroupBox14 As GroupBox
+    Friend WithEvents rbt_dspoff5 As RadioButton
+    Friend WithEvents rbt_dspon5 As RadioButton
+    Friend WithEvents GroupBox15 As GroupBox
+    Friend WithEvents rbt_dspoff6 As RadioButton
+    Friend WithEvents rbt_dspon6 As RadioButton
+    Friend WithEvents GroupBox16 As GroupBox
+    Friend WithEvents rbt_dspoff7 As RadioButton
+    Friend WithEvents rbt_dspon7 As RadioButton
+    Friend WithEvents Label51 As Label
+    Friend WithEvents txb_chr5 As TextBox
+End Class
