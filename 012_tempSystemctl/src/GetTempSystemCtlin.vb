@@ -1,0 +1,4 @@
+Public Class GetTempSystemCtlin
+    Private copyright As String = "copyright PRIBERIX SYSTEM SOLUTION"
+
+End Class

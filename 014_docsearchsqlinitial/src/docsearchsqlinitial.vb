@@ -1,0 +1,4 @@
+Public Class docsearchsqlinitial
+    Private copyright As String = "copyright PRIBERIX SYSTEM SOLUTION"
+
+End Class

@@ -1,0 +1,4 @@
+Public Class GetcurrentloginID
+    Private copyright As String = "copyright PRIBERIX SYSTEM SOLUTION"
+
+End Class

@@ -1,0 +1,4 @@
+Public Class Stfkinsokustr2
+    Private copyright As String = "copyright PRIBERIX SYSTEM SOLUTION"
+
+End Class

@@ -1,0 +1,4 @@
+Public Class SameNameReplace
+    Private copyright As String = "copyright PRIBERIX SYSTEM SOLUTION"
+
+End Class
