@@ -39,7 +39,7 @@ namespace JalraLor
         /// </summary>
         public void Common(string SysComPath)
         {
-            string FileName = SysComPath + @"\systemcommon.ini";
+            string FileName = SysComPath + @"\SystemCommon.ini";
 
             FileStream FStrmCommonini;
 
