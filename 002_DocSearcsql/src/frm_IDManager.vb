@@ -14,8 +14,8 @@ Public Class frm_IDManager
     Public Master As New StackMasterlist.StackMasterlist
     Public PutMasterlist As New PutMasterlist.PutMasterlist
     Public PutOpelog As New putopelog
-    Public strencript As New pswencr.pswencr
-    Public strDeEncript As New pswdecr.pswdecr
+    Public strencript As New stfstrencr.Strencr
+    Public strDeEncript As New strdecr.Strdecr
     Public EditConectionString As New EditConectStr
 
 
