@@ -43,7 +43,7 @@ static class Program
         }
         var listener = new TcpListener(IPAddress.Loopback, port);
         listener.Start();
-        Console.WriteLine($"ready: SQL Server stand-in on 127.0.0.1:{port}, data in {data}");
+        Console.WriteLine($"ready: SQL Server stand-in on 127.0.0.1:{((IPEndPoint)listener.LocalEndpoint).Port}, data in {data}");
         while (true)
         {
             var client = listener.AcceptTcpClient();

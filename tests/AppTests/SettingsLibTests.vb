@@ -4,8 +4,6 @@ Public Class SettingsLibTests
 
     Public Sub New()
         ' Mono keeps the HOME it started with for ApplicationData, so the test HOME is given
-        ' through XDG_CONFIG_HOME (TestEnv clears it).
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(TestEnv.Home, ".config"))
     End Sub
 
     <Fact>
