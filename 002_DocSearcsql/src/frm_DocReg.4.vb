@@ -334,7 +334,7 @@ Partial Public Class frm_DocReg
         ' ErrMsg1 is shared by all eight date keys. It is cleared first, and the last key that
         ' fails sets the message shown.
         ErrMsg1.Text = ""
-        cvtdate.cvtADdate(txb_Item1S.Text, ADdate, result)
+        cvtdate.ConvertDate(txb_Item1S.Text, ADdate, result)
         If result = 0 Then
             txb_Item1S.Text = ADdate
         Else
@@ -344,7 +344,7 @@ Partial Public Class frm_DocReg
     Private Sub txb_Item2S_MouseLeave(sender As Object, e As EventArgs) Handles txb_Item2S.MouseLeave
         If txb_Item2S.Text = "" Then Exit Sub
         ErrMsg1.Text = ""
-        cvtdate.cvtADdate(txb_Item2S.Text, ADdate, result)
+        cvtdate.ConvertDate(txb_Item2S.Text, ADdate, result)
         If result = 0 Then
             txb_Item2S.Text = ADdate
         Else
@@ -355,7 +355,7 @@ Partial Public Class frm_DocReg
     Private Sub txb_Item3S_MouseLeave(sender As Object, e As EventArgs) Handles txb_Item3S.MouseLeave
         If txb_Item3S.Text = "" Then Exit Sub
         ErrMsg1.Text = ""
-        cvtdate.cvtADdate(txb_Item3S.Text, ADdate, result)
+        cvtdate.ConvertDate(txb_Item3S.Text, ADdate, result)
         If result = 0 Then
             txb_Item3S.Text = ADdate
         Else
@@ -365,7 +365,7 @@ Partial Public Class frm_DocReg
     Private Sub txb_Item4S_MouseLeave(sender As Object, e As EventArgs) Handles txb_Item4S.MouseLeave
         If txb_Item4S.Text = "" Then Exit Sub
         ErrMsg1.Text = ""
-        cvtdate.cvtADdate(txb_Item4S.Text, ADdate, result)
+        cvtdate.ConvertDate(txb_Item4S.Text, ADdate, result)
         If result = 0 Then
             txb_Item4S.Text = ADdate
         Else
@@ -375,7 +375,7 @@ Partial Public Class frm_DocReg
     Private Sub txb_Item5S_MouseLeave(sender As Object, e As EventArgs) Handles txb_Item5S.MouseLeave
         If txb_Item5S.Text = "" Then Exit Sub
         ErrMsg1.Text = ""
-        cvtdate.cvtADdate(txb_Item5S.Text, ADdate, result)
+        cvtdate.ConvertDate(txb_Item5S.Text, ADdate, result)
         If result = 0 Then
             txb_Item5S.Text = ADdate
         Else
@@ -385,7 +385,7 @@ Partial Public Class frm_DocReg
     Private Sub txb_Item6S_MouseLeave(sender As Object, e As EventArgs) Handles txb_Item6S.MouseLeave
         If txb_Item6S.Text = "" Then Exit Sub
         ErrMsg1.Text = ""
-        cvtdate.cvtADdate(txb_Item6S.Text, ADdate, result)
+        cvtdate.ConvertDate(txb_Item6S.Text, ADdate, result)
         If result = 0 Then
             txb_Item6S.Text = ADdate
         Else
@@ -395,7 +395,7 @@ Partial Public Class frm_DocReg
     Private Sub txb_Item7S_MouseLeave(sender As Object, e As EventArgs) Handles txb_Item7S.MouseLeave
         If txb_Item7S.Text = "" Then Exit Sub
         ErrMsg1.Text = ""
-        cvtdate.cvtADdate(txb_Item7S.Text, ADdate, result)
+        cvtdate.ConvertDate(txb_Item7S.Text, ADdate, result)
         If result = 0 Then
             txb_Item7S.Text = ADdate
         Else
@@ -405,7 +405,7 @@ Partial Public Class frm_DocReg
     Private Sub txb_Item8S_MouseLeave(sender As Object, e As EventArgs) Handles txb_Item8S.MouseLeave
         If txb_Item8S.Text = "" Then Exit Sub
         ErrMsg1.Text = ""
-        cvtdate.cvtADdate(txb_Item8S.Text, ADdate, result)
+        cvtdate.ConvertDate(txb_Item8S.Text, ADdate, result)
         If result = 0 Then
             txb_Item8S.Text = ADdate
         Else

@@ -24,7 +24,7 @@ Partial Public Class frm_DocSearch
             ' A new list per slot keeps items from the previous slot out of this one, since
             ' Paramlist is shared by all eight.
             Paramlist = New List(Of String)
-            Call DocSearcsql.Master.StackDBlist(FileName, Paramlist)
+            Call Master.StackDBlist(FileName, Paramlist)
             For Each ParamList_item As String In Paramlist
                 cbx_KeyItem1.Items.Add(ParamList_item)
             Next
@@ -34,7 +34,7 @@ Partial Public Class frm_DocSearch
         FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２_" & cbx_DocKind.SelectedItem & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
-            Call DocSearcsql.Master.StackDBlist(FileName, Paramlist)
+            Call Master.StackDBlist(FileName, Paramlist)
             For Each ParamList_item As String In Paramlist
                 cbx_KeyItem2.Items.Add(ParamList_item)
             Next
@@ -44,7 +44,7 @@ Partial Public Class frm_DocSearch
         FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３_" & cbx_DocKind.SelectedItem & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
-            Call DocSearcsql.Master.StackDBlist(FileName, Paramlist)
+            Call Master.StackDBlist(FileName, Paramlist)
             For Each ParamList_item As String In Paramlist
                 cbx_KeyItem3.Items.Add(ParamList_item)
             Next
@@ -54,7 +54,7 @@ Partial Public Class frm_DocSearch
         FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４_" & cbx_DocKind.SelectedItem & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
-            Call DocSearcsql.Master.StackDBlist(FileName, Paramlist)
+            Call Master.StackDBlist(FileName, Paramlist)
             For Each ParamList_item As String In Paramlist
                 cbx_KeyItem4.Items.Add(ParamList_item)
             Next
@@ -64,7 +64,7 @@ Partial Public Class frm_DocSearch
         FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５_" & cbx_DocKind.SelectedItem & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
-            Call DocSearcsql.Master.StackDBlist(FileName, Paramlist)
+            Call Master.StackDBlist(FileName, Paramlist)
             For Each ParamList_item As String In Paramlist
                 cbx_KeyItem5.Items.Add(ParamList_item)
             Next
@@ -74,7 +74,7 @@ Partial Public Class frm_DocSearch
         FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６_" & cbx_DocKind.SelectedItem & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
-            Call DocSearcsql.Master.StackDBlist(FileName, Paramlist)
+            Call Master.StackDBlist(FileName, Paramlist)
             For Each ParamList_item As String In Paramlist
                 cbx_KeyItem6.Items.Add(ParamList_item)
             Next
@@ -84,7 +84,7 @@ Partial Public Class frm_DocSearch
         FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７_" & cbx_DocKind.SelectedItem & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
-            Call DocSearcsql.Master.StackDBlist(FileName, Paramlist)
+            Call Master.StackDBlist(FileName, Paramlist)
             For Each ParamList_item As String In Paramlist
                 cbx_KeyItem7.Items.Add(ParamList_item)
             Next
@@ -94,7 +94,7 @@ Partial Public Class frm_DocSearch
         FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８_" & cbx_DocKind.SelectedItem & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
-            Call DocSearcsql.Master.StackDBlist(FileName, Paramlist)
+            Call Master.StackDBlist(FileName, Paramlist)
             For Each ParamList_item As String In Paramlist
                 cbx_KeyItem8.Items.Add(ParamList_item)
             Next

@@ -98,7 +98,7 @@ Partial Public Class frm_DocSearch
             ' The message is cleared only when the field has text, so leaving an empty field keeps
             ' an earlier error visible.
             ErrMsg1.Text = ""
-            cvtdate.cvtADdate(txb_DocRegDateS.Text, ADdate, result)
+            cvtdate.ConvertDate(txb_DocRegDateS.Text, ADdate, result)
             ' The converter reports success as the string "0". Only then is the field replaced
             ' with the converted ADdate; any other result keeps the user's text and shows the
             ' message.
@@ -112,7 +112,7 @@ Partial Public Class frm_DocSearch
     Private Sub txb_DocRegDateE_Leave(sender As Object, e As EventArgs) Handles txb_DocRegDateE.Leave
         If txb_DocRegDateE.Text <> "" Then
             ErrMsg1.Text = ""
-            cvtdate.cvtADdate(txb_DocRegDateE.Text, ADdate, result)
+            cvtdate.ConvertDate(txb_DocRegDateE.Text, ADdate, result)
             If result = "0" Then
                 txb_DocRegDateE.Text = ADdate
             Else
@@ -199,7 +199,7 @@ Partial Public Class frm_DocSearch
             ErrMsg1.Text = ""
             ' ADdate and result are form-level fields shared by every date check. Each call
             ' overwrites them before reading them.
-            cvtdate.cvtADdate(targetdate, ADdate, result)
+            cvtdate.ConvertDate(targetdate, ADdate, result)
             If result = "0" Then
                 targetdate = ADdate
             Else

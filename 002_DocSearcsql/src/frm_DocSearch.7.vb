@@ -102,7 +102,7 @@ Partial Public Class frm_DocSearch
         '期間指定起点を指定した場合
         If DatevalueS <> "" And DatevalueE = "" Then
             targetdate = DatevalueS
-            cvtdate.cvtADdate(targetdate,
+            cvtdate.ConvertDate(targetdate,
                               ADdate,
                               result)
             If result <> 0 Then
@@ -134,7 +134,7 @@ Partial Public Class frm_DocSearch
             Dim date2 As Date
             targetdate = DatevalueS
             datetext = ""
-            cvtdate.cvtADdate(targetdate,
+            cvtdate.ConvertDate(targetdate,
                              datetext,
                              result)
             If result <> 0 Then
@@ -150,7 +150,7 @@ Partial Public Class frm_DocSearch
             End If
             targetdate = DatevalueE
             datetext = ""
-            cvtdate.cvtADdate(targetdate,
+            cvtdate.ConvertDate(targetdate,
                              datetext,
                              result)
             If result <> 0 Then
@@ -200,7 +200,7 @@ Partial Public Class frm_DocSearch
         End If
         If DatevalueS <> "" And DatevalueE = "" Then
             targetdate = DatevalueS
-            cvtdate.cvtADdate(targetdate,
+            cvtdate.ConvertDate(targetdate,
                               ADdate,
                               result)
             If result <> 0 Then
@@ -224,7 +224,7 @@ Partial Public Class frm_DocSearch
             Dim dateE As String
             targetdate = DatevalueS
             dateS = ""
-            cvtdate.cvtADdate(targetdate,
+            cvtdate.ConvertDate(targetdate,
                              dateS,
                              result)
             If result <> 0 Then
@@ -234,7 +234,7 @@ Partial Public Class frm_DocSearch
 
             targetdate = DatevalueE
             dateE = ""
-            cvtdate.cvtADdate(targetdate,
+            cvtdate.ConvertDate(targetdate,
                              dateE,
                              result)
             If result <> 0 Then

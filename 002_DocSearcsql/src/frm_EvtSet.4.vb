@@ -214,7 +214,7 @@ Partial Public Class frm_EvtSet
             ErrMsg1.Text = ""
             ' ReturnCode 0 means the text was converted and is replaced by Outdate. Any other code
             ' leaves the typed text and shows the message.
-            cvtdate.cvtADdate(txb_保守開始日.Text, Outdate, ReturnCode)
+            cvtdate.ConvertDate(txb_保守開始日.Text, Outdate, ReturnCode)
             If ReturnCode = 0 Then
                 txb_保守開始日.Text = Outdate
             Else

@@ -74,7 +74,7 @@ Partial Public Class frm_RegSetFile
         Dim ret As Boolean
         '' 共通情報(SystemCommon.ini)の情報取得
 
-        ret = syscommon.Common(SysComPath)
+        syscommon.Common(SysComPath)
 
         '' システムデータファイル作成フォルダ情報取得
         System_data_Folder = syscommon.sysdata

@@ -492,7 +492,7 @@ Public Class frm_TableAppend
             Data = Buffer.Split(vbTab)
 
             targetdate = Data(4)
-            Call cvtdate.cvtADdate(targetdate, ADdate, result)
+            Call cvtdate.ConvertDate(targetdate, ADdate, result)
 
             Data(4) = ADdate
 
