@@ -610,7 +610,7 @@ Public Class Frm_SysCtlMenu
     ''' </summary>
     Sub Show_TableImport()
         Me.Hide()
-        frm_TableImport.ShowDialog()
+        frm_TableAppend.ShowDialog()
         Me.Show()
 
     End Sub

@@ -980,7 +980,7 @@ Public Class Frm_main
         Application.DoEvents()
         System.Threading.Thread.Sleep(600)
         Me.Hide()
-        frm_Checklist.ShowDialog()
+        frm_dbMente.ShowDialog()
         Me.Show()
         InfoMsg1.Text = ""
     End Sub

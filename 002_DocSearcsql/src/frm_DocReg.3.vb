@@ -204,6 +204,12 @@ Partial Public Class frm_DocReg
 
     End Sub
 
+    Sub btn_DocReg_grayout()
+        btn_DocReg.Visible = False
+        btn_DocReg_m.Visible = False
+        btn_DocReg_e.Visible = True
+    End Sub
+
     Public Sub Clear_SaveKeyitem()
         KeyItem1 = ""
         KeyItem2 = ""
