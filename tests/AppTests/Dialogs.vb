@@ -9,25 +9,33 @@ Imports System.Windows.Forms
 Public Module Dialogs
     Public ReadOnly Shown As New List(Of String)
     Public ReadOnly Replies As New Queue(Of DialogResult)
-    <ThreadStatic> Private ticker As Timer
+    Private watcher As Threading.Thread
 
     Public Sub Watch()
         Shown.Clear()
         Replies.Clear()
-        If ticker IsNot Nothing Then Return
-        ticker = New Timer With {.Interval = 50}
-        AddHandler ticker.Tick, AddressOf Answer
-        ticker.Start()
+        If watcher IsNot Nothing Then Return
+        watcher = New Threading.Thread(AddressOf Answer) With {.IsBackground = True}
+        watcher.Start()
     End Sub
 
-    Private Sub Answer(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms
-            If f.GetType().Name <> "MessageBoxForm" OrElse f.DialogResult <> DialogResult.None Then Continue For
-            Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-            Shown.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
-            Dim buttons = CType(f.GetType().GetField("buttons", flags).GetValue(f), Button())
-            f.DialogResult = If(Replies.Count > 0, Replies.Dequeue(), buttons(0).DialogResult)
-            Return
-        Next
+    Private Sub Answer()
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Do
+            Threading.Thread.Sleep(50)
+            Try
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                    If f.GetType().Name <> "MessageBoxForm" OrElse Not f.IsHandleCreated OrElse f.IsDisposed OrElse Not f.Visible Then Continue For
+                    ' An answered box closes at the next message of its loop: post one.
+                    If f.Tag IsNot Nothing Then f.BeginInvoke(Sub() f.Tag = "answered") : Continue For
+                    f.Tag = "answered"
+                    Shown.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
+                    Dim buttons = CType(f.GetType().GetField("buttons", flags).GetValue(f), Button())
+                    Dim reply = If(Replies.Count > 0, Replies.Dequeue(), buttons(0).DialogResult)
+                    f.BeginInvoke(Sub() f.DialogResult = reply)
+                Next
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
     End Sub
 End Module
