@@ -626,10 +626,13 @@ Public Class Frm_CrtSetFile
 
         If DataGridView1.Rows.Count <> 0 Then
             Try
-                Dim SelectListItems As New List(Of String)()
+                Dim SelectListItems As New List(Of Integer)()
                 For Each item As DataGridViewRow In DataGridView1.SelectedRows
                     SelectListItems.Add(item.Index)
                 Next
+                '後ろの行から削除して行番号のずれを防ぐ
+                SelectListItems.Sort()
+                SelectListItems.Reverse()
 
                 Dim SelectDgvrowIndex As Integer
                 For i As Integer = 0 To SelectListItems.Count - 1
@@ -936,7 +939,7 @@ Public Class Frm_CrtSetFile
 
             strerror = ""
             ' Example: "S\B\a.pdf" gives the directory "S\B", which is checked as "S" and "B".
-            pathmap = System.IO.Path.GetDirectoryName(DataGridView1(9, i).Value).Split("\")
+            pathmap = System.IO.Path.GetDirectoryName(DataGridView1(9, i).Value).Split("\"c, System.IO.Path.DirectorySeparatorChar)
 
             '｜｜パスの禁則チェック
             For j As Integer = 0 To pathmap.Length - 1

@@ -401,7 +401,7 @@ Partial Public Class frm_DocReg
 
     End Sub
 
-    Private Sub Cbx_SyokoName_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub Cbx_SyokoName_MouseLeave(sender As Object, e As EventArgs) Handles Cbx_SyokoName.MouseLeave
         If Cbx_SyokoName.Text <> "" Then
             '===== フォルダの作成確認
 
@@ -427,7 +427,7 @@ Partial Public Class frm_DocReg
         End If
 
     End Sub
-    Private Sub cbx_CabinetName_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub cbx_CabinetName_MouseLeave(sender As Object, e As EventArgs) Handles cbx_CabinetName.MouseLeave
         If Cbx_SyokoName.Text <> "" AndAlso cbx_CabinetName.Text <> "" Then
 
             '手入力されたキャビネット名からパターンに合わせた文字列に自動変換
@@ -462,7 +462,7 @@ Partial Public Class frm_DocReg
         End If
     End Sub
 
-    Private Sub cbx_FolderName_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub cbx_FolderName_MouseLeave(sender As Object, e As EventArgs) Handles cbx_FolderName.MouseLeave
         If Cbx_SyokoName.Text <> "" AndAlso cbx_CabinetName.Text <> "" AndAlso cbx_FolderName.Text <> "" Then
 
             '手入力されたフォルダ名からパターンに合わせた文字列に自動変換
@@ -589,7 +589,7 @@ Partial Public Class frm_DocReg
     End Sub
 #End Region
 
-    Private Sub btn_DocReg_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub btn_DocReg_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_DocReg.MouseMove
         ' Any text in ErrMsg1, such as from a declined folder creation or a bad month, keeps the
         ' button in its normal state.
         If ErrMsg1.Text <> "" Then Exit Sub
@@ -604,7 +604,7 @@ Partial Public Class frm_DocReg
 
     End Sub
 
-    Private Sub btn_DocReg_m_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub btn_DocReg_m_MouseLeave(sender As Object, e As EventArgs) Handles btn_DocReg_m.MouseLeave
         ' This is an exact match on the success message, which keeps the pressed image after
         ' registration. Any other text restores the normal image.
         If Infomsg1.Text = "登録しました" Then Exit Sub
@@ -621,15 +621,15 @@ Partial Public Class frm_DocReg
         btn_AutoFname.ForeColor = Color.White
 
     End Sub
-    Private Sub btn_AutoFname_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub btn_AutoFname_MouseMove(sender As Object, e As MouseEventArgs) Handles btn_AutoFname.MouseMove
         btn_AutoFname.BackColor = Color.FromArgb(60, 117, 170)
     End Sub
 
-    Private Sub btn_AutoFname_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub btn_AutoFname_MouseLeave(sender As Object, e As EventArgs) Handles btn_AutoFname.MouseLeave
         btn_AutoFname.BackColor = Color.FromArgb(150, 172, 206)
     End Sub
 
-    Private Sub btn_AutoFname_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub btn_AutoFname_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_AutoFname.MouseClick
         btn_AutoFname_Click()
 
     End Sub

@@ -153,7 +153,7 @@ Partial Public Class frm_DocReg
     End Sub
 
 
-    Private Sub btn_DocReg_m_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub btn_DocReg_m_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_DocReg_m.MouseClick
         Infomsg1.Text = ""
         ErrMsg1.Text = ""
         ' Docreg sets DocRegExFlag to "Exec" on entry. It is reset here after every return, early

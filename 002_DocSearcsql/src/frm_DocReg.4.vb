@@ -116,7 +116,7 @@ Partial Public Class frm_DocReg
                 cmd.ExecuteNonQuery()
             End Using
         Catch ex As Exception
-            MessageBox.Show("tbl_UserAccount への追加でエラーが発生しました。" & ControlChars.CrLf & "エラー内容：" & ex.Message & ControlChars.CrLf & "エラーの対処を行ってから再度実行してください", "AddException", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("tbl_DocRegdb への追加でエラーが発生しました。" & ControlChars.CrLf & "エラー内容：" & ex.Message & ControlChars.CrLf & "エラーの対処を行ってから再度実行してください", "AddException", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' 9 marks a failed insert, and "NG" in Continuflag tells the main process to stop.
             RetCode = 9     '侵入テーブル登録処理失敗
             Continuflag = "NG"    'Main処理中断

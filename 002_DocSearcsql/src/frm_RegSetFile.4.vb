@@ -469,37 +469,36 @@ Partial Public Class frm_RegSetFile
     End Sub
 
     ''' <summary>
-    ''' Columns 0 to 8 fill the kind and the eight keyword fields, and each value goes to its text
-    ''' box, entry box and combo box. Rows added by the add buttons carry 一括登録 in column 1 and empty
-    ''' columns 2 and 3, so those keyword fields show exactly that.
+    ''' Column 0 fills the kind and columns 4 to 11 the eight keyword fields, and each value goes to
+    ''' its text box, entry box and combo box.
     ''' </summary>
     Sub Value_Keyword()
         Dim MyRow As Integer = DataGridView1.CurrentCell.RowIndex
         cbx_DocKind.Text = DataGridView1(0, MyRow).Value
-        txb_Item1S.Text = DataGridView1(1, MyRow).Value
-        txb_KeyItem1.Text = DataGridView1(1, MyRow).Value
-        cbx_KeyItem1.Text = DataGridView1(1, MyRow).Value
-        txb_Item2S.Text = DataGridView1(2, MyRow).Value
-        txb_KeyItem2.Text = DataGridView1(2, MyRow).Value
-        cbx_KeyItem2.Text = DataGridView1(2, MyRow).Value
-        txb_Item3S.Text = DataGridView1(3, MyRow).Value
-        txb_KeyItem3.Text = DataGridView1(3, MyRow).Value
-        cbx_KeyItem3.Text = DataGridView1(3, MyRow).Value
-        txb_Item4S.Text = DataGridView1(4, MyRow).Value
-        txb_KeyItem4.Text = DataGridView1(4, MyRow).Value
-        cbx_KeyItem4.Text = DataGridView1(4, MyRow).Value
-        txb_Item5S.Text = DataGridView1(5, MyRow).Value
-        txb_KeyItem5.Text = DataGridView1(5, MyRow).Value
-        cbx_KeyItem5.Text = DataGridView1(5, MyRow).Value
-        txb_Item6S.Text = DataGridView1(6, MyRow).Value
-        txb_KeyItem6.Text = DataGridView1(6, MyRow).Value
-        cbx_KeyItem6.Text = DataGridView1(6, MyRow).Value
-        txb_Item7S.Text = DataGridView1(7, MyRow).Value
-        txb_KeyItem7.Text = DataGridView1(7, MyRow).Value
-        cbx_KeyItem7.Text = DataGridView1(7, MyRow).Value
-        txb_Item8S.Text = DataGridView1(8, MyRow).Value
-        txb_KeyItem8.Text = DataGridView1(8, MyRow).Value
-        Cbx_KeyItem8.Text = DataGridView1(8, MyRow).Value
+        txb_Item1S.Text = DataGridView1(4, MyRow).Value
+        txb_KeyItem1.Text = DataGridView1(4, MyRow).Value
+        cbx_KeyItem1.Text = DataGridView1(4, MyRow).Value
+        txb_Item2S.Text = DataGridView1(5, MyRow).Value
+        txb_KeyItem2.Text = DataGridView1(5, MyRow).Value
+        cbx_KeyItem2.Text = DataGridView1(5, MyRow).Value
+        txb_Item3S.Text = DataGridView1(6, MyRow).Value
+        txb_KeyItem3.Text = DataGridView1(6, MyRow).Value
+        cbx_KeyItem3.Text = DataGridView1(6, MyRow).Value
+        txb_Item4S.Text = DataGridView1(7, MyRow).Value
+        txb_KeyItem4.Text = DataGridView1(7, MyRow).Value
+        cbx_KeyItem4.Text = DataGridView1(7, MyRow).Value
+        txb_Item5S.Text = DataGridView1(8, MyRow).Value
+        txb_KeyItem5.Text = DataGridView1(8, MyRow).Value
+        cbx_KeyItem5.Text = DataGridView1(8, MyRow).Value
+        txb_Item6S.Text = DataGridView1(9, MyRow).Value
+        txb_KeyItem6.Text = DataGridView1(9, MyRow).Value
+        cbx_KeyItem6.Text = DataGridView1(9, MyRow).Value
+        txb_Item7S.Text = DataGridView1(10, MyRow).Value
+        txb_KeyItem7.Text = DataGridView1(10, MyRow).Value
+        cbx_KeyItem7.Text = DataGridView1(10, MyRow).Value
+        txb_Item8S.Text = DataGridView1(11, MyRow).Value
+        txb_KeyItem8.Text = DataGridView1(11, MyRow).Value
+        Cbx_KeyItem8.Text = DataGridView1(11, MyRow).Value
         DGVRow = MyRow
     End Sub
 

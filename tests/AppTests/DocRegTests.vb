@@ -1,0 +1,200 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DocSearcsql
+
+''' <summary>
+''' 文書登録 (frm_DocReg), 一括登録用ファイル作成 (Frm_CrtSetFile) and 一括登録 (frm_RegSetFile) through
+''' the forms' own handlers, with the ini files, a kind and the storage tree written as the program
+''' would have written them.
+''' </summary>
+Public Class DocRegTests
+    Private Shared ReadOnly sjis As Text.Encoding = Text.Encoding.GetEncoding("shift_jis")
+    Private ReadOnly root, env, logDir, kind As String
+
+    Public Sub New()
+        Dim unused = TestEnv.Home
+        root = TestEnv.NewDir() : env = TestEnv.NewDir() : logDir = TestEnv.NewDir()
+        kind = "請求" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        File.WriteAllLines(TestEnv.IniFolder & "\SystemCommon.ini", {"[SystemCommon]", "SystemEnvFolder=""" & env & """",
+            "SystemDataFolder=""" & logDir & """", "SystemLogFolder=""" & logDir & """"}, sjis)
+        File.WriteAllLines(TestEnv.IniFolder & "\SystemCtl.ini", {"[DocSearchCtl_Input]", "CtlMode=Exec",
+            "SQLServerHostName=" & TestEnv.SqlHost, "StorageRootPath=""" & root & """"}, sjis)
+        File.WriteAllLines(TestEnv.IniFolder & "\currentlogin.ini", {"u10,利用者10,0,0,0,1,1,1,1,1,1,1"}, sjis)
+        ' 項目１ (required: it is in the naming rule) and 項目２ are shown; the kind's first folder is S\B
+        File.WriteAllLines(env & "\文書の種類.csv", {kind & ",%項目１の値%&@_@&#0001#,S\B"}, sjis)
+        Dim defs As New List(Of String) From {"KeyItem1,1,取引先,T,20,H,L", "KeyItem2,1,件名,T,20,H,L"}
+        For i = 3 To 8 : defs.Add("KeyItem" & i & ",0,項目" & i & ",T,20,H,L") : Next
+        Directory.CreateDirectory(env & "\" & kind)
+        File.WriteAllLines(env & "\" & kind & "\項目定義_" & kind & ".csv", defs, sjis)
+        Directory.CreateDirectory(root & "\S\B")
+    End Sub
+
+    ''' <summary>A form's Friend control (the test project is not yet a friend of 002).</summary>
+    Private Shared Function X(f As Form, name As String) As Object
+        Return f.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+    End Function
+
+    Private Shared Sub Click(target As Object, handler As String)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target,
+            {Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+    End Sub
+
+    Private Shared Function Rows(regfilepath As String) As List(Of String)
+        Dim cs = ""
+        Call New stfEditConectStr.EditConectStr().ContctionStrings(TestEnv.SqlHost, cs)
+        Dim got As New List(Of String)
+        Using cn As New SqlClient.SqlConnection(cs)
+            cn.Open()
+            Dim cmd As New SqlClient.SqlCommand("SELECT tbl_DocKind, tbl_登録者, tbl_KeyItem1, tbl_KeyItem2 FROM dbo.tbl_DocRegdb WHERE tbl_regfilepath = @p", cn)
+            cmd.Parameters.AddWithValue("@p", regfilepath)
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    got.Add(r(0) & "|" & r(1) & "|" & r(2) & "|" & r(3))
+                End While
+            End Using
+        End Using
+        Return got
+    End Function
+
+    Private Function NewDocReg(key1 As String) As frm_DocReg
+        Dim scan = TestEnv.NewDir() & "\scan.pdf"
+        File.WriteAllText(scan, "%PDF-1.4")
+        Dim f As New frm_DocReg()
+        f.Show()
+        X(f, "txb_ScanFilePath").Text = scan
+        X(f, "cbx_DocKind").Text = kind
+        X(f, "txb_KeyItem1").Text = key1
+        X(f, "txb_KeyItem2").Text = "件名1"
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub DocReg_copies_the_file_under_the_root_adds_its_row_and_logs_it()
+        Dim f = NewDocReg("A社")
+        Assert.Equal("S", X(f, "cbx_StorageName").Text)
+        Assert.Equal("B", X(f, "Cbx_SyokoName").Text)
+        Assert.True(X(f, "lb_BlankNG1").Visible)
+        f.btn_AutoFname_Click()
+        Assert.Equal("A社_0001", X(f, "txb_DocName").Text)
+        Dim scan = X(f, "txb_ScanFilePath").Text
+        Click(f, "btn_DocReg_m_MouseClick")
+        Assert.Equal("登録しました", X(f, "Infomsg1").Text)
+        f.Dispose()
+        Assert.True(File.Exists(root & "\S\B\A社_0001.pdf"))
+        Assert.False(File.Exists(scan))   ' 電子保存 off: moved
+        Assert.Equal({kind & "|u10|A社|件名1"}, Rows("S\B\A社_0001.pdf"))
+        Assert.Contains(",文書登録,", File.ReadAllText(logDir & "\RkOpelog.csv", sjis))
+    End Sub
+
+    <Fact>
+    Public Sub DocReg_with_an_empty_required_item_registers_nothing()
+        Dim f = NewDocReg("")
+        X(f, "txb_DocName").Text = "空欄"
+        Click(f, "btn_DocReg_m_MouseClick")
+        Assert.Equal("必須入力項目に未入力があります", X(f, "ErrMsg1").Text)
+        Assert.True(File.Exists(X(f, "txb_ScanFilePath").Text))
+        f.Dispose()
+        Assert.Empty(Directory.GetFiles(root & "\S\B"))
+    End Sub
+
+    <Fact>
+    Public Sub DocReg_offers_a_numbered_name_when_the_name_is_taken()
+        File.WriteAllText(root & "\S\B\同名.pdf", "old")
+        Dim f = NewDocReg("B社")
+        X(f, "txb_DocName").Text = "同名"
+        Dialogs.Watch()
+        Dialogs.Replies.Enqueue(DialogResult.Yes)
+        Click(f, "btn_DocReg_m_MouseClick")
+        f.Dispose()
+        Assert.Contains("同名", Dialogs.Shown.Single())
+        Assert.Equal("old", File.ReadAllText(root & "\S\B\同名.pdf"))
+        Assert.True(File.Exists(root & "\S\B\同名_0002.pdf"))
+        Assert.Equal({kind & "|u10|B社|件名1"}, Rows("S\B\同名_0002.pdf"))
+    End Sub
+
+    Private Function NewCrtSetFile(ParamArray names As String()) As Frm_CrtSetFile
+        For Each n In names : File.WriteAllText(root & "\S\B\" & n, "x") : Next
+        Dim f As New Frm_CrtSetFile()
+        f.Show()
+        X(f, "txb_RegDocFolder").Text = root & "\S\B"
+        f.get_RegDocfilepath()
+        For i = 0 To X(f, "lbx_RegFileName").Items.Count - 1 : X(f, "lbx_RegFileName").SetSelected(i, True) : Next
+        X(f, "cbx_DocKind").Text = kind
+        Click(f, "btn_fileAppend_MouseClick")
+        X(f, "txb_RegSaveFile").Text = TestEnv.NewDir() & "\set.tsv"
+        X(f, "SaveFileDialog1").FileName = X(f, "txb_RegSaveFile").Text
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub CrtSetFile_writes_the_bulk_registration_tsv()
+        Dim f = NewCrtSetFile("a.pdf", "b.pdf")
+        Click(f, "btn_PutSetFile_m_MouseClick")
+        Dim tsv = X(f, "txb_RegSaveFile").Text
+        f.Dispose()
+        Dim lines = File.ReadAllLines(tsv, sjis)
+        Assert.Equal(kind & vbTab & "取引先" & vbTab & "件名", lines(0).Substring(0, kind.Length + 7))
+        Assert.Equal({kind & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "S\B\a.pdf",
+                      kind & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "S\B\b.pdf"}, lines.Skip(1).OrderBy(Function(l) l))
+    End Sub
+
+    <Fact>
+    Public Sub CrtSetFile_lists_paths_with_forbidden_characters_and_writes_no_tsv()
+        Dim f = NewCrtSetFile("a:b.pdf", "c.pdf")
+        Click(f, "btn_PutSetFile_m_MouseClick")
+        Dim tsv = X(f, "txb_RegSaveFile").Text
+        Assert.Equal("禁則文字が含まれるパスリストが1件あります", X(f, "ErrMsg1").Text)
+        f.Dispose()
+        Assert.False(File.Exists(tsv))
+        Assert.Equal({"S\B\a:b.pdf"}, File.ReadAllLines(logDir & "\禁則文字が含まれるパスリスト.txt", sjis))
+    End Sub
+
+    <Fact>
+    Public Sub CrtSetFile_removes_the_selected_rows_whatever_the_selection_order()
+        Dim f = NewCrtSetFile("a.pdf", "b.pdf", "c.pdf", "d.pdf")
+        Dim grid As DataGridView = X(f, "DataGridView1")
+        grid.ClearSelection()
+        grid.Rows(2).Selected = True
+        grid.Rows(0).Selected = True
+        Click(f, "btn_fileDelete_MouseClick")
+        Dim left = grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(9).Value)).ToArray()
+        f.Dispose()
+        Assert.Equal({"S\B\b.pdf", "S\B\d.pdf"}, left)
+    End Sub
+
+    Private Function NewRegSetFile() As frm_RegSetFile
+        File.WriteAllText(root & "\S\B\r1.pdf", "x")
+        File.WriteAllText(root & "\S\B\r2.pdf", "x")
+        Dim f As New frm_RegSetFile()
+        f.Show()
+        Dim list As New List(Of String) From {
+            kind & vbTab & "R社" & vbTab & "件名R1" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "S\B\r1.pdf",
+            kind & vbTab & "S社" & vbTab & "件名R2" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "S\B\r2.pdf"}
+        f.GetType().GetField("DocRegFilelist", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, list)
+        f.Show_Datagridview()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub RegSetFile_registers_each_row_of_the_tsv()
+        Dim f = NewRegSetFile()
+        Assert.True(X(f, "btn_DocReg").Visible)
+        Click(f, "btn_DocReg_m_MouseClick")
+        Assert.Equal("検索用データベースに追加しました", X(f, "InfoMsg1").Text)
+        f.Dispose()
+        Assert.Equal({kind & "||R社|件名R1"}, Rows("S\B\r1.pdf"))
+        Assert.Equal({kind & "||S社|件名R2"}, Rows("S\B\r2.pdf"))
+    End Sub
+
+    <Fact>
+    Public Sub RegSetFile_shows_the_keys_of_the_clicked_row()
+        Dim f = NewRegSetFile()
+        Dim grid As DataGridView = X(f, "DataGridView1")
+        grid.CurrentCell = grid(0, 1)
+        f.Value_Keyword()
+        Assert.Equal("S社", X(f, "txb_KeyItem1").Text)
+        Assert.Equal("件名R2", X(f, "txb_KeyItem2").Text)
+        f.Dispose()
+    End Sub
+End Class
