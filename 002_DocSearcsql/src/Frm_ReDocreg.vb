@@ -217,8 +217,7 @@ Public Class Frm_ReDocreg
             Exit Sub
         End If
 
-        ' Slot 4 (保存期限) is never filled, so column 4 always holds Nothing and a restored record
-        ' gets an empty 保存期限. Fields 4 to 6 of each TSV line are not shown.
+        ' Fields 4 (アクセス権) and 6 (文書名) of each TSV line are not shown.
         Dim MemberArray(20) As String
         Dim MemberList() As String
         For r As Integer = 0 To AllDeletelist.Count - 1
@@ -229,7 +228,7 @@ Public Class Frm_ReDocreg
             MemberArray(1) = MemberList(1)  '登録日時
             MemberArray(2) = MemberList(2)  '文書の種類
             MemberArray(3) = MemberList(3)  '登録者
-            '4は保存期限のため隠す
+            MemberArray(4) = MemberList(5)  '保存期限（隠し列）
             MemberArray(5) = MemberList(7)  '項目１
             MemberArray(6) = MemberList(8)  '項目２
             MemberArray(7) = MemberList(9)  '項目3
@@ -518,8 +517,8 @@ Public Class Frm_ReDocreg
         OthersTimeStamp = DataGridView1.Item(1, Row).Value
         OthersDocKind = DataGridView1.Item(2, Row).Value
         Others登録者 = DataGridView1.Item(3, Row).Value
-        ' Access rights are not in the grid and are always restored as empty.
-        Othersアクセス権 = ""
+        ' アクセス権 is not in the grid: it comes from field 4 of this entry's TSV line.
+        Othersアクセス権 = AllDeletelist.Find(Function(l) l.Split(vbTab)(0) = DataGridView1.Item(0, Row).Value AndAlso l.Split(vbTab)(15) = DataGridView1.Item(13, Row).Value).Split(vbTab)(4)
         Others保存期限 = DataGridView1.Item(4, Row).Value
         OthersKeyItem1 = DataGridView1.Item(5, Row).Value
         OthersKeyItem2 = DataGridView1.Item(6, Row).Value

@@ -104,7 +104,7 @@ Public Class frm_ChangeFolder
                 dirs = System.IO.Directory.GetDirectories(StorageFolderName)
                 For Each d As String In dirs
                     '取得したフルパスから余分な文字を削除する
-                    RegFolderName = d.Replace(StorageFolderName & "\", "")
+                    RegFolderName = IO.Path.GetFileName(d)
                     ' The DUSTBOX folder is left out of both storage lists. The comparison is
                     ' case-sensitive.
                     If RegFolderName = "DUSTBOX" Then
@@ -195,7 +195,7 @@ Public Class frm_ChangeFolder
         dirs = System.IO.Directory.GetDirectories(RegStorageFolderPath)
         For Each d As String In dirs
             '取得したフルパスから余分な文字を削除する
-            SyokoFolderPath = d.Replace(RegStorageFolderPath & "\", "")
+            SyokoFolderPath = IO.Path.GetFileName(d)
             cbx_SyokoName.Items.Add(SyokoFolderPath)
         Next
 
@@ -230,7 +230,7 @@ Public Class frm_ChangeFolder
         dirs = System.IO.Directory.GetDirectories(RegSyokoFolderPath)
         For Each d As String In dirs
             '取得したフルパスから余分な文字を削除する
-            Dim FolderName As String = d.Replace(RegSyokoFolderPath & "\", "")
+            Dim FolderName As String = IO.Path.GetFileName(d)
             cbx_CabinetName.Items.Add(FolderName)
         Next
 
@@ -263,7 +263,7 @@ Public Class frm_ChangeFolder
         dirs = System.IO.Directory.GetDirectories(RegCabinetNameFolderPath)
         For Each d As String In dirs
             '取得したフルパスから余分な文字を削除する
-            Dim FolderName As String = d.Replace(RegCabinetNameFolderPath & "\", "")
+            Dim FolderName As String = IO.Path.GetFileName(d)
             cbx_FolderName.Items.Add(FolderName)
         Next
 
@@ -307,7 +307,7 @@ Public Class frm_ChangeFolder
             dirs = System.IO.Directory.GetDirectories(RegStorageFolderPath)
             For Each d As String In dirs
                 '取得したフルパスから余分な文字を削除する
-                SyokoFolderPath = d.Replace(RegStorageFolderPath & "\", "")
+                SyokoFolderPath = IO.Path.GetFileName(d)
                 cbx_NewSyokoName.Items.Add(SyokoFolderPath)
             Next
         End If
@@ -353,7 +353,7 @@ Public Class frm_ChangeFolder
             dirs = System.IO.Directory.GetDirectories(RegStorageFolderPath)
             For Each d As String In dirs
                 '取得したフルパスから余分な文字を削除する
-                SyokoFolderPath = d.Replace(RegStorageFolderPath & "\", "")
+                SyokoFolderPath = IO.Path.GetFileName(d)
                 cbx_NewSyokoName.Items.Add(SyokoFolderPath)
             Next
         End If
@@ -380,7 +380,7 @@ Public Class frm_ChangeFolder
             dirs = System.IO.Directory.GetDirectories(RegSyokoFolderPath)
             For Each d As String In dirs
                 '取得したフルパスから余分な文字を削除する
-                Dim FolderName As String = d.Replace(RegSyokoFolderPath & "\", "")
+                Dim FolderName As String = IO.Path.GetFileName(d)
                 cbx_NewCabinetName.Items.Add(FolderName)
             Next
         End If
@@ -417,7 +417,7 @@ Public Class frm_ChangeFolder
             dirs = System.IO.Directory.GetDirectories(RegSyokoFolderPath)
             For Each d As String In dirs
                 '取得したフルパスから余分な文字を削除する
-                Dim FolderName As String = d.Replace(RegSyokoFolderPath & "\", "")
+                Dim FolderName As String = IO.Path.GetFileName(d)
                 cbx_NewCabinetName.Items.Add(FolderName)
             Next
         End If
@@ -447,7 +447,7 @@ Public Class frm_ChangeFolder
             dirs = System.IO.Directory.GetDirectories(RegCabinetNameFolderPath)
             For Each d As String In dirs
                 '取得したフルパスから余分な文字を削除する
-                Dim FolderName As String = d.Replace(RegCabinetNameFolderPath & "\", "")
+                Dim FolderName As String = IO.Path.GetFileName(d)
                 cbx_NewFolderName.Items.Add(FolderName)
             Next
         End If
@@ -484,7 +484,7 @@ Public Class frm_ChangeFolder
             dirs = System.IO.Directory.GetDirectories(RegCabinetNameFolderPath)
             For Each d As String In dirs
                 '取得したフルパスから余分な文字を削除する
-                Dim FolderName As String = d.Replace(RegCabinetNameFolderPath & "\", "")
+                Dim FolderName As String = IO.Path.GetFileName(d)
                 cbx_NewFolderName.Items.Add(FolderName)
             Next
         End If

@@ -252,7 +252,7 @@ Public Class frm_dbMente
             Dim lstng() As String = IO.Directory.GetDirectories(SelectedPath)
             For Each st As String In lstng
                 ' The storage name is the full path with the root and the separator removed.
-                stgnm = st.Replace(SelectedPath & "\", "")
+                stgnm = IO.Path.GetFileName(st)
                 If stgnm <> "DUSTBOX" Then  'ゴミ箱フォルダはチェックしない
                     cbx_StorageName.Items.Add(stgnm)
                     ' The source and target storage lists get the same names. Only the source list
@@ -446,7 +446,7 @@ Public Class frm_dbMente
             Dim fol2() As String = IO.Directory.GetDirectories(SelectedPath)
 
             For Each s2 As String In fol2
-                cbx_SyokoName.Items.Add(s2.Replace(SelectedPath & "\", "")) 'セレクトにスタック
+                cbx_SyokoName.Items.Add(IO.Path.GetFileName(s2)) 'セレクトにスタック
             Next
 
             If cbx_SyokoName.Items.Count = 0 Then
@@ -474,7 +474,7 @@ Public Class frm_dbMente
             Dim fol2() As String = IO.Directory.GetDirectories(SelectedPath)
 
             For Each s2 As String In fol2
-                cbx_ToSyokoName.Items.Add(s2.Replace(SelectedPath & "\", "")) 'セレクトにスタック
+                cbx_ToSyokoName.Items.Add(IO.Path.GetFileName(s2)) 'セレクトにスタック
             Next
 
             If cbx_ToSyokoName.Items.Count = 0 Then
@@ -522,7 +522,7 @@ Public Class frm_dbMente
 
             For Each s In fol1
                 'キャビネット名をセレクトにスタック
-                cbx_CabinetName.Items.Add(s.Replace(SelectedPath & "\", ""))
+                cbx_CabinetName.Items.Add(IO.Path.GetFileName(s))
             Next
 
             If cbx_CabinetName.Items.Count = 0 Then
@@ -563,7 +563,7 @@ Public Class frm_dbMente
 
             For Each s In fol1
                 'キャビネット名をセレクトにスタック
-                cbx_ToCabinetName.Items.Add(s.Replace(SelectedPath & "\", ""))
+                cbx_ToCabinetName.Items.Add(IO.Path.GetFileName(s))
             Next
 
             If cbx_ToCabinetName.Items.Count = 0 Then
@@ -603,7 +603,7 @@ Public Class frm_dbMente
 
             For Each s In fol1
                 'フォルダ名をセレクトにスタック
-                cbx_FolderName.Items.Add(s.Replace(SelectedPath & "\", ""))
+                cbx_FolderName.Items.Add(IO.Path.GetFileName(s))
             Next
 
             If cbx_FolderName.Items.Count = 0 Then
@@ -643,7 +643,7 @@ Public Class frm_dbMente
 
             For Each s In fol1
                 'フォルダ名をセレクトにスタック
-                cbx_ToFolderName.Items.Add(s.Replace(SelectedPath & "\", ""))
+                cbx_ToFolderName.Items.Add(IO.Path.GetFileName(s))
             Next
 
             If cbx_ToFolderName.Items.Count = 0 Then

@@ -266,7 +266,7 @@ Public Class frm_filelist
         For i As Integer = 0 To flielistarray.Length - 1
             ' Stores paths relative to the root, so the text list and CSV don't repeat the root
             ' folder.
-            filepathlist.Add(flielistarray(i).Replace(StorageRootPath + "\", ""))
+            filepathlist.Add(flielistarray(i).Substring(StorageRootPath.Length + 1))
         Next
         filepathlist.Sort()
 
