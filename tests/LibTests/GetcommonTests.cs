@@ -18,7 +18,7 @@ namespace LibTests
             var SysComPath = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + @"\Fenvibex\docsearchsqldb\ini";
             var dir = Path.Combine(TestEnv.Home, ".config", "Fenvibex", "docsearchsqldb", "ini");
             Directory.CreateDirectory(dir);
-            TestEnv.WriteSjis(Path.Combine(dir, "systemcommon.ini"),
+            TestEnv.WriteSjis(Path.Combine(dir, "SystemCommon.ini"),
                 "[SystemCommon]",
                 @"SystemEnvFolder=""C:\文書\env""",
                 @"SystemDataFolder=""C:\文書\data""",
