@@ -26,7 +26,7 @@ Public Class Frm_SysCtlMenu
     ''' <summary>
     ''' Per-user roaming application data folder. The current-login file is read from here.
     ''' </summary>
-    Dim SysComPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) + "\Tssol\docsearchsqldb\ini"
+    Dim SysComPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) + "\Fenvibex\docsearchsqldb\ini"
     Dim CurrentIDfile As String
     Dim Privilege As String
     ''' <summary>

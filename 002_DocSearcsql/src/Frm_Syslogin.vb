@@ -226,6 +226,7 @@ Public Class Frm_Syslogin
     End Sub
 
     Public Sub Search_loginID(loginID, ByRef Password, ByRef UserName, ByRef Privilege, ByRef LastUpdate)
+        Password = "" : UserName = "" : Privilege = "" : LastUpdate = "" : UserFunction = ""
         Try
             Using cn As New SqlConnection()
                 cn.ConnectionString = ConectionStringText

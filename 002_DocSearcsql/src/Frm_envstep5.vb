@@ -234,7 +234,7 @@ Public Class Frm_envstep5
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub Put_SystemCtl()
-        Dim Systemctlfile As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini\Systemctl.ini"
+        Dim Systemctlfile As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini\SystemCtl.ini"
         Dim SystemctlList As New List(Of String)
         SystemctlList.Add("[DocSearchCtl_Input]")
         ' CtlMode is always written as Exec here, whatever value was read from the temp file.

@@ -282,8 +282,8 @@ Public Class Frm_main
         'TssReg処理
         Call TssLicenseCheck()
 
-        'Error確認
-        If ErrMsg1.Text <> "" Then
+        'Error確認（使用期限終了時もログインしない）
+        If ErrMsg1.Text <> "" Or lb_UseDate.Text = "使用期限が終了しています" Then
             Exit Sub
         End If
 
@@ -393,7 +393,7 @@ Public Class Frm_main
         ErrMsg1.Text = ""
         Try
             'ini用フォルダー存在チェック
-            If Not System.IO.File.Exists(SysComPath + "\Systemcommon.ini") Then                          '環境設定が済んだかの判断
+            If Not System.IO.File.Exists(SysComPath + "\SystemCommon.ini") Then                          '環境設定が済んだかの判断
                 ErrMsg1.Text = ("「環境設定」ボタンから動作環境の設定を行ってください")
                 Exit Sub
             End If
@@ -706,6 +706,7 @@ Public Class Frm_main
             End If
         End If
         Call TssReg.GetProductInfo(TssProductName, RegProductCode, RegProductKind, RegEmpNum, RegLicenseCount)
+        lb_ProductTitle.Text = RegProductKind
         If RegProductCode <> "P" Then
             lb_UseDate.Text = "使用期限終了まであと " + RegEmpNum.ToString + "日"
         End If

@@ -41,7 +41,7 @@ Partial Public Class frm_EvtSet
         ' 変数の初期化 
         clear_MessageArea()
 
-        If System.IO.File.Exists(SysComPath + "\Systemcommon.ini") Then
+        If System.IO.File.Exists(SysComPath + "\SystemCommon.ini") Then
             ' Systemcommon.iniからSystem環境情報を取得する
             Get_SystemCommon()
         Else
@@ -199,7 +199,7 @@ Partial Public Class frm_EvtSet
             System.IO.Directory.CreateDirectory(SysComPath)
         End If
         ' 作成するファイルのパス
-        Dim fn As String = SysComPath + "\Systemcommon.ini"
+        Dim fn As String = SysComPath + "\SystemCommon.ini"
         ' ファイルを開く
         Dim fs As System.IO.FileStream = Nothing
         Dim sw As System.IO.StreamWriter = Nothing
@@ -284,7 +284,7 @@ Partial Public Class frm_EvtSet
         buf = "BackUpRootPath="
         sw.WriteLine(buf)
 
-        buf = "SaveOpelogDate=60"
+        buf = "SaveLogDate=60"
         sw.WriteLine(buf)
 
         buf = "SaveLogin=1"
@@ -535,8 +535,7 @@ Update_Error:
     End Sub
 
     ''' <summary>
-    ''' Copies both files from the env folder into SysComPath, overwriting the local copies. Windows
-    ''' file names ignore case, so Systemctl.ini and SystemCtl.ini name the same file.
+    ''' Copies both files from the env folder into SysComPath, overwriting the local copies.
     ''' </summary>
     Private Sub btn_iniCopy_m_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_iniCopy_m.MouseClick
 
@@ -562,8 +561,8 @@ Update_Error:
                 Exit Sub
             End If
 
-            If Not System.IO.File.Exists(OrigPath + "\Systemctl.ini") Then
-                ErrMsg2.Text = "動作環境格納フォルダにSystemctl.iniが存在しません"
+            If Not System.IO.File.Exists(OrigPath + "\SystemCtl.ini") Then
+                ErrMsg2.Text = "動作環境格納フォルダにSystemCtl.iniが存在しません"
                 Exit Sub
             End If
 
@@ -571,8 +570,8 @@ Update_Error:
 
             System.IO.File.Copy(OrigPath + "\SystemCommon.ini",
                                CopyPath + "\SystemCommon.ini", True)
-            System.IO.File.Copy(OrigPath + "\Systemctl.ini",
-                               CopyPath + "\Systemctl.ini", True)
+            System.IO.File.Copy(OrigPath + "\SystemCtl.ini",
+                               CopyPath + "\SystemCtl.ini", True)
 
             'System Common .iniを取得し格納する
             Get_SystemCommon()

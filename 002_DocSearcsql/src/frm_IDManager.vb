@@ -400,6 +400,7 @@ Public Class frm_IDManager
             Call Update_Datagridview()
             Call Edit_log_OpeParam1(log_OpeParam1)      '操作ログ詳細情報１の編集
             log_OpeAction = "利用者情報登録"
+            log_UserAccount = txb_loginID.Text
             log_OpeActjp = ""
             log_DocKindjp = ""
 
@@ -757,6 +758,7 @@ Public Class frm_IDManager
 
             Call Edit_log_OpeParam1(log_OpeParam1)      '操作ログ詳細情報１の編集
             log_OpeAction = "利用者情報変更"
+            log_UserAccount = txb_loginID.Text
             log_OpeActjp = ""
             log_DocKindjp = ""
 

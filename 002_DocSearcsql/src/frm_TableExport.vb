@@ -34,10 +34,10 @@ Public Class frm_TableExport
         If ContinueFlg = "NG" Then
             Exit Sub
         End If
-        If System.IO.File.Exists(SysComPath & "\Systemcommon.ini") Then
+        If System.IO.File.Exists(SysComPath & "\SystemCommon.ini") Then
             Get_SystemCommon()
         End If
-        ' Runs whether or not Systemcommon.ini exists; only the SystemCtl.ini check above stops
+        ' Runs whether or not SystemCommon.ini exists; only the SystemCtl.ini check above stops
         ' the load.
         EditConectionString.ContctionStrings(SQLServerHostName, ConectionStringText)
     End Sub

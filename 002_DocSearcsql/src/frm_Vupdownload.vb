@@ -51,7 +51,7 @@ Public Class Frm_VupDownLoad
 
         Try
             Dim Systeminilist As New List(Of String)
-            Dim SystemIniFile As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Fenvibex\docsearchsqldb\ini\Systemctl.ini"
+            Dim SystemIniFile As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Fenvibex\docsearchsqldb\ini\SystemCtl.ini"
 
             Master.StackDBlist(SystemIniFile, Systeminilist)
             ' With no lines read, the file is left as it is and no key is added.
