@@ -54,7 +54,7 @@ Public Class SetupLoginTests
         Sql("DELETE FROM dbo.tbl_UserAccount WHERE UserID=@p0", id)
         Sql("INSERT INTO dbo.tbl_UserAccount(UserID,Password,利用者名,利用者資格,登録日,最終更新日時,登録,検索,閲覧,修正,移動,削除,退避,復元,管理) " &
             "VALUES(@p0,@p1,@p0,@p2,'2024/01/01','2024/01/01 00:00:00',@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11)",
-            {id, enc, privilege}.Concat(rights.Select(Function(c) CObj(c.ToString()))).ToArray())
+            New Object() {id, enc, privilege}.Concat(rights.Select(Function(c) CObj(c.ToString()))).ToArray())
     End Sub
 
     Private Function Password(id As String) As String
