@@ -194,7 +194,7 @@ Public Class frm_CrtFileName
         listItemFile.Add(strline)
         strline = "8,項目２の値"
         listItemFile.Add(strline)
-        strline = "8,項目３の値"
+        strline = "9,項目３の値"
         listItemFile.Add(strline)
         strline = "10,項目４の値"
         listItemFile.Add(strline)

@@ -18,7 +18,7 @@ Partial Public Class frm_SearchItemEdit
         cbx_KeyItem1.Items.Clear()
         lbx_Item1.Items.Clear()
         '項目名１の追加
-        Dim FileName As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名１_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim FileName As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名１_" & cbx_DocKind.Text & ".csv"
         '32.ファイルの存在有無の確認"
         If File.Exists(FileName) = True Then
             ' Declared outside the Try so the reader is still in scope after it. The Catch always
@@ -64,7 +64,7 @@ Partial Public Class frm_SearchItemEdit
         cbx_KeyItem2.Items.Clear()
         lbx_Item2.Items.Clear()
         '項目名２の追加
-        Dim FileName2 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim FileName2 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２_" & cbx_DocKind.Text & ".csv"
         '32.ファイルの存在有無の確認"
         If File.Exists(FileName2) = True Then
             Dim stT2 As StreamReader = Nothing
@@ -99,7 +99,7 @@ Partial Public Class frm_SearchItemEdit
         cbx_KeyItem3.Items.Clear()
         lbx_Item3.Items.Clear()
         '項目名３の追加
-        Dim FileName3 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim FileName3 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３_" & cbx_DocKind.Text & ".csv"
         '32.ファイルの存在有無の確認"
         If File.Exists(FileName3) = True Then
             Dim stT3 As StreamReader = Nothing
@@ -135,7 +135,7 @@ Partial Public Class frm_SearchItemEdit
         cbx_KeyItem4.Items.Clear()
         lbx_Item4.Items.Clear()
         '項目名４の追加
-        Dim FileName4 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim FileName4 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４_" & cbx_DocKind.Text & ".csv"
         '32.ファイルの存在有無の確認"
         If File.Exists(FileName4) = True Then
             Dim stT4 As StreamReader = Nothing
@@ -172,7 +172,7 @@ Partial Public Class frm_SearchItemEdit
         Me.cbx_KeyItem5.Items.Clear()
         Me.lbx_Item5.Items.Clear()
         '項目名５の追加
-        Dim FileName5 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim FileName5 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５_" & cbx_DocKind.Text & ".csv"
 
         '32.ファイルの存在有無の確認"
         If File.Exists(FileName5) = True Then
@@ -208,7 +208,7 @@ Partial Public Class frm_SearchItemEdit
         cbx_KeyItem6.Items.Clear()
         lbx_Item6.Items.Clear()
         '項目名６の追加
-        Dim FileName6 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim FileName6 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６_" & cbx_DocKind.Text & ".csv"
 
         '32.ファイルの存在有無の確認"
         If File.Exists(FileName6) = True Then
@@ -247,7 +247,7 @@ Partial Public Class frm_SearchItemEdit
         Me.lbx_Item7.Items.Clear()
         Dim FileName7 As Object
         '項目名７の追加
-        FileName7 = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName7 = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７_" & cbx_DocKind.Text & ".csv"
 
         '32.ファイルの存在有無の確認"
         If File.Exists(FileName7) = True Then
@@ -282,7 +282,7 @@ Partial Public Class frm_SearchItemEdit
         Cbx_KeyItem8.Items.Clear()
         lbx_Item8.Items.Clear()
         '項目名８の追加
-        Dim FileName8 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８_" & cbx_DocKind.SelectedItem & ".csv"
+        Dim FileName8 As Object = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８_" & cbx_DocKind.Text & ".csv"
         '32.ファイルの存在有無の確認"
         If File.Exists(FileName8) = True Then
             Dim stT8 As StreamReader = Nothing
