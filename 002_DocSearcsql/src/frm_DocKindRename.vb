@@ -114,7 +114,7 @@ Public Class frm_DocKindRename
         For idx = 0 To bfr.Length - 1
             ' Strips the parent path so each entry is a bare folder name; lst and bfr keep the
             ' same indices.
-            lst.Add(bfr(idx).Replace(System_Env_Folder + "\", ""))
+            lst.Add(System.IO.Path.GetFileName(bfr(idx)))
         Next
 
         Dim selIndex As Integer = 9999

@@ -27,7 +27,7 @@ Partial Public Class frm_SearchItemEdit
         ' the folder name after the path prefix is listed.
         Dim CabinetDirs As String() = System.IO.Directory.GetDirectories(CabinetPath)
         For Each CabinetDir In CabinetDirs
-            cbx_CabinetName.Items.Add(CabinetDir.Replace(CabinetPath & "\", ""))
+            cbx_CabinetName.Items.Add(System.IO.Path.GetFileName(CabinetDir))
         Next
         If cbx_CabinetName.Items.Count = 0 Then
             InfoMsg1.Text = "キャビネットは作成されていません"
@@ -61,7 +61,7 @@ Partial Public Class frm_SearchItemEdit
             ' are listed.
             Dim FolderDirs As String() = System.IO.Directory.GetDirectories(FolderPath)
             For Each FolderDir In FolderDirs
-                cbx_FolderName.Items.Add(FolderDir.Replace(FolderPath & "\", ""))
+                cbx_FolderName.Items.Add(System.IO.Path.GetFileName(FolderDir))
             Next   '検知したフォルダーの一覧を取得する
             If cbx_FolderName.Items.Count = 0 Then
                 InfoMsg1.Text = "キャビネット直下のフォルダは作成されていません"

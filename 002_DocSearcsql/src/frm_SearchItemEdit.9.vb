@@ -537,8 +537,7 @@ Partial Public Class frm_SearchItemEdit
         Dim dirName As String
         cbx_StorageName.Items.Clear()
 
-        ' StorageRootPath must not end with "\". Otherwise the Replace below does not match, and
-        ' full paths appear as names. Example: root "D:\Store" and folder "D:\Store\X" give "X".
+        ' Each folder is offered by its own name. Example: folder "D:\Store\X" gives "X".
         dirPath = StorageRootPath
         dirName = ""
 
@@ -546,7 +545,7 @@ Partial Public Class frm_SearchItemEdit
         ' listed.
         For Each dir As String In System.IO.Directory.GetDirectories(dirPath)
             'ディレクトリのフルパスをカレントディレクトリからの相対パスに変える
-            dirName = dir.Replace(dirPath & "\", "")
+            dirName = System.IO.Path.GetFileName(dir)
 
             ' The DUSTBOX folder is never offered as a storage choice.
             If dirName = "DUSTBOX" Then
@@ -592,7 +591,7 @@ Partial Public Class frm_SearchItemEdit
             Storage_Folder = StorageRootPath & "\" & cbx_StorageName.Text
             For Each folder As String In Directory.GetDirectories(Storage_Folder)
 
-                Cbx_SyokoName.Items.Add(folder.Replace(Storage_Folder & "\", ""))
+                Cbx_SyokoName.Items.Add(System.IO.Path.GetFileName(folder))
             Next
 
             ' An empty archive list is reported in InfoMsg1, not as an error, and focus stays

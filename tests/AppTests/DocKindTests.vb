@@ -79,4 +79,98 @@ Public Class DocKindTests
         Assert.Equal(2, C(g, "lbx_Item1").Items.Count)
         g.Dispose()
     End Sub
+    ''' <summary>frm_CrtFileName as frm_SearchItemEdit opens it (Show(Me, kind)), but not modal.</summary>
+    Private Shared Function OpenNaming(kind As String) As frm_CrtFileName
+        Dim n As New frm_CrtFileName
+        n.GetType().GetField("RecivedText", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(n, New frm_CrtFileName.ReceiveForm With {.Text = kind})
+        CType(n, Form).Show()
+        Application.DoEvents()
+        Return n
+    End Function
+
+    Private Shared Sub AddItem(n As frm_CrtFileName, item As String)
+        C(n, "lbx_ItemList").SelectedItem = item
+        Invoke(n, "btn_ItemIN_MouseClick", n, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub A_naming_rule_is_saved_to_field_1_of_the_kind_list()
+        AddKind("注文書").Dispose()
+        Dim n = OpenNaming("注文書")
+        AddItem(n, "項目１の値")
+        C(n, "txb_String1").Text = "_"
+        AddItem(n, "固定文字列１")
+        AddItem(n, "カウンタ")
+        Assert.Equal("", C(n, "ErrMsg1").Text)
+        Invoke(n, "btn_Setup_m_MouseClick", n, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Equal("命名規則を保存しました", C(n, "InfoMsg1").Text)
+        n.Dispose()
+        Dim keyitem As New stfgetKeyitem.stfgetKeyitem, kinds As New List(Of String), items As New List(Of String), result = -1
+        keyitem.StackKeyitem(env, "注文書", kinds, items, result)
+        keyitem.GetSetFileName("注文書", kinds, result)
+        Assert.Equal("%項目１の値%&@_@&#0001#", keyitem.SetFileName)
+    End Sub
+
+    <Fact>
+    Public Sub A_fixed_text_with_a_forbidden_character_is_refused()
+        AddKind("請求書").Dispose()
+        Dim n = OpenNaming("請求書")
+        For Each bad In {"a/b", "a&b"}
+            C(n, "txb_String1").Text = bad
+            AddItem(n, "固定文字列１")
+            Assert.Equal("固定文字列１に禁則文字が含まれています", C(n, "ErrMsg1").Text)
+        Next
+        Assert.Equal(0, C(n, "lbx_SelectedItem").Items.Count)
+        n.Dispose()
+    End Sub
+    Private Function KindNames() As String()
+        Return File.ReadAllLines(Path.Combine(env, "文書の種類.csv"), sjis).Select(Function(l) l.Split(","c)(0)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub A_kind_is_renamed_with_its_folder_and_files_but_not_to_a_name_in_use()
+        AddKind("納品書").Dispose()
+        AddKind("領収書").Dispose()
+        Dim r As New frm_DocKindRename
+        C(r, "lb_CurrentDocKindName").Text = "納品書"
+        r.Show()
+        C(r, "txb_NewDocKind").Text = "領収書"
+        Invoke(r, "btn_exec_m_MouseClick", r, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Equal("既に同じ名前が存在します", C(r, "ErrMsg1").Text)
+        C(r, "txb_NewDocKind").Text = "納品書2"
+        Invoke(r, "btn_exec_m_MouseClick", r, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Equal({"納品書2", "領収書"}, KindNames())
+        Assert.True(File.Exists(Path.Combine(env, "納品書2", "項目定義_納品書2.csv")))
+        Assert.True(File.Exists(Path.Combine(env, "納品書2", "項目名１_納品書2.csv")))
+        Assert.False(Directory.Exists(Path.Combine(env, "納品書")))
+    End Sub
+
+    <Fact>
+    Public Sub Kinds_moved_down_are_saved_in_the_new_order()
+        AddKind("見積依頼書").Dispose()
+        AddKind("発注書").Dispose()
+        Dim s As New frm_DocKindSEQChange
+        s.Show()
+        C(s, "lbx_ItemList").SelectedIndex = 0
+        C(s, "btn_Down").PerformClick()
+        Invoke(s, "btn_SaveDocKind_m_Click", s, EventArgs.Empty)
+        Assert.Equal({"発注書", "見積依頼書"}, KindNames())
+    End Sub
+
+    <Fact>
+    Public Sub A_kind_with_registered_documents_is_not_deleted()
+        Dim f = AddKind("契約書")
+        Dim cs = ""
+        Call New stfEditConectStr.EditConectStr().ContctionStrings(TestEnv.SqlHost, cs)
+        Using cn As New SqlClient.SqlConnection(cs)
+            cn.Open()
+            Dim cmd As New SqlClient.SqlCommand("INSERT INTO dbo.tbl_DocRegdb (tbl_DocKind) VALUES (@k)", cn)
+            cmd.Parameters.AddWithValue("@k", "契約書")
+            cmd.ExecuteNonQuery()
+        End Using
+        Invoke(f, "削除ToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal("文書の種類が 契約書 の検索データが既に1件存在するため削除できません", C(f, "ErrMsg1").Text)
+        Assert.Equal({"契約書"}, KindNames())
+        f.Dispose()
+    End Sub
 End Class
