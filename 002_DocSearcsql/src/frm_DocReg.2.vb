@@ -26,9 +26,8 @@ Partial Public Class frm_DocReg
         '-- 項目１　コンボボックスへの明細リストの格納
         cbx_KeyItem1.Items.Clear()
         ' Each item's list comes from its own CSV in the kind's folder, and a missing file leaves
-        ' that combo empty. If nothing is selected, SelectedItem is Nothing and joins as an empty
-        ' string. Paramlist is replaced for each file.
-        Dim detailFname As String = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名１_" & cbx_DocKind.SelectedItem & ".csv"
+        ' that combo empty. Paramlist is replaced for each file.
+        Dim detailFname As String = System_Env_Folder & "\" & cbx_DocKind.Text & "\項目名１_" & cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(detailFname) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(detailFname, Paramlist)
@@ -38,7 +37,7 @@ Partial Public Class frm_DocReg
         End If
         '-- 項目２　コンボボックスへの明細リストの格納
         Me.cbx_KeyItem2.Items.Clear()
-        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名２_" & Me.cbx_DocKind.SelectedItem & ".csv"
+        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名２_" & Me.cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(detailFname) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(detailFname, Paramlist)
@@ -48,7 +47,7 @@ Partial Public Class frm_DocReg
         End If
         '-- 項目３　コンボボックスへの明細リストの格納
         Me.cbx_KeyItem3.Items.Clear()
-        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名３_" & Me.cbx_DocKind.SelectedItem & ".csv"
+        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名３_" & Me.cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(detailFname) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(detailFname, Paramlist)
@@ -58,7 +57,7 @@ Partial Public Class frm_DocReg
         End If
         '-- 項目４　コンボボックスへの明細リストの格納
         Me.cbx_KeyItem4.Items.Clear()
-        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名４_" & Me.cbx_DocKind.SelectedItem & ".csv"
+        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名４_" & Me.cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(detailFname) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(detailFname, Paramlist)
@@ -68,7 +67,7 @@ Partial Public Class frm_DocReg
         End If
         '-- 項目５　コンボボックスへの明細リストの格納
         Me.cbx_KeyItem5.Items.Clear()
-        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名５_" & Me.cbx_DocKind.SelectedItem & ".csv"
+        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名５_" & Me.cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(detailFname) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(detailFname, Paramlist)
@@ -78,7 +77,7 @@ Partial Public Class frm_DocReg
         End If
         '-- 項目６　コンボボックスへの明細リストの格納
         Me.cbx_KeyItem6.Items.Clear()
-        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名６_" & Me.cbx_DocKind.SelectedItem & ".csv"
+        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名６_" & Me.cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(detailFname) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(detailFname, Paramlist)
@@ -88,7 +87,7 @@ Partial Public Class frm_DocReg
         End If
         '-- 項目７　コンボボックスへの明細リストの格納
         Me.cbx_KeyItem7.Items.Clear()
-        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名７_" & Me.cbx_DocKind.SelectedItem & ".csv"
+        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名７_" & Me.cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(detailFname) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(detailFname, Paramlist)
@@ -98,7 +97,7 @@ Partial Public Class frm_DocReg
         End If
         '-- 項目８　コンボボックスへの明細リストの格納
         Me.cbx_KeyItem8.Items.Clear()
-        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名８_" & Me.cbx_DocKind.SelectedItem & ".csv"
+        detailFname = System_Env_Folder & "\" & Me.cbx_DocKind.Text & "\項目名８_" & Me.cbx_DocKind.Text & ".csv"
         If System.IO.File.Exists(detailFname) Then
             Paramlist = New List(Of String)
             Master.StackDBlist(detailFname, Paramlist)

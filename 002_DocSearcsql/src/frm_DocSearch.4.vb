@@ -12,14 +12,13 @@ Partial Public Class frm_DocSearch
     ''' <summary>
     ''' Refills the eight key item lists for the selected document kind. Each list is cleared first,
     ''' so a missing CSV leaves that slot empty instead of keeping the previous kind's items. The
-    ''' folder comes from the kind's Text and the file suffix from SelectedItem; when nothing is
-    ''' selected, SelectedItem is Nothing and adds an empty string to the name.
+    ''' folder and the file suffix both come from the kind's Text.
     ''' </summary>
     Sub Stack_cbxItem()
         Dim FileName As String = ""
         cbx_KeyItem1.Items.Clear()
         '>>>>>>>項目名1更新処理
-        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名１_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名１_" & cbx_DocKind.Text & ".csv"
         If File.Exists(FileName) Then
             ' A new list per slot keeps items from the previous slot out of this one, since
             ' Paramlist is shared by all eight.
@@ -31,7 +30,7 @@ Partial Public Class frm_DocSearch
         End If
         '>>>>>>>項目名2更新処理
         cbx_KeyItem2.Items.Clear()
-        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名２_" & cbx_DocKind.Text & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
             Call Master.StackDBlist(FileName, Paramlist)
@@ -41,7 +40,7 @@ Partial Public Class frm_DocSearch
         End If
         '>>>>>>>項目名3更新処理
         cbx_KeyItem3.Items.Clear()
-        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名３_" & cbx_DocKind.Text & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
             Call Master.StackDBlist(FileName, Paramlist)
@@ -51,7 +50,7 @@ Partial Public Class frm_DocSearch
         End If
         '>>>>>>>項目名4更新処理
         cbx_KeyItem4.Items.Clear()
-        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名４_" & cbx_DocKind.Text & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
             Call Master.StackDBlist(FileName, Paramlist)
@@ -61,7 +60,7 @@ Partial Public Class frm_DocSearch
         End If
         '>>>>>>>項目名5更新処理
         cbx_KeyItem5.Items.Clear()
-        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名５_" & cbx_DocKind.Text & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
             Call Master.StackDBlist(FileName, Paramlist)
@@ -71,7 +70,7 @@ Partial Public Class frm_DocSearch
         End If
         '>>>>>>>項目名6更新処理
         cbx_KeyItem6.Items.Clear()
-        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名６_" & cbx_DocKind.Text & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
             Call Master.StackDBlist(FileName, Paramlist)
@@ -81,7 +80,7 @@ Partial Public Class frm_DocSearch
         End If
         '>>>>>>>項目名7更新処理
         cbx_KeyItem7.Items.Clear()
-        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名７_" & cbx_DocKind.Text & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
             Call Master.StackDBlist(FileName, Paramlist)
@@ -91,7 +90,7 @@ Partial Public Class frm_DocSearch
         End If
         '>>>>>>>項目名8更新処理
         cbx_KeyItem8.Items.Clear()
-        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８_" & cbx_DocKind.SelectedItem & ".csv"
+        FileName = System_Env_Folder & "\" & cbx_DocKind.Text & "\" & "項目名８_" & cbx_DocKind.Text & ".csv"
         If File.Exists(FileName) Then
             Paramlist = New List(Of String)
             Call Master.StackDBlist(FileName, Paramlist)
