@@ -146,9 +146,9 @@ Public Class Frm_envstep5
 
     Private Sub btn_Returen_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_Returen.MouseClick
         If e.Button = MouseButtons.Left Then
-            ' This form is disposed before step 4 opens, and ShowDialog blocks this handler until
+            ' This form is hidden before step 4 opens, and ShowDialog blocks this handler until
             ' step 4 closes.
-            Me.Dispose()
+            Me.Hide()
             frm_envstep4.ShowDialog()
         End If
     End Sub

@@ -106,7 +106,7 @@ Public Class frm_envstep1
                 ' Saving runs only after the folder exists. If creating the folder or writing the
                 ' file throws, the catch shows the message and step 2 is not opened.
                 Put_TempSystemCtl()
-                Me.Dispose()
+                Me.Hide()
                 Frm_envstep2.ShowDialog()
             Catch ex As Exception
                 MsgBox(ex.Message)

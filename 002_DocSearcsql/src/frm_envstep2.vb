@@ -124,7 +124,7 @@ Public Class Frm_envstep2
             System_Log_Folder = txb_logfolder.Text
             Call Put_TempSystemCtl()
 
-            Me.Dispose()
+            Me.Hide()
             Frm_envstep3.ShowDialog()
         Catch ex As Exception
 
@@ -165,7 +165,7 @@ Public Class Frm_envstep2
     End Sub
 
     Private Sub btn_Returen_Click(sender As Object, e As EventArgs) Handles btn_Returen.Click
-        Me.Dispose()
+        Me.Hide()
         Frm_envstep1.ShowDialog()
 
     End Sub

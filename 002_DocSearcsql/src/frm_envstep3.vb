@@ -139,7 +139,7 @@ Public Class frm_envstep3
             ' step opens.
             Put_TempSystemCtl()
 
-            Me.Dispose()
+            Me.Hide()
             frm_envstep4.ShowDialog()
 
         Catch ex As Exception
@@ -185,7 +185,7 @@ Public Class frm_envstep3
     End Sub
 
     Private Sub btn_Returen_Click(sender As Object, e As EventArgs) Handles btn_Returen.Click
-        Me.Dispose()
+        Me.Hide()
         Frm_envstep2.ShowDialog()
     End Sub
 End Class

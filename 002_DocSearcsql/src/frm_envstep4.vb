@@ -156,7 +156,7 @@ Public Class frm_envstep4
             ' 2021/01/07 add end
 
 
-            Me.Dispose()
+            Me.Hide()
             Frm_envstep5.ShowDialog()
 
 
@@ -205,7 +205,7 @@ Public Class frm_envstep4
     ' 2021/01/07 add end
 
     Private Sub btn_Returen_Click(sender As Object, e As EventArgs) Handles btn_Returen.Click
-        Me.Dispose()
+        Me.Hide()
         frm_envstep3.ShowDialog()
 
     End Sub

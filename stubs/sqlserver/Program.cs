@@ -19,7 +19,7 @@ static class Program
     static void Main(string[] args)
     {
         int port = 1433;
-        string data = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "docsearch-sqlserver");
+        string data = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData, Environment.SpecialFolderOption.Create), "docsearch-sqlserver");
         string schema = null;
         for (int i = 0; i + 1 < args.Length; i += 2)
         {
