@@ -36,6 +36,7 @@ Public Class Frm_TableAllRecordDel
         Try
             '読み込みステータスを取得
             Get_SystemCtl_ini()
+            EditConectionString.ContctionStrings(SQLServerHostName, ConectionStringText)
             If ContinueFlg = "NG" Then
             End If
 

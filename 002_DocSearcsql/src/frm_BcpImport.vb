@@ -26,6 +26,7 @@ Public Class frm_BcpImport
         ' box.
         Call Get_SystemCommon()
         Call Get_SystemCtl_ini()
+        EditConectionString.ContctionStrings(SQLServerHostName, ConectionStringText)
     End Sub
 
     Private Sub frm_BcpImport_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -191,7 +192,7 @@ Public Class frm_BcpImport
         Dim arg1 As String = "bcp docsearchsqldb.dbo.tbl_DocRegdb in "
         ' -c loads character data, and bcp's default tab field and newline row terminators match
         ' the tsv layout.
-        Dim arg2 As String = " -c -S " + SQLServerHostName + " -U docsearch -P YOUR_PASSWORD "
+        Dim arg2 As String = " -c -S " + SQLServerHostName + " -U docsearch -P CHANGE_ME_PASSWORD "
         ' The path is quoted so that spaces in the folder or file name survive the command line.
         Shellcommand = arg1 + """" + txb_Importfilepath.Text + """" + arg2
         Info_ImportEx.Text = "インポートを開始しています"

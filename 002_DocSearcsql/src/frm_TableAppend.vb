@@ -40,6 +40,7 @@ Public Class frm_TableAppend
     Private Sub frm_dbappend_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call Get_SystemCommon() '共通設定情報取得
         Call Get_SystemCtl_ini() 'コントロールファイル（ini)取得
+        EditConectionString.ContctionStrings(SQLServerHostName, ConectionStringText)
         Call clear_msgarea()
 
     End Sub
