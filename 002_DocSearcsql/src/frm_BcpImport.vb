@@ -26,6 +26,7 @@ Public Class frm_BcpImport
         ' box.
         Call Get_SystemCommon()
         Call Get_SystemCtl_ini()
+        EditConectionString.ContctionStrings(SQLServerHostName, ConectionStringText)
     End Sub
 
     Private Sub frm_BcpImport_Shown(sender As Object, e As EventArgs) Handles Me.Shown
