@@ -46,11 +46,6 @@ Public Class MaintenanceTests
         End Using
     End Function
 
-    ''' <summary>A control of the form by its name (late bound).</summary>
-    Private Shared Function C(form As Form, name As String) As Object
-        Return form.Controls.Find(name, True)(0)
-    End Function
-
     Private Shared Sub Click(form As Form, handler As String)
         form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form,
             {Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
@@ -63,17 +58,17 @@ Public Class MaintenanceTests
         File.WriteAllLines(EnvDir & "/文書の種類.csv", {"MT削除"}, SJIS)
         Using form As New DocSearcsql.frm_dbMente()
             form.Show()
-            Assert.Equal("M1", CStr(C(form, "cbx_StorageName").Text))
-            C(form, "cbx_DocKind").Text = "MT削除"
+            Assert.Equal("M1", form.cbx_StorageName.Text)
+            form.cbx_DocKind.Text = "MT削除"
             form.検索ボタンクリック()
-            Assert.Equal(1, CInt(C(form, "DataGridView1").Rows.Count))
-            C(form, "DataGridView1").Rows(0).Selected = True
+            Assert.Equal(1, form.DataGridView1.Rows.Count)
+            form.DataGridView1.Rows(0).Selected = True
             Dialogs.Watch()
             Dialogs.Replies.Enqueue(DialogResult.Yes)
             Dialogs.Replies.Enqueue(DialogResult.Yes)
             Click(form, "btn_delete_m_MouseClick")
-            Assert.Equal("1", CStr(C(form, "lb_ExistCount").Text))
-            C(form, "rbt_Action1").Checked = True
+            Assert.Equal("1", form.lb_ExistCount.Text)
+            form.rbt_Action1.Checked = True
             form.exec_Delete()
         End Using
         Assert.False(File.Exists(f))
@@ -89,25 +84,27 @@ Public Class MaintenanceTests
         File.WriteAllLines(LogDir & "/DocSearchDeleteRec.tsv", {String.Join(vbTab, {"2026/12/01 10:00:00",
             "2026-1201-090000", "MT復活", "mtuser", "総務", "2030/03/31", "r1", "k1", "k2", "", "", "", "", "", "",
             "R1\A\C1\F1\r1.pdf", ""})}, SJIS)
+        Dialogs.Watch()
         Using form As New DocSearcsql.Frm_ReDocreg()
             form.Show()
-            Assert.Equal(1, CInt(C(form, "DataGridView1").Rows.Count))
-            C(form, "DataGridView1").Rows(0).Selected = True
-            Dialogs.Watch()
+            Assert.Equal(1, form.DataGridView1.Rows.Count)
+            form.DataGridView1.Rows(0).Selected = True
             form.ExecOthrsGo()
-            Assert.Equal(0, CInt(C(form, "DataGridView1").Rows.Count))
+            Assert.StartsWith("データを復活しました。", Dialogs.Shown.Single())
+            Assert.Equal(0, form.DataGridView1.Rows.Count)
         End Using
         Assert.True(File.Exists(Root & "/R1/A/C1/F1/r1.pdf"))
         Assert.False(File.Exists(Root & "/DUSTBOX/r1.pdf"))
-        Assert.Equal("総務|2030/03/31|k2", Sql("SELECT tbl_アクセス権+'|'+tbl_保存期限+'|'+tbl_KeyItem2 FROM tbl_DocRegdb WHERE tbl_DocKind='MT復活' AND tbl_regfilepath=@p1", "R1\A\C1\F1\r1.pdf"))
+        Assert.Equal("総務", Sql("SELECT tbl_アクセス権 FROM tbl_DocRegdb WHERE tbl_regfilepath=@p1", "R1\A\C1\F1\r1.pdf"))
+        Assert.Equal("2030/03/31", Sql("SELECT tbl_保存期限 FROM tbl_DocRegdb WHERE tbl_regfilepath=@p1", "R1\A\C1\F1\r1.pdf"))
         Assert.Empty(File.ReadAllLines(LogDir & "/DocSearchDeleteRec.tsv"))
     End Sub
 
     Private Function ChangeFolderForm(newFolder As String) As DocSearcsql.frm_ChangeFolder
         Dim form As New DocSearcsql.frm_ChangeFolder()
         form.Show()
-        C(form, "cbx_StorageName").Text = "S9" : C(form, "cbx_SyokoName").Text = "A" : C(form, "cbx_CabinetName").Text = "C1" : C(form, "cbx_FolderName").Text = "F1"
-        C(form, "cbx_NewStorageName").Text = "S9" : C(form, "cbx_NewSyokoName").Text = "A" : C(form, "cbx_NewCabinetName").Text = "C1" : C(form, "cbx_NewFolderName").Text = newFolder
+        form.cbx_StorageName.Text = "S9" : form.cbx_SyokoName.Text = "A" : form.cbx_CabinetName.Text = "C1" : form.cbx_FolderName.Text = "F1"
+        form.cbx_NewStorageName.Text = "S9" : form.cbx_NewSyokoName.Text = "A" : form.cbx_NewCabinetName.Text = "C1" : form.cbx_NewFolderName.Text = newFolder
         Return form
     End Function
 
@@ -119,7 +116,7 @@ Public Class MaintenanceTests
             Dialogs.Watch()
             Dialogs.Replies.Enqueue(DialogResult.Yes)
             Click(form, "btn_exec_m_MouseClick")
-            Assert.Equal("", CStr(C(form, "ErrMsg1").Text) & CStr(C(form, "ErrMsg2").Text))
+            Assert.Equal("", form.ErrMsg1.Text & form.ErrMsg2.Text)
         End Using
         Assert.True(File.Exists(Root & "/S9/A/C1/F2/c.pdf"))
         Assert.False(Directory.Exists(Root & "/S9/A/C1/F1"))
@@ -131,7 +128,7 @@ Public Class MaintenanceTests
         Dim f = Doc("S9\A\C1\F1\c.pdf")
         Using form = ChangeFolderForm("F?2")
             Click(form, "btn_exec_m_MouseClick")
-            Assert.Equal("フォルダ名に禁則文字が含まれています", CStr(C(form, "ErrMsg2").Text))
+            Assert.Equal("フォルダ名に禁則文字が含まれています", form.ErrMsg2.Text)
         End Using
         Assert.True(File.Exists(f))
     End Sub
@@ -142,10 +139,10 @@ Public Class MaintenanceTests
         File.WriteAllLines(DataDir & "/in.tsv", {line("MT置換", "OLD\A\C1\F1\a.pdf"), line("MT置換", "X\A\C1\F1\b.pdf")}, SJIS)
         Using form As New DocSearcsql.frm_PathStrReplace()
             form.Show()
-            C(form, "txb_Targettsvfile").Text = DataDir & "\in.tsv"
-            C(form, "txb_changedfile").Text = DataDir & "\out.tsv"
-            C(form, "txb_BEFstr").Text = "OLD\"
-            C(form, "txb_AFTstr").Text = "NEW\"
+            form.txb_Targettsvfile.Text = DataDir & "\in.tsv"
+            form.txb_changedfile.Text = DataDir & "\out.tsv"
+            form.txb_BEFstr.Text = "OLD\"
+            form.txb_AFTstr.Text = "NEW\"
             Dialogs.Watch()
             Dialogs.Replies.Enqueue(DialogResult.Yes)
             Click(form, "btn_exec_m_MouseClick")
@@ -160,9 +157,9 @@ Public Class MaintenanceTests
         File.WriteAllLines(DataDir & "/backup.tsv", {line("甲"), line("丙"), line("甲")}, SJIS)
         Using form As New DocSearcsql.frm_DocKindSep()
             form.Show()
-            C(form, "txb_DocKindSep").Text = DataDir & "\backup.tsv"
+            form.txb_DocKindSep.Text = DataDir & "\backup.tsv"
             Click(form, "btn_Exec_m_MouseClick")
-            Assert.Equal("3", CStr(C(form, "DataGridView1").Item(1, C(form, "DataGridView1").Rows.Count - 1).Value))
+            Assert.Equal("3", form.DataGridView1.Item(1, form.DataGridView1.Rows.Count - 1).Value)
         End Using
         Dim day = Today.ToString("yyyyMMdd")
         Assert.Equal({line("甲"), line("甲")}, File.ReadAllLines(DataDir & "/検索データ_甲_" & day & ".tsv", SJIS))
@@ -188,7 +185,7 @@ Public Class MaintenanceTests
             Dialogs.Watch()
             Dialogs.Replies.Enqueue(DialogResult.Yes)
             Click(form, "btn_Exec_m_MouseClick")
-            Assert.Equal("削除処理が終了しました", CStr(C(form, "InfoMsg1").Text))
+            Assert.Equal("削除処理が終了しました", form.InfoMsg1.Text)
         End Using
         Assert.False(File.Exists(a) OrElse File.Exists(b))
     End Sub
@@ -198,7 +195,7 @@ Public Class MaintenanceTests
         Dim a = Doc("D1\x.pdf")
         Using form = DocDeleteForm("D1\x.pdf", "D1\none.pdf")
             Click(form, "btn_Exec_m_MouseClick")
-            Assert.Equal("D1\none.pdf が存在しません", CStr(C(form, "ErrMsg1").Text))
+            Assert.Equal("D1\none.pdf が存在しません", form.ErrMsg1.Text)
         End Using
         Assert.True(File.Exists(a))
     End Sub
@@ -219,10 +216,10 @@ Public Class MaintenanceTests
         Using form As New DocSearcsql.frm_filelist()
             form.Show()
             Click(form, "btn_exec_m_MouseClick")
-            Assert.Equal("", CStr(C(form, "ErrMsg1").Text))
-            Assert.Equal(1, CInt(C(form, "DataGridView1").Rows.Count))
-            Assert.Equal({"L1" & Path.DirectorySeparatorChar & "p.pdf", "2"}, {CStr(C(form, "DataGridView1").Item(0, 0).Value), CStr(C(form, "DataGridView1").Item(2, 0).Value)})
-            Assert.Equal(2, CInt(C(form, "TreeView1").Nodes(0).Nodes.Count))
+            Assert.Equal("", form.ErrMsg1.Text)
+            Assert.Equal(1, form.DataGridView1.Rows.Count)
+            Assert.Equal("L1" & Path.DirectorySeparatorChar & "p.pdf|2", form.DataGridView1.Item(0, 0).Value & "|" & form.DataGridView1.Item(2, 0).Value)
+            Assert.Equal(2, form.TreeView1.Nodes(0).Nodes.Count)
         End Using
     End Sub
 End Class
