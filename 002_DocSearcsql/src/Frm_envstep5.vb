@@ -146,9 +146,9 @@ Public Class Frm_envstep5
 
     Private Sub btn_Returen_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_Returen.MouseClick
         If e.Button = MouseButtons.Left Then
-            ' This form is disposed before step 4 opens, and ShowDialog blocks this handler until
+            ' This form is hidden before step 4 opens, and ShowDialog blocks this handler until
             ' step 4 closes.
-            Me.Dispose()
+            Me.Hide()
             frm_envstep4.ShowDialog()
         End If
     End Sub
@@ -234,7 +234,7 @@ Public Class Frm_envstep5
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub Put_SystemCtl()
-        Dim Systemctlfile As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini\Systemctl.ini"
+        Dim Systemctlfile As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini\SystemCtl.ini"
         Dim SystemctlList As New List(Of String)
         SystemctlList.Add("[DocSearchCtl_Input]")
         ' CtlMode is always written as Exec here, whatever value was read from the temp file.
