@@ -14,6 +14,7 @@ Public Class DocRegTests
 
     Public Sub New()
         Dim unused = TestEnv.Home
+        Dialogs.Watch()
         root = TestEnv.NewDir() : env = TestEnv.NewDir() : logDir = TestEnv.NewDir()
         kind = "請求" & Guid.NewGuid().ToString("N").Substring(0, 8)
         File.WriteAllLines(TestEnv.IniFolder & "\SystemCommon.ini", {"[SystemCommon]", "SystemEnvFolder=""" & env & """",
@@ -79,6 +80,7 @@ Public Class DocRegTests
         Assert.Equal("A社_0001", X(f, "txb_DocName").Text)
         Dim scan = X(f, "txb_ScanFilePath").Text
         Click(f, "btn_DocReg_m_MouseClick")
+        Assert.Empty(Dialogs.Shown)
         Assert.Equal("登録しました", X(f, "Infomsg1").Text)
         f.Dispose()
         Assert.True(File.Exists(root & "\S\B\A社_0001.pdf"))
@@ -103,7 +105,6 @@ Public Class DocRegTests
         File.WriteAllText(root & "\S\B\同名.pdf", "old")
         Dim f = NewDocReg("B社")
         X(f, "txb_DocName").Text = "同名"
-        Dialogs.Watch()
         Dialogs.Replies.Enqueue(DialogResult.Yes)
         Click(f, "btn_DocReg_m_MouseClick")
         f.Dispose()
@@ -117,6 +118,8 @@ Public Class DocRegTests
         For Each n In names : File.WriteAllText(root & "\S\B\" & n, "x") : Next
         Dim f As New Frm_CrtSetFile()
         f.Show()
+        ' as 参照 (btn_RegDocFolder_Click) leaves the form after its folder dialog
+        f.GetType().GetField("dgvdatalist", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, New List(Of String))
         X(f, "txb_RegDocFolder").Text = root & "\S\B"
         f.get_RegDocfilepath()
         For i = 0 To X(f, "lbx_RegFileName").Items.Count - 1 : X(f, "lbx_RegFileName").SetSelected(i, True) : Next
@@ -154,13 +157,15 @@ Public Class DocRegTests
     Public Sub CrtSetFile_removes_the_selected_rows_whatever_the_selection_order()
         Dim f = NewCrtSetFile("a.pdf", "b.pdf", "c.pdf", "d.pdf")
         Dim grid As DataGridView = X(f, "DataGridView1")
+        Dim before = grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(9).Value)).ToArray()
         grid.ClearSelection()
         grid.Rows(2).Selected = True
         grid.Rows(0).Selected = True
         Click(f, "btn_fileDelete_MouseClick")
         Dim left = grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(9).Value)).ToArray()
         f.Dispose()
-        Assert.Equal({"S\B\b.pdf", "S\B\d.pdf"}, left)
+        Assert.Empty(Dialogs.Shown)
+        Assert.Equal({before(1), before(3)}, left)
     End Sub
 
     Private Function NewRegSetFile() As frm_RegSetFile
