@@ -2,6 +2,7 @@ Partial Public Class frm_DocReg
     Inherits System.Windows.Forms.Form
 
     Private Sub frm_DocReg_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ErrMsg1.Text = ""
         AllKeyItem_Hide()
         syscommon.Common(SysComPath)
         System_data_Folder = syscommon.sysdata
