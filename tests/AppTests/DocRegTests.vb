@@ -31,11 +31,6 @@ Public Class DocRegTests
         Directory.CreateDirectory(root & "\S\B")
     End Sub
 
-    ''' <summary>A form's Friend control (the test project is not yet a friend of 002).</summary>
-    Private Shared Function X(f As Form, name As String) As Object
-        Return f.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-    End Function
-
     Private Shared Sub Click(target As Object, handler As String)
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target,
             {Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
@@ -63,25 +58,25 @@ Public Class DocRegTests
         File.WriteAllText(scan, "%PDF-1.4")
         Dim f As New frm_DocReg()
         f.Show()
-        X(f, "txb_ScanFilePath").Text = scan
-        X(f, "cbx_DocKind").Text = kind
-        X(f, "txb_KeyItem1").Text = key1
-        X(f, "txb_KeyItem2").Text = "件名1"
+        f.txb_ScanFilePath.Text = scan
+        f.cbx_DocKind.Text = kind
+        f.txb_KeyItem1.Text = key1
+        f.txb_KeyItem2.Text = "件名1"
         Return f
     End Function
 
     <Fact>
     Public Sub DocReg_copies_the_file_under_the_root_adds_its_row_and_logs_it()
         Dim f = NewDocReg("A社")
-        Assert.Equal("S", X(f, "cbx_StorageName").Text)
-        Assert.Equal("B", X(f, "Cbx_SyokoName").Text)
-        Assert.True(X(f, "lb_BlankNG1").Visible)
+        Assert.Equal("S", f.cbx_StorageName.Text)
+        Assert.Equal("B", f.Cbx_SyokoName.Text)
+        Assert.True(f.lb_BlankNG1.Visible)
         f.btn_AutoFname_Click()
-        Assert.Equal("A社_0001", X(f, "txb_DocName").Text)
-        Dim scan = X(f, "txb_ScanFilePath").Text
+        Assert.Equal("A社_0001", f.txb_DocName.Text)
+        Dim scan = f.txb_ScanFilePath.Text
         Click(f, "btn_DocReg_m_MouseClick")
         Assert.Empty(Dialogs.Shown)
-        Assert.Equal("登録しました", X(f, "Infomsg1").Text)
+        Assert.Equal("登録しました", f.Infomsg1.Text)
         f.Dispose()
         Assert.True(File.Exists(root & "\S\B\A社_0001.pdf"))
         Assert.False(File.Exists(scan))   ' 電子保存 off: moved
@@ -92,10 +87,10 @@ Public Class DocRegTests
     <Fact>
     Public Sub DocReg_with_an_empty_required_item_registers_nothing()
         Dim f = NewDocReg("")
-        X(f, "txb_DocName").Text = "空欄"
+        f.txb_DocName.Text = "空欄"
         Click(f, "btn_DocReg_m_MouseClick")
-        Assert.Equal("必須入力項目に未入力があります", X(f, "ErrMsg1").Text)
-        Assert.True(File.Exists(X(f, "txb_ScanFilePath").Text))
+        Assert.Equal("必須入力項目に未入力があります", f.ErrMsg1.Text)
+        Assert.True(File.Exists(f.txb_ScanFilePath.Text))
         f.Dispose()
         Assert.Empty(Directory.GetFiles(root & "\S\B"))
     End Sub
@@ -104,7 +99,7 @@ Public Class DocRegTests
     Public Sub DocReg_offers_a_numbered_name_when_the_name_is_taken()
         File.WriteAllText(root & "\S\B\同名.pdf", "old")
         Dim f = NewDocReg("B社")
-        X(f, "txb_DocName").Text = "同名"
+        f.txb_DocName.Text = "同名"
         Dialogs.Replies.Enqueue(DialogResult.Yes)
         Click(f, "btn_DocReg_m_MouseClick")
         f.Dispose()
@@ -120,13 +115,13 @@ Public Class DocRegTests
         f.Show()
         ' as 参照 (btn_RegDocFolder_Click) leaves the form after its folder dialog
         f.GetType().GetField("dgvdatalist", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, New List(Of String))
-        X(f, "txb_RegDocFolder").Text = root & "\S\B"
+        f.txb_RegDocFolder.Text = root & "\S\B"
         f.get_RegDocfilepath()
-        For i = 0 To X(f, "lbx_RegFileName").Items.Count - 1 : X(f, "lbx_RegFileName").SetSelected(i, True) : Next
-        X(f, "cbx_DocKind").Text = kind
+        For i = 0 To f.lbx_RegFileName.Items.Count - 1 : f.lbx_RegFileName.SetSelected(i, True) : Next
+        f.cbx_DocKind.Text = kind
         Click(f, "btn_fileAppend_MouseClick")
-        X(f, "txb_RegSaveFile").Text = TestEnv.NewDir() & "\set.tsv"
-        X(f, "SaveFileDialog1").FileName = X(f, "txb_RegSaveFile").Text
+        f.txb_RegSaveFile.Text = TestEnv.NewDir() & "\set.tsv"
+        f.SaveFileDialog1.FileName = f.txb_RegSaveFile.Text
         Return f
     End Function
 
@@ -134,7 +129,7 @@ Public Class DocRegTests
     Public Sub CrtSetFile_writes_the_bulk_registration_tsv()
         Dim f = NewCrtSetFile("a.pdf", "b.pdf")
         Click(f, "btn_PutSetFile_m_MouseClick")
-        Dim tsv = X(f, "txb_RegSaveFile").Text
+        Dim tsv = f.txb_RegSaveFile.Text
         f.Dispose()
         Dim lines = File.ReadAllLines(tsv, sjis)
         Assert.Equal(kind & vbTab & "取引先" & vbTab & "件名", lines(0).Substring(0, kind.Length + 7))
@@ -146,8 +141,8 @@ Public Class DocRegTests
     Public Sub CrtSetFile_lists_paths_with_forbidden_characters_and_writes_no_tsv()
         Dim f = NewCrtSetFile("a:b.pdf", "c.pdf")
         Click(f, "btn_PutSetFile_m_MouseClick")
-        Dim tsv = X(f, "txb_RegSaveFile").Text
-        Assert.Equal("禁則文字が含まれるパスリストが1件あります", X(f, "ErrMsg1").Text)
+        Dim tsv = f.txb_RegSaveFile.Text
+        Assert.Equal("禁則文字が含まれるパスリストが1件あります", f.ErrMsg1.Text)
         f.Dispose()
         Assert.False(File.Exists(tsv))
         Assert.Equal({"S\B\a:b.pdf"}, File.ReadAllLines(logDir & "\禁則文字が含まれるパスリスト.txt", sjis))
@@ -156,7 +151,7 @@ Public Class DocRegTests
     <Fact>
     Public Sub CrtSetFile_removes_the_selected_rows_whatever_the_selection_order()
         Dim f = NewCrtSetFile("a.pdf", "b.pdf", "c.pdf", "d.pdf")
-        Dim grid As DataGridView = X(f, "DataGridView1")
+        Dim grid = f.DataGridView1
         Dim before = grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(9).Value)).ToArray()
         grid.ClearSelection()
         grid.Rows(2).Selected = True
@@ -184,9 +179,9 @@ Public Class DocRegTests
     <Fact>
     Public Sub RegSetFile_registers_each_row_of_the_tsv()
         Dim f = NewRegSetFile()
-        Assert.True(X(f, "btn_DocReg").Visible)
+        Assert.True(f.btn_DocReg.Visible)
         Click(f, "btn_DocReg_m_MouseClick")
-        Assert.Equal("検索用データベースに追加しました", X(f, "InfoMsg1").Text)
+        Assert.Equal("検索用データベースに追加しました", f.InfoMsg1.Text)
         f.Dispose()
         Assert.Equal({kind & "||R社|件名R1"}, Rows("S\B\r1.pdf"))
         Assert.Equal({kind & "||S社|件名R2"}, Rows("S\B\r2.pdf"))
@@ -195,11 +190,11 @@ Public Class DocRegTests
     <Fact>
     Public Sub RegSetFile_shows_the_keys_of_the_clicked_row()
         Dim f = NewRegSetFile()
-        Dim grid As DataGridView = X(f, "DataGridView1")
+        Dim grid = f.DataGridView1
         grid.CurrentCell = grid(0, 1)
         f.Value_Keyword()
-        Assert.Equal("S社", X(f, "txb_KeyItem1").Text)
-        Assert.Equal("件名R2", X(f, "txb_KeyItem2").Text)
+        Assert.Equal("S社", f.txb_KeyItem1.Text)
+        Assert.Equal("件名R2", f.txb_KeyItem2.Text)
         f.Dispose()
     End Sub
 End Class
