@@ -108,15 +108,15 @@ Partial Public Class frm_DocSearch
         '----------------------------------------------------------------------------
         Dim kjStr1 As String
         Dim kjStr2 As String
-        ' Columns 1 to 9 are joined without separators and compared with the doc kind plus the
-        ' eight key items. Text shifted between neighbouring fields therefore counts as unchanged.
-        ' The file name is not part of this string, so a rename with unchanged keys is rejected by
-        ' the check below.
+        ' Column 1 (kind) and columns 6 to 13 (key items 1 to 8) are joined without separators and
+        ' compared with the doc kind plus the eight key items. Text shifted between neighbouring
+        ' fields therefore counts as unchanged. The file name is not part of this string, so a
+        ' rename with unchanged keys is rejected by the check below.
         kjStr1 = DataGridView1.Item(1, dg1rpt).Value &
-                 DataGridView1.Item(2, dg1rpt).Value & DataGridView1.Item(3, dg1rpt).Value &
-                 DataGridView1.Item(4, dg1rpt).Value & DataGridView1.Item(5, dg1rpt).Value &
                  DataGridView1.Item(6, dg1rpt).Value & DataGridView1.Item(7, dg1rpt).Value &
-                 DataGridView1.Item(8, dg1rpt).Value & DataGridView1.Item(9, dg1rpt).Value
+                 DataGridView1.Item(8, dg1rpt).Value & DataGridView1.Item(9, dg1rpt).Value &
+                 DataGridView1.Item(10, dg1rpt).Value & DataGridView1.Item(11, dg1rpt).Value &
+                 DataGridView1.Item(12, dg1rpt).Value & DataGridView1.Item(13, dg1rpt).Value
 
         ' Order matters here. Save_Trandata fills the Tran fields, and Omit_MoneyConnma then
         ' strips their commas. Both must run before kjStr2 is built so the comparison sees

@@ -37,10 +37,9 @@ Partial Public Class frm_DocSearch
         Dim CurrentFileFolderName As String
         Dim MoveNewFilePath As String
         Dim MoveToDirectoryName As String
-        ' The "before" folder is taken from grid row 0, column 14, whichever rows are selected. It
-        ' is relative, for example "A\B" for "A\B\x.pdf", so it compares directly with
-        ' MoveToDirectoryName.
-        CurrentFileFolderName = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, 0).Value)  '現在の格納場所（フォルダパス名のみ）
+        ' The "before" folder is taken from the first selected row, column 14. It is relative, for
+        ' example "A\B" for "A\B\x.pdf", so it compares directly with MoveToDirectoryName.
+        CurrentFileFolderName = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, DataGridView1.SelectedRows(0).Index).Value)  '現在の格納場所（フォルダパス名のみ）
         ' Empty combo boxes are skipped when joining. Storage "S", empty shelf, cabinet "C" and
         ' folder "F" give "S\C\F", relative to StorageRootPath.
         MoveToDirectoryName = cbx_StorageName.Text
@@ -455,6 +454,7 @@ TestOpen:
             IO.File.Copy(EditTargetFilePath, PdfEditFilePath) '編集用フォルダに作業用ファイル作成
             Dim ps As System.Diagnostics.Process = New System.Diagnostics.Process()
             ps.StartInfo.FileName = PdfEditPgmPath
+            ps.StartInfo.Arguments = """" & PdfEditFilePath & """"
             ' With SynchronizingObject set to the form, Exited is raised on the UI thread, so the
             ' handler can update labels directly.
             ps.SynchronizingObject = Me

@@ -128,6 +128,7 @@ Partial Public Class frm_DocSearch
         Try
 
             Dim strCommand_All As String = ""
+            SearchParameters.Clear()
 
 
             ' This must run first while strCommand_All is still empty, so the first condition

@@ -14,12 +14,6 @@ Partial Public Class frm_DocSearch
     ''' <param name="KeyType"></param>
     ''' <param name="CrtCommand"></param>
     Sub createsqlcmdKeyword(KeyItemName, KeyItemValue, KeyType, ByRef CrtCommand)
-        ' A new search starts with an empty CrtCommand. Only then are the parameters from the
-        ' previous search dropped. Pass the same CrtCommand through every builder call of one
-        ' search.
-        If CrtCommand = "" Then
-            SearchParameters.Clear()
-        End If
         Select Case KeyType
             Case "T" '入力タイプ 
                 If CrtCommand = "" Then
@@ -44,22 +38,20 @@ Partial Public Class frm_DocSearch
                     CrtCommand = CrtCommand & "AND "
                 End If
                 CrtCommand = CrtCommand & " " & KeyItemName & "=" & SearchParam(KeyItemValue & "") & " "
-            ' The pattern is "%value", so this matches stored values that end with the input.
             Case "F"    '先頭一致 Firstの頭文字
                 If CrtCommand = "" Then
                     CrtCommand = "WHERE "
                 Else
                     CrtCommand = CrtCommand & "AND "
                 End If
-                CrtCommand = CrtCommand & " " & KeyItemName & " LIKE " & SearchParam("%" & KeyItemValue) & " "
-            ' The pattern is "value%", so this matches stored values that start with the input.
+                CrtCommand = CrtCommand & " " & KeyItemName & " LIKE " & SearchParam(KeyItemValue & "%") & " "
             Case "R"    '後尾一致 Rearの頭文字
                 If CrtCommand = "" Then
                     CrtCommand = "WHERE "
                 Else
                     CrtCommand = CrtCommand & "AND "
                 End If
-                CrtCommand = CrtCommand & " " & KeyItemName & " LIKE " & SearchParam(KeyItemValue & "%") & " "
+                CrtCommand = CrtCommand & " " & KeyItemName & " LIKE " & SearchParam("%" & KeyItemValue) & " "
             Case "C"    '中央一致 Centerの頭文字
                 If CrtCommand = "" Then
                     CrtCommand = "WHERE "
@@ -95,9 +87,6 @@ Partial Public Class frm_DocSearch
     ''' <param name="CrtCommand"></param>
     Sub CreateSqlCmdRegDate(KeyItemName, DatevalueS, DatevalueE, ByRef CrtCommand)
         Dim i() As String
-        If CrtCommand = "" Then
-            SearchParameters.Clear()
-        End If
 
         '期間指定起点を指定した場合
         If DatevalueS <> "" And DatevalueE = "" Then
@@ -169,9 +158,7 @@ Partial Public Class frm_DocSearch
             date1 = Date.Parse(DatevalueS)
             date2 = Date.Parse(DatevalueE)
             Dim diff As Integer = DateDiff(DateInterval.Day, date1, date2)
-            ' A difference of zero is rejected too, so the end date must be at least one day after
-            ' the start.
-            If diff <= 0 Then
+            If diff < 0 Then
                 ErrMsg1.Text = "終了日は開始日以降を指定してください"
                 Exit Sub
             Else
@@ -180,9 +167,9 @@ Partial Public Class frm_DocSearch
                 Else
                     CrtCommand = CrtCommand & "AND "
                 End If
-                ' Both bounds are inclusive and are compared as text in the "yyyy-mmdd" form built
-                ' above.
-                CrtCommand = CrtCommand & " " & KeyItemName & " >=" & SearchParam(dateS) & "  AND " & KeyItemName & " <= " & SearchParam(dateE) & " "
+                ' Both bounds are inclusive: stamps are "yyyy-mmdd-hhmmss", so the end day runs to
+                ' its last second.
+                CrtCommand = CrtCommand & " " & KeyItemName & " >=" & SearchParam(dateS) & "  AND " & KeyItemName & " <= " & SearchParam(dateE & "-235959") & " "
             End If
         End If
     End Sub
@@ -195,9 +182,6 @@ Partial Public Class frm_DocSearch
     ''' <param name="DatevalueE"></param>
     ''' <param name="CrtCommand"></param>
     Sub CreateSqlCmdTypeD(KeyItemName, DatevalueS, DatevalueE, ByRef CrtCommand)
-        If CrtCommand = "" Then
-            SearchParameters.Clear()
-        End If
         If DatevalueS <> "" And DatevalueE = "" Then
             targetdate = DatevalueS
             cvtdate.ConvertDate(targetdate,
@@ -248,7 +232,7 @@ Partial Public Class frm_DocSearch
             date2 = Date.Parse(DatevalueE)
 
             Dim diff As Integer = DateDiff(DateInterval.Day, date1, date2)
-            ' As in the registration-date builder, the same start and end day is rejected.
+            ' Unlike the registration-date builder, the same start and end day is rejected here.
             If diff <= 0 Then
                 ErrMsg1.Text = "終了日は開始日以降を指定してください"
                 Exit Sub

@@ -173,7 +173,7 @@ Partial Public Class frm_DocSearch
             MessageBox.Show("文書は登録されていません" & vbCrLf _
                             & vbCrLf _
                             & ("登録日時：" + DataGridView1(0, RecordIndex).Value) & vbCrLf _
-                            & "文書の種類：" & DataGridView1(2, RecordIndex).Value,
+                            & "文書の種類：" & DataGridView1(1, RecordIndex).Value,
                             "文書の閲覧",
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -393,7 +393,7 @@ Partial Public Class frm_DocSearch
             Exit Sub
         End If
         Dim RowIndex As Integer = DataGridView1.CurrentCell.RowIndex
-        lb_regdbpath.Text = DataGridView1(0, RowIndex).Value
+        lb_regdbpath.Text = DataGridView1(14, RowIndex).Value
         txb_Item1S.Text = DataGridView1(6, RowIndex).Value
         txb_KeyItem1.Text = DataGridView1(6, RowIndex).Value
         cbx_KeyItem1.Text = DataGridView1(6, RowIndex).Value

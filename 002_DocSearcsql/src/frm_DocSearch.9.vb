@@ -294,8 +294,7 @@ SKIP_FILE_MOVE:
                 Dim Filename As String
 
                 log_OpeAction = "文書削除"
-                log_UserName = DataGridView1.Item(1, intselIx).Value
-                log_文書の種類 = IO.Path.GetFileNameWithoutExtension(DataGridView1.Item(14, intselIx).Value)
+                log_文書の種類 = DataGridView1.Item(1, intselIx).Value
                 Filename = IO.Path.GetFileName(DataGridView1.Item(14, intselIx).Value)
                 log_OpeParam2 = DataGridView1.Item(14, intselIx).Value
                 PutOpelog.PutOpelog(System_Log_Folder, log_OpeAction, log_UserAccount, log_文書の種類, Filename, log_OpeParam1, log_OpeParam2)
