@@ -77,7 +77,7 @@ Partial Public Class frm_DocSearch
             dg1rpt = dg1.Index
         Next
 
-        Dim SliptName As String = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, dg1rpt).Value)
+        Dim SliptName As String = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, dg1rpt).Value).Replace("/", "\")
 
         Dim moveP As String
 
@@ -163,7 +163,7 @@ Partial Public Class frm_DocSearch
 
 
             '------------確認MSGの表示
-            NewSaveFileName = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, dg1rpt).Value) & "\" & txb_DocName.Text & lb_DocExtension.Text
+            NewSaveFileName = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, dg1rpt).Value).Replace("/", "\") & "\" & txb_DocName.Text & lb_DocExtension.Text
             ' Column 14 is relative to StorageRootPath. NewSaveFileName keeps the folder and swaps
             ' the name, e.g. "A\B\old.pdf" with name "new" and extension ".pdf" becomes
             ' "A\B\new.pdf".

@@ -39,7 +39,7 @@ Partial Public Class frm_DocSearch
         Dim MoveToDirectoryName As String
         ' The "before" folder is taken from the first selected row, column 14. It is relative, for
         ' example "A\B" for "A\B\x.pdf", so it compares directly with MoveToDirectoryName.
-        CurrentFileFolderName = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, DataGridView1.SelectedRows(0).Index).Value)  '現在の格納場所（フォルダパス名のみ）
+        CurrentFileFolderName = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, DataGridView1.SelectedRows(0).Index).Value).Replace("/", "\")  '現在の格納場所（フォルダパス名のみ）
         ' Empty combo boxes are skipped when joining. Storage "S", empty shelf, cabinet "C" and
         ' folder "F" give "S\C\F", relative to StorageRootPath.
         MoveToDirectoryName = cbx_StorageName.Text

@@ -167,7 +167,7 @@ Partial Public Class frm_DocSearch
         For Each folderPath As String In System.IO.Directory.GetDirectories(StorageSelected)
             ' Strips the root prefix, so "<root>\Case1" becomes "Case1". Entries are compared to
             ' DUSTBOX exactly, including case.
-            directory = folderPath.Replace(StorageSelected & "\", "")
+            directory = System.IO.Path.GetFileName(folderPath)
             If directory <> "DUSTBOX" Then
                 cbx_StorageName.Items.Add(directory)
             End If

@@ -542,7 +542,7 @@ Partial Public Class frm_DocSearch
             For Each preFile As String In preFiles
                 ' The parent path and its separator are removed so only the folder's own name is
                 ' shown.
-                Cbx_SyokoName.Items.Add(preFile.Replace(StorageFolder & "\", ""))
+                Cbx_SyokoName.Items.Add(System.IO.Path.GetFileName(preFile))
             Next
 
             ' With no folders the message is left up and focus stays where it was; this level
@@ -597,7 +597,7 @@ Partial Public Class frm_DocSearch
             Cabinetfolder = StorageRootPath & "\" & cbx_StorageName.Text & "\" & Cbx_SyokoName.Text
             Dim preFiles As String() = System.IO.Directory.GetDirectories(Cabinetfolder)
             For Each preFile As String In preFiles
-                cbx_CabinetName.Items.Add(preFile.Replace(Cabinetfolder & "\", ""))
+                cbx_CabinetName.Items.Add(System.IO.Path.GetFileName(preFile))
             Next
             If cbx_CabinetName.Items.Count = 0 Then
                 InfoMsg1.Text = "キャビネットは作成されていません"
@@ -648,7 +648,7 @@ Partial Public Class frm_DocSearch
             Cabinetfolder = StorageRootPath & "\" & cbx_StorageName.Text & "\" & Cbx_SyokoName.Text & "\" & cbx_CabinetName.Text
             Dim preFiles As String() = System.IO.Directory.GetDirectories(Cabinetfolder)
             For Each preFile As String In preFiles
-                cbx_FolderName.Items.Add(preFile.Replace(Cabinetfolder & "\", ""))
+                cbx_FolderName.Items.Add(System.IO.Path.GetFileName(preFile))
             Next
             If cbx_FolderName.Items.Count = 0 Then
                 InfoMsg1.Text = "キャビネット直下のフォルダは作成されていません"

@@ -295,7 +295,7 @@ Partial Public Class frm_DocSearch
             txb_DocRegDateS.Text = Workdate.ToString()
 
             Dim DocPath As String = DataGridView1(14, Row).Value
-            Dim Workstorage As String = System.IO.Path.GetDirectoryName(DocPath)
+            Dim Workstorage As String = System.IO.Path.GetDirectoryName(DocPath).Replace("/", "\")
             ' The first four directory levels fill the four name boxes. For example,
             ' "A\B\C\D\doc.pdf" gives A, B, C and D, with name "doc" and extension ".pdf". Deeper
             ' levels are not shown. A path with no directory gives one empty element, so only
