@@ -77,7 +77,7 @@ Partial Public Class frm_DocSearch
             dg1rpt = dg1.Index
         Next
 
-        Dim SliptName As String = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, dg1rpt).Value)
+        Dim SliptName As String = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, dg1rpt).Value).Replace("/", "\")
 
         Dim moveP As String
 
@@ -108,15 +108,15 @@ Partial Public Class frm_DocSearch
         '----------------------------------------------------------------------------
         Dim kjStr1 As String
         Dim kjStr2 As String
-        ' Columns 1 to 9 are joined without separators and compared with the doc kind plus the
-        ' eight key items. Text shifted between neighbouring fields therefore counts as unchanged.
-        ' The file name is not part of this string, so a rename with unchanged keys is rejected by
-        ' the check below.
+        ' Column 1 (kind) and columns 6 to 13 (key items 1 to 8) are joined without separators and
+        ' compared with the doc kind plus the eight key items. Text shifted between neighbouring
+        ' fields therefore counts as unchanged. The file name is not part of this string, so a
+        ' rename with unchanged keys is rejected by the check below.
         kjStr1 = DataGridView1.Item(1, dg1rpt).Value &
-                 DataGridView1.Item(2, dg1rpt).Value & DataGridView1.Item(3, dg1rpt).Value &
-                 DataGridView1.Item(4, dg1rpt).Value & DataGridView1.Item(5, dg1rpt).Value &
                  DataGridView1.Item(6, dg1rpt).Value & DataGridView1.Item(7, dg1rpt).Value &
-                 DataGridView1.Item(8, dg1rpt).Value & DataGridView1.Item(9, dg1rpt).Value
+                 DataGridView1.Item(8, dg1rpt).Value & DataGridView1.Item(9, dg1rpt).Value &
+                 DataGridView1.Item(10, dg1rpt).Value & DataGridView1.Item(11, dg1rpt).Value &
+                 DataGridView1.Item(12, dg1rpt).Value & DataGridView1.Item(13, dg1rpt).Value
 
         ' Order matters here. Save_Trandata fills the Tran fields, and Omit_MoneyConnma then
         ' strips their commas. Both must run before kjStr2 is built so the comparison sees
@@ -163,7 +163,7 @@ Partial Public Class frm_DocSearch
 
 
             '------------確認MSGの表示
-            NewSaveFileName = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, dg1rpt).Value) & "\" & txb_DocName.Text & lb_DocExtension.Text
+            NewSaveFileName = System.IO.Path.GetDirectoryName(DataGridView1.Item(14, dg1rpt).Value).Replace("/", "\") & "\" & txb_DocName.Text & lb_DocExtension.Text
             ' Column 14 is relative to StorageRootPath. NewSaveFileName keeps the folder and swaps
             ' the name, e.g. "A\B\old.pdf" with name "new" and extension ".pdf" becomes
             ' "A\B\new.pdf".
