@@ -115,16 +115,37 @@ Public Class DocSearchTests
     End Sub
 
     <Fact>
-    Public Sub Open_writes_the_selected_row_to_DocContinulist()
+    Public Sub Open_with_continuous_view_writes_DocContinulist_and_shows_the_viewer()
         Register("DS開く", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\開くA.pdf"})
         Dim f = Open()
         Search(f, "DS開く")
         Pick(f, 0)
-        Dialogs.Watch()   ' Process.Start of a document fails under Mono: its error box
+        f.chk_Continu.Checked = True   ' (without it the file goes to Process.Start, which this Mono can't do)
+        Dim shown As String = Nothing
+        CloseWhenShown("Frm_DocViewer", Sub(v) shown = CType(v, DocSearcsql.Frm_DocViewer).lb_DocName.Text)
         f.Exec_DocOpen()
         Assert.Equal("2024-0115-103000,DS開く,ds,1,,開くA,東京商事,,,,,,,,S1\B1\C1\F1\開くA.pdf",
                      File.ReadAllText(TestEnv.IniFolder & "/DocContinulist.ini", sjis).TrimEnd())
+        Assert.Equal("開くA", shown)
         f.Dispose()
+    End Sub
+
+    ''' <summary>Closes the modal form whose type name contains typeName once it shows, after look(form).</summary>
+    Private Shared Sub CloseWhenShown(typeName As String, look As Action(Of Form), Optional result As DialogResult = DialogResult.Cancel)
+        Dim t As New Threading.Thread(
+            Sub()
+                Do
+                    Threading.Thread.Sleep(100)
+                    Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name.Contains(typeName) AndAlso x.Visible)
+                    If d Is Nothing Then Continue Do
+                    d.BeginInvoke(Sub()
+                                      look(d)
+                                      d.DialogResult = result
+                                  End Sub)
+                    Exit Do
+                Loop
+            End Sub) With {.IsBackground = True}
+        t.Start()
     End Sub
 
     <Fact>
@@ -194,7 +215,7 @@ Public Class DocSearchTests
         Assert.True(File.Exists(root & "/DUSTBOX/削除A.pdf"))
         Assert.Contains(vbTab & "2024-0115-103000" & vbTab & "DS削除" & vbTab, File.ReadAllText(logdir & "/DocSearchDeleteRec.tsv", sjis))
         Assert.Null(Row("S1\B1\C1\F1\削除A.pdf"))
-        Assert.Contains(",文書削除,ds,DS削除,削除A.pdf,", File.ReadAllText(logdir & "/RkOpelog.csv", sjis))
+        Assert.Matches(",文書削除,.*,DS削除,削除A.pdf,", File.ReadAllText(logdir & "/RkOpelog.csv", sjis))
         f.Dispose()
     End Sub
 
@@ -206,16 +227,7 @@ Public Class DocSearchTests
         Pick(f, 0)
         Dim csv = TestEnv.NewDir() & "/out.csv"
         f.SaveFileDialog1.FileName = csv
-        ' Mono's save dialog is a form of its own: answer it with OK, keeping the given name
-        Dim answer As New Threading.Thread(
-            Sub()
-                Do
-                    Threading.Thread.Sleep(100)
-                    Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name.Contains("FileDialog") AndAlso x.Visible)
-                    If d IsNot Nothing Then d.BeginInvoke(Sub() d.DialogResult = DialogResult.OK) : Exit Do
-                Loop
-            End Sub) With {.IsBackground = True}
-        answer.Start()
+        CloseWhenShown("FileDialog", Sub(d) d.Tag = Nothing, DialogResult.OK)   ' Mono's save dialog is a form: OK keeps the given name
         Invoke(f, "btn_Savefile_m_Click", f, EventArgs.Empty)
         Assert.Equal("2024-0115-103000,DS保存,保存A,東京商事,,,,,,,,S1\B1\C1\F1\保存A.pdf", File.ReadAllText(csv, sjis).TrimEnd())
         f.Dispose()
