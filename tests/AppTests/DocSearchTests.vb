@@ -227,7 +227,7 @@ Public Class DocSearchTests
         Pick(f, 0)
         Dim csv = TestEnv.NewDir() & "/out.csv"
         f.SaveFileDialog1.FileName = csv
-        CloseWhenShown("FileDialog", Sub(d) d.Tag = Nothing, DialogResult.OK)   ' Mono's save dialog is a form: OK keeps the given name
+        CloseWhenShown("DialogForm", Sub(d) d.Tag = Nothing, DialogResult.OK)   ' Mono's save dialog is a form: OK keeps the given name
         Invoke(f, "btn_Savefile_m_Click", f, EventArgs.Empty)
         Assert.Equal("2024-0115-103000,DS保存,保存A,東京商事,,,,,,,,S1\B1\C1\F1\保存A.pdf", File.ReadAllText(csv, sjis).TrimEnd())
         f.Dispose()
