@@ -1,6 +1,3 @@
-'テスト(AppTests)からFriendのコントロールを使う（GenerateAssemblyInfo=falseでvbprojのInternalsVisibleTo項目は効かない）
-<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("AppTests")>
-
 '連続表示の画面：DocContinulist.ini（検索画面で選択された行）の文書を順に表示する
 Public Class Frm_DocViewer
     Public ctlini As New StfSystemctl.GetSystemCtlini
