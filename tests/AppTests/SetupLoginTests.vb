@@ -183,6 +183,57 @@ Public Class SetupLoginTests
         Sql("DELETE FROM dbo.tbl_UserAccount WHERE UserID='i8op'")
     End Sub
 
+    ''' <summary>Runs act once, ms later, from the message loop then running (as a person's next click).</summary>
+    Private Shared Sub After(ms As Integer, act As Action)
+        Dim tm As New Timer With {.Interval = ms}
+        AddHandler tm.Tick, Sub()
+                                tm.Dispose()
+                                act()
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>
+    ''' The program as it starts (MyApplication, its main screen, login): after 環境設定 → 戻る the
+    ''' main screen takes input again, and so does 管理メニュー after 利用者管理 → 戻る, and then the
+    ''' main screen after the menu's 戻る (each sub-screen ends itself with Me.Dispose()).
+    ''' </summary>
+    <Fact>
+    Public Sub Screens_take_input_again_when_a_sub_screen_ends_itself()
+        Dim main = DocSearcsql.My.MyProject.Forms.Frm_main
+        Dim enabled As New List(Of Boolean)
+        AddHandler main.Shown,
+            Sub() After(300, Sub()
+                                 Handler(main, "btn_Exec_Click", main, EventArgs.Empty)
+                                 Using WhenOpen(Of frm_EvtSet)(Sub(f) Handler(f, "btn_Rtn_m_Click", f.btn_Rtn_m, EventArgs.Empty))
+                                     main.btn_EnvSet.PerformClick()
+                                 End Using
+                                 After(300, Sub()
+                                                enabled.Add(main.Enabled)
+                                                Using WhenOpen(Of Frm_SysCtlMenu)(
+                                                    Sub(menu)
+                                                        Using WhenOpen(Of frm_IDManager)(Sub(f) Handler(f, "btn_Rtn_m_MouseClick", f.btn_Rtn_m, LeftClick))
+                                                            Handler(menu, "btn_IDManager_m_MouseClick", menu.btn_IDManager_m, LeftClick)
+                                                        End Using
+                                                        After(300, Sub()
+                                                                       enabled.Add(menu.Enabled)
+                                                                       Handler(menu, "btn_Rtn_m_Click", menu.btn_Rtn_m, EventArgs.Empty)
+                                                                   End Sub)
+                                                    End Sub)
+                                                    Handler(main, "Pic_SysCtl_m_MouseClick", main.Pic_SysCtl_m, LeftClick)
+                                                End Using
+                                                After(300, Sub()
+                                                               enabled.Add(main.Enabled)
+                                                               Handler(main, "btn_End_m_MouseClick", main.btn_End_m, LeftClick)
+                                                           End Sub)
+                                            End Sub)
+                             End Sub)
+        Using LoginAs("admin", "admin")
+            Call New DocSearcsql.My.MyApplication().Run(New String() {})
+        End Using
+        Assert.Equal({True, True, True}, enabled)
+    End Sub
+
     <Fact>
     Public Sub Login_refuses_an_empty_field_a_wrong_password_and_an_unknown_id()
         AddUser("i8known", "right", "利用者（一般）", "111110000")

@@ -1,28 +1,31 @@
 Namespace My
 
     Partial Friend Class MyApplication
-        ' Mono gives the input back to the forms that a dialog disabled when the dialog is closed,
-        ' but not when it is disposed, and these screens end themselves with Me.Dispose(): when a
-        ' dialog is disposed, the forms still shown (the dialogs among them first) get it back.
-        Private ReadOnly watchedDialogs As New HashSet(Of Form)
+        Implements IMessageFilter
 
         Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
-            AddHandler System.Windows.Forms.Application.Idle, AddressOf WatchDialogs
+            System.Windows.Forms.Application.AddMessageFilter(Me)
         End Sub
 
-        Private Sub WatchDialogs(sender As Object, e As EventArgs)
-            For Each f As Form In System.Windows.Forms.Application.OpenForms
-                If f.Modal AndAlso watchedDialogs.Add(f) Then AddHandler f.Disposed, AddressOf DialogDisposed
-            Next
-        End Sub
-
-        Private Sub DialogDisposed(sender As Object, e As EventArgs)
-            watchedDialogs.Remove(sender)
-            Dim shown = System.Windows.Forms.Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot sender AndAlso Not f.IsDisposed AndAlso f.Visible).ToList()
-            Dim dialogs = shown.Where(Function(f) f.Modal).ToList()
-            For Each f In If(dialogs.Count > 0, dialogs, shown)
+        ' Every message of every loop passes here first.
+        ' Mono gives the input back to the forms that a dialog disabled when the dialog is closed,
+        ' but not when it is disposed, and these screens end themselves with Me.Dispose(): the
+        ' innermost dialog still running (Mono keeps it Modal until its loop ends) gets the input,
+        ' or, when none runs, every form (hidden ones too: the callers hide themselves and show
+        ' again afterwards).
+        ' Under Mono, showing a caption's highlighted picture under the pointer raises MouseLeave on
+        ' it (the pointer enters its caption label), and the forms' handlers swap the pictures back,
+        ' without end: a mouse-leave while the pointer is still inside the control is dropped.
+        Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            Dim forms = System.Windows.Forms.Application.OpenForms.Cast(Of Form).Where(Function(f) Not f.IsDisposed).ToList()
+            Dim dialog = forms.LastOrDefault(Function(f) f.Modal)
+            For Each f In If(dialog IsNot Nothing, {dialog}, forms)
                 f.Enabled = True
             Next
-        End Sub
+            Const WM_MOUSELEAVE As Integer = &H2A3
+            If m.Msg <> WM_MOUSELEAVE Then Return False
+            Dim c = Control.FromHandle(m.HWnd)
+            Return c IsNot Nothing AndAlso c.Visible AndAlso c.ClientRectangle.Contains(c.PointToClient(Control.MousePosition))
+        End Function
     End Class
 End Namespace
