@@ -266,6 +266,9 @@ Public Class Frm_envstep5
                     System.IO.File.Delete(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini\TempSystemctl.ini")
                 End If
                 Application.Restart()
+                ' Under Mono the hidden steps stay in their dialogs' loops after Restart's Exit: this
+                ' process ends here, once the new one is started.
+                End
             Catch ex As Exception
 
             End Try
