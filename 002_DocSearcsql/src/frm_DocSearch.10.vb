@@ -120,8 +120,11 @@ Partial Public Class frm_DocSearch
 
         ' Order matters here. Save_Trandata fills the Tran fields, and Omit_MoneyConnma then
         ' strips their commas. Both must run before kjStr2 is built so the comparison sees
-        ' comma-free amounts.
+        ' comma-free amounts. 登録者, アクセス権 and 保存期限 keep the selected row's own values.
         Save_Trandata()
+        Tran登録者 = "" & DataGridView1.Item(2, dg1rpt).Value
+        Tranアクセス権 = "" & DataGridView1.Item(3, dg1rpt).Value
+        Tran保存期限 = "" & DataGridView1.Item(4, dg1rpt).Value
         Omit_MoneyConnma()
 
         kjStr2 = ""
@@ -275,7 +278,7 @@ Partial Public Class frm_DocSearch
     ''' read the text box, L reads the combo box, and D reads the txb_ItemNS box. Every field is
     ''' reset to "" first, so an item with any other type letter is saved as "". Date items are
     ''' copied as typed; no format conversion happens here. Tran登録者, Tranアクセス権 and Tran保存期限 are only
-    ''' cleared.
+    ''' cleared here; exec_Update then sets them from the selected row.
     ''' </summary>
     Sub Save_Trandata()
         '----------------------------------------------------------------------------

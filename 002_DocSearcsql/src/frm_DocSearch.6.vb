@@ -17,10 +17,10 @@ Partial Public Class frm_DocSearch
             ' assigns nothing, and fields of other types keep what they last held.
             Case "T"
                 KeyItem1 = txb_KeyItem1.Text
-            ' Type L reads the combo box, and types T and N read the text box.
+            ' Type L reads the combo box, and types T, N and K read the text box.
             Case "L"
                 KeyItem1 = cbx_KeyItem1.Text
-            Case "N"
+            Case "N", "K"
                 KeyItem1 = txb_KeyItem1.Text
             ' Type D is a range, so it fills the start (S) and end (E) fields instead of KeyItem1.
             Case "D"
@@ -33,7 +33,7 @@ Partial Public Class frm_DocSearch
                 KeyItem2 = txb_KeyItem2.Text
             Case "L"
                 KeyItem2 = cbx_KeyItem2.Text
-            Case "N"
+            Case "N", "K"
                 KeyItem2 = txb_KeyItem2.Text
             Case "D"
                 KeyItem2S = txb_Item2S.Text
@@ -45,7 +45,7 @@ Partial Public Class frm_DocSearch
                 KeyItem3 = txb_KeyItem3.Text
             Case "L"
                 KeyItem3 = cbx_KeyItem3.Text
-            Case "N"
+            Case "N", "K"
                 KeyItem3 = txb_KeyItem3.Text
             Case "D"
                 KeyItem3S = txb_Item3S.Text
@@ -57,7 +57,7 @@ Partial Public Class frm_DocSearch
                 KeyItem4 = txb_KeyItem4.Text
             Case "L"
                 KeyItem4 = cbx_KeyItem4.Text
-            Case "N"
+            Case "N", "K"
                 KeyItem4 = txb_KeyItem4.Text
             Case "D"
                 KeyItem4S = txb_Item4S.Text
@@ -69,7 +69,7 @@ Partial Public Class frm_DocSearch
                 KeyItem5 = txb_KeyItem5.Text
             Case "L"
                 KeyItem5 = cbx_KeyItem5.Text
-            Case "N"
+            Case "N", "K"
                 KeyItem5 = txb_KeyItem5.Text
             Case "D"
                 KeyItem5S = txb_Item5S.Text
@@ -81,7 +81,7 @@ Partial Public Class frm_DocSearch
                 KeyItem6 = txb_KeyItem6.Text
             Case "L"
                 KeyItem6 = cbx_KeyItem6.Text
-            Case "N"
+            Case "N", "K"
                 KeyItem6 = txb_KeyItem6.Text
             Case "D"
                 KeyItem6S = txb_Item6S.Text
@@ -93,7 +93,7 @@ Partial Public Class frm_DocSearch
                 KeyItem7 = txb_KeyItem7.Text
             Case "L"
                 KeyItem7 = cbx_KeyItem7.Text
-            Case "N"
+            Case "N", "K"
                 KeyItem7 = txb_KeyItem7.Text
             Case "D"
                 KeyItem7S = txb_Item7S.Text
@@ -105,7 +105,7 @@ Partial Public Class frm_DocSearch
                 KeyItem8 = txb_KeyItem8.Text
             Case "L"
                 KeyItem8 = cbx_KeyItem8.Text
-            Case "N"
+            Case "N", "K"
                 KeyItem8 = txb_KeyItem8.Text
             Case "D"
                 KeyItem8S = txb_Item8S.Text

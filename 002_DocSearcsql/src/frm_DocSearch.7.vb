@@ -31,13 +31,13 @@ Partial Public Class frm_DocSearch
                     CrtCommand = CrtCommand & "AND "
                 End If
                 CrtCommand = CrtCommand & " " & KeyItemName & "=" & SearchParam(KeyItemValue & "") & " "
-            Case "N"    '数値
+            Case "N", "K"    '数値、金額（金額は「,」を除いて比較）
                 If CrtCommand = "" Then
                     CrtCommand = "WHERE "
                 Else
                     CrtCommand = CrtCommand & "AND "
                 End If
-                CrtCommand = CrtCommand & " " & KeyItemName & "=" & SearchParam(KeyItemValue & "") & " "
+                CrtCommand = CrtCommand & " " & KeyItemName & "=" & SearchParam(If(KeyType = "K", Replace(KeyItemValue, ",", ""), KeyItemValue & "")) & " "
             Case "F"    '先頭一致 Firstの頭文字
                 If CrtCommand = "" Then
                     CrtCommand = "WHERE "

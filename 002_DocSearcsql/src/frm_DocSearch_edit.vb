@@ -74,8 +74,8 @@ Partial Public Class frm_DocSearch
 
         Dim strFields() As String
         Dim getKeyWidth As Integer
-        ' getKeyWidth is shared by all eight items. Set_KeyLength writes it only for empty widths
-        ' and the types T, L and N, and type D is then forced to 70.
+        ' getKeyWidth is shared by all eight items. Set_KeyLength writes it only for the types T,
+        ' L, N and K, and type D is then forced to 70.
         getKeyWidth = 0
         Try
             ' Each line is comma-separated as item, display flag, name, type, width. Fields 2 to 4
@@ -466,15 +466,15 @@ Partial Public Class frm_DocSearch
     End Sub
 
     ''' <summary>
-    ''' Converts a width in characters from the definition file into pixels, 10 per character. Type
-    ''' N adds 40, so width "12" gives 120 for T or L and 160 for N. An empty or non-numeric width
-    ''' gives 0. Any other type leaves KeyWidthLength as it was passed in.
+    ''' Converts a width in characters from the definition file into pixels, 10 per character. Types
+    ''' N and K add 40, so width "12" gives 120 for T or L and 160 for N or K. An empty width stands
+    ''' for the 省略値 12; a non-numeric width gives 0. Any other type leaves KeyWidthLength as it
+    ''' was passed in.
     ''' </summary>
     Sub Set_KeyLength(KeyWidth, KeyType, ByRef KeyWidthLength)
 
         If KeyWidth = "" Then
-            KeyWidthLength = 0
-            Exit Sub
+            KeyWidth = "12"   '省略値
         End If
 
         Try
@@ -487,7 +487,7 @@ Partial Public Class frm_DocSearch
 
                 Case "T", "L"
                     KeyWidthLength = Integer.Parse(CStr(KeyWidth)) * 10
-                Case "N"
+                Case "N", "K"
                     KeyWidthLength = Integer.Parse(CStr(KeyWidth)) * 10 + 40
 
             End Select

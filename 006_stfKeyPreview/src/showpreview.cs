@@ -190,6 +190,7 @@ namespace stfKeyPreview
 		
 		public void CalKeyWidthmoney(object KeyChr, ref object KeyWidth)
 		{
+			KeyWidth = 111;	// 省略値12
 			try
 			{
 				switch (int.Parse(Conversions.ToString(KeyChr)))

@@ -37,11 +37,12 @@ Public Class DocSearchTests
         File.WriteAllLines(env & "/" & kind & "/項目定義_" & kind & ".csv", defs, sjis)
         Using cn As New SqlConnection(cs)
             cn.Open()
-            For Each r In rows   ' {stamp, key1, path}
-                Dim cmd As New SqlCommand("INSERT INTO dbo.tbl_DocRegdb VALUES (@t,@k,'ds','1','',@k1,'','','','','','','',@p)", cn)
+            For Each r In rows   ' {stamp, key1, path[, key2]}
+                Dim cmd As New SqlCommand("INSERT INTO dbo.tbl_DocRegdb VALUES (@t,@k,'ds','1','2030/12/31',@k1,@k2,'','','','','','',@p)", cn)
                 cmd.Parameters.AddWithValue("@t", r(0))
                 cmd.Parameters.AddWithValue("@k", kind)
                 cmd.Parameters.AddWithValue("@k1", r(1))
+                cmd.Parameters.AddWithValue("@k2", If(r.Length > 3, r(3), ""))
                 cmd.Parameters.AddWithValue("@p", r(2))
                 cmd.ExecuteNonQuery()
                 File.WriteAllText(root & "/" & r(2).Replace("\", "/"), "%PDF-1.4 " & r(2))
@@ -73,30 +74,37 @@ Public Class DocSearchTests
         f.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
     End Sub
 
-    Private Function Row(path As String) As String
+    Private Function Row(path As String, Optional cols As String = "tbl_DocKind, tbl_KeyItem1") As String
         Using cn As New SqlConnection(cs)
             cn.Open()
-            Dim cmd As New SqlCommand("SELECT tbl_DocKind, tbl_KeyItem1 FROM dbo.tbl_DocRegdb WHERE tbl_regfilepath = @p", cn)
+            Dim cmd As New SqlCommand("SELECT " & cols & " FROM dbo.tbl_DocRegdb WHERE tbl_regfilepath = @p", cn)
             cmd.Parameters.AddWithValue("@p", path)
             Using r = cmd.ExecuteReader()
-                Return If(r.Read(), r(0) & "|" & r(1), Nothing)
+                Return If(r.Read(), String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) r(i))), Nothing)
             End Using
         End Using
     End Function
 
     <Fact>
     Public Sub Search_by_storage_kind_name_and_key_shows_the_rows_and_count_and_says_when_none()
-        Register("DS検索", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\見積A.pdf"}, {"2024-0116-090000", "大阪商会", "S1\B1\C1\F1\見積B.pdf"})
+        Register("DS検索", {"2024-0115-103000", "120000", "S1\B1\C1\F1\見積A.pdf", "東京商事"}, {"2024-0116-090000", "35000", "S1\B1\C1\F1\見積B.pdf", "大阪商会"})
+        ' 金額 (K) and 取引先 (T) with 文字数 left empty, as the item editor allows (省略値12)
+        File.WriteAllLines(env & "/DS検索/項目定義_DS検索.csv", {"KeyItem1,1,金額,K,,D,R", "KeyItem2,1,取引先,T,,H,L"}.Concat(Enumerable.Range(3, 6).Select(Function(i) "KeyItem" & i & ",0,,T,10,H,L")), sjis)
         Dim f = Open()
+        f.cbx_DocKind.Text = "DS検索"
+        Assert.Empty(Dialogs.Shown)
+        Assert.True(f.txb_KeyItem1.Visible AndAlso f.txb_KeyItem1.Width > 0 AndAlso f.txb_KeyItem2.Visible)
         f.cbx_StorageName.Text = "S1"
         f.txb_DocName.Text = "見積"
         Assert.Equal(2, Search(f, "DS検索"))
         Assert.Equal("検索結果：2件", f.lb_dgvcount.Text)
-        ' the second search sends only its own parameters
-        Assert.Equal(1, Search(f, "DS検索", "大阪"))
+        ' the second search sends only its own parameters; 金額 is compared without its commas
+        Assert.Equal(1, Search(f, "DS検索", "35,000"))
         Assert.Equal("S1\B1\C1\F1\見積B.pdf", f.DataGridView1(14, 0).Value)
-        Assert.Equal(0, Search(f, "DS検索", "名古屋"))
+        Assert.Equal(0, Search(f, "DS検索", "99000"))
         Assert.Equal("条件に合致したレコードはありません", f.InfoMsg2.Text)
+        f.txb_KeyItem2.Text = "大阪"
+        Assert.Equal(1, Search(f, "DS検索"))
         f.Dispose()
     End Sub
 
@@ -124,7 +132,7 @@ Public Class DocSearchTests
         Dim shown As String = Nothing
         CloseWhenShown("Frm_DocViewer", Sub(v) shown = CType(v, DocSearcsql.Frm_DocViewer).lb_DocName.Text)
         f.Exec_DocOpen()
-        Assert.Equal("2024-0115-103000,DS開く,ds,1,,開くA,東京商事,,,,,,,,S1\B1\C1\F1\開くA.pdf",
+        Assert.Equal("2024-0115-103000,DS開く,ds,1,2030/12/31,開くA,東京商事,,,,,,,,S1\B1\C1\F1\開くA.pdf",
                      File.ReadAllText(TestEnv.IniFolder & "/DocContinulist.ini", sjis).TrimEnd())
         Assert.Equal("開くA", shown)
         f.Dispose()
@@ -182,6 +190,7 @@ Public Class DocSearchTests
         Assert.True(File.Exists(root & "/S1/B1/C1/F1/修正B.pdf"))
         Assert.False(File.Exists(root & "/S1/B1/C1/F1/修正A.pdf"))
         Assert.Equal("DS修正|京都商事", Row("S1\B1\C1\F1\修正B.pdf"))
+        Assert.Equal("ds|1|2030/12/31", Row("S1\B1\C1\F1\修正B.pdf", "tbl_登録者, tbl_アクセス権, tbl_保存期限"))
         Assert.Contains("データ修正", File.ReadAllText(logdir & "/RkOpelog.csv", sjis))
         f.Dispose()
     End Sub
