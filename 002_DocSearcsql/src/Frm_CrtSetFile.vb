@@ -206,7 +206,7 @@ Public Class Frm_CrtSetFile
                 Exit Sub
             End If
 
-            Dim Editstring As String = FolderBrowserDialog1.SelectedPath
+            Dim Editstring As String = FolderBrowserDialog1.SelectedPath.Replace("/", "\")
             Dim DocumentPaths() As String
             Dim StorageName As String = "-----"
             Dim BookName As String = "-----"
@@ -215,7 +215,7 @@ Public Class Frm_CrtSetFile
 
             ' Replace removes every occurrence of StorageRootPath, so an unchanged length means
             ' the root string does not occur in the selected path at all.
-            If Editstring.Length = Editstring.Replace(StorageRootPath, "").Length Then
+            If Editstring.Length = Editstring.Replace(StorageRootPath.Replace("/", "\"), "").Length Then
                 'DocumentRoot配下でなければエラーメッセージを表示する
                 ErrMsg1.Text = "指定された文書格納フォルダがDocumentRoot配下ではありません"
                 Exit Sub
@@ -224,7 +224,7 @@ Public Class Frm_CrtSetFile
                 ' Example: root "D:\Root" and selection "D:\Root\S\B\C\F" leave "\S\B\C\F", which
                 ' splits into {"", "S", "B", "C", "F"} (length 5). Index 0 is always the empty
                 ' piece before the leading separator, so the names start at index 1.
-                DocumentPaths = Editstring.Replace(StorageRootPath, "").Split("\")
+                DocumentPaths = Editstring.Replace(StorageRootPath.Replace("/", "\"), "").Split("\")
                 ' Length 1 means the selection is the root itself, because Replace leaves "".
                 ' Anything over 5 means more than four levels below the root.
                 If DocumentPaths.Length = 1 Then
@@ -551,7 +551,7 @@ Public Class Frm_CrtSetFile
                 datarecode(7) = ""
                 datarecode(8) = ""
                 '文書の格納パスに値をセット
-                datarecode(9) = txb_RegDocFolder.Text.Replace(StorageRootPath & "\", "") & "\" & lbx_RegFileName.Items(ListItems(i))
+                datarecode(9) = txb_RegDocFolder.Text.Replace("/", "\").Replace(StorageRootPath.Replace("/", "\") & "\", "") & "\" & lbx_RegFileName.Items(ListItems(i))
 
                 ' Column 9 holds the path relative to StorageRootPath. Example: folder
                 ' "D:\Root\S\B" and file "a.pdf" give "S\B\a.pdf". Columns 1 to 8 are left blank
@@ -1179,7 +1179,7 @@ Public Class Frm_CrtSetFile
             AllStoragefiles(8) = ""
             ' Example: root "D:\Root" and file "D:\Root\S\B\a.pdf" give "S\B\a.pdf". Check_dgvall
             ' and Search_RegDB expect this root-relative form.
-            AllStoragefiles(9) = Allfilesx(i).Replace(StorageRootPath & "\", "")
+            AllStoragefiles(9) = Allfilesx(i).Replace("/", "\").Replace(StorageRootPath.Replace("/", "\") & "\", "")
             DataGridView1.Rows.Add(AllStoragefiles)
         Next
 

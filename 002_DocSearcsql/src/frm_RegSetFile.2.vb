@@ -281,7 +281,7 @@ Partial Public Class frm_RegSetFile
 
             If ItemMatchName <> "" Then
                 ''同一である場合はキャビネット名の抽出
-                Dim pathStr() As String = ItemMatchName.Split("\")
+                Dim pathStr() As String = ItemMatchName.Replace("/", "\").Split("\")
                 ' The folder is split on "\" into storage, shoko, cabinet and folder. "D:\S\C\F"
                 ' gives four parts: "D:", "S", "C", "F". With five or more parts, no label is set,
                 ' and the labels stay blank from initialProc.

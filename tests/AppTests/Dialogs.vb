@@ -37,4 +37,22 @@ Public Module Dialogs
             CType(f.GetType().GetField("buttons", flags).GetValue(f), Button())(0).PerformClick()
         Next
     End Sub
+
+    ''' <summary>Closes the modal form whose type name contains typeName once it shows, after look(form).</summary>
+    Public Sub CloseWhenShown(typeName As String, look As Action(Of Form), Optional result As DialogResult = DialogResult.Cancel)
+        Dim t As New Threading.Thread(
+            Sub()
+                Do
+                    Threading.Thread.Sleep(100)
+                    Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name.Contains(typeName) AndAlso x.Visible)
+                    If d Is Nothing Then Continue Do
+                    d.BeginInvoke(Sub()
+                                      look(d)
+                                      d.DialogResult = result
+                                  End Sub)
+                    Exit Do
+                Loop
+            End Sub) With {.IsBackground = True}
+        t.Start()
+    End Sub
 End Module

@@ -109,14 +109,21 @@ Public Class DocRegTests
         Assert.Equal({kind & "|u10|B社|件名1"}, Rows("S\B\同名_0002.pdf"))
     End Sub
 
+    Private Const Oct As String = "本社/経理/2025年度/１０月"
+
+    ''' <summary>参照 as a person does it: Mono's folder dialog gives the folder with "/"; its boxes get the replies.</summary>
+    Private Shared Sub Browse(f As Frm_CrtSetFile, folder As String, ParamArray replies As DialogResult())
+        For Each r In replies : Dialogs.Replies.Enqueue(r) : Next
+        CloseWhenShown("DialogForm", Sub(d) f.FolderBrowserDialog1.SelectedPath = folder, DialogResult.OK)
+        Click(f, "btn_RegDocFolder_Click")
+    End Sub
+
     Private Function NewCrtSetFile(ParamArray names As String()) As Frm_CrtSetFile
-        For Each n In names : File.WriteAllText(root & "\S\B\" & n, "x") : Next
+        Directory.CreateDirectory(root & "/" & Oct)
+        For Each n In names : File.WriteAllText(root & "/" & Oct & "/" & n, "x") : Next
         Dim f As New Frm_CrtSetFile()
         f.Show()
-        ' as 参照 (btn_RegDocFolder_Click) leaves the form after its folder dialog
-        f.GetType().GetField("dgvdatalist", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, New List(Of String))
-        f.txb_RegDocFolder.Text = root & "\S\B"
-        f.get_RegDocfilepath()
+        Browse(f, root & "/" & Oct, DialogResult.Yes)   ' 登録先の確認: the lowest folder
         For i = 0 To f.lbx_RegFileName.Items.Count - 1 : f.lbx_RegFileName.SetSelected(i, True) : Next
         f.cbx_DocKind.Text = kind
         Click(f, "btn_fileAppend_MouseClick")
@@ -131,10 +138,12 @@ Public Class DocRegTests
         Click(f, "btn_PutSetFile_m_MouseClick")
         Dim tsv = f.txb_RegSaveFile.Text
         f.Dispose()
+        Assert.Contains("ストレージ：" & vbTab & "本社" & vbCrLf & "書庫名：" & vbTab & vbTab & "経理" & vbCrLf &
+                        "キャビネット名：" & vbTab & "2025年度" & vbCrLf & "フォルダ名：" & vbTab & "１０月", Dialogs.Shown.Single())
         Dim lines = File.ReadAllLines(tsv, sjis)
         Assert.Equal(kind & vbTab & "取引先" & vbTab & "件名", lines(0).Substring(0, kind.Length + 7))
-        Assert.Equal({kind & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "S\B\a.pdf",
-                      kind & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "S\B\b.pdf"}, lines.Skip(1).OrderBy(Function(l) l))
+        Assert.Equal({kind & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "本社\経理\2025年度\１０月\a.pdf",
+                      kind & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "本社\経理\2025年度\１０月\b.pdf"}, lines.Skip(1).OrderBy(Function(l) l))
     End Sub
 
     <Fact>
@@ -145,7 +154,7 @@ Public Class DocRegTests
         Assert.Equal("禁則文字が含まれるパスリストが1件あります", f.ErrMsg1.Text)
         f.Dispose()
         Assert.False(File.Exists(tsv))
-        Assert.Equal({"S\B\a:b.pdf"}, File.ReadAllLines(logDir & "\禁則文字が含まれるパスリスト.txt", sjis))
+        Assert.Equal({"本社\経理\2025年度\１０月\a:b.pdf"}, File.ReadAllLines(logDir & "\禁則文字が含まれるパスリスト.txt", sjis))
     End Sub
 
     <Fact>
@@ -159,32 +168,50 @@ Public Class DocRegTests
         Click(f, "btn_fileDelete_MouseClick")
         Dim left = grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(9).Value)).ToArray()
         f.Dispose()
-        Assert.Empty(Dialogs.Shown)
+        Assert.Single(Dialogs.Shown)   ' 登録先の確認 only
         Assert.Equal({before(1), before(3)}, left)
     End Sub
 
+    <Fact>
+    Public Sub CrtSetFile_lists_every_file_below_a_folder_that_is_not_the_lowest()
+        Directory.CreateDirectory(root & "/" & Oct)
+        File.WriteAllText(root & "/" & Oct & "/z.pdf", "x")
+        Dim f As New Frm_CrtSetFile()
+        f.Show()
+        Browse(f, root & "/本社/経理", DialogResult.No, DialogResult.Yes)   ' not the lowest: every file below it
+        Dim paths = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(9).Value)).ToArray()
+        Dim err = f.ErrMsg1.Text
+        f.Dispose()
+        Assert.Equal({"本社\経理\2025年度\１０月\z.pdf"}, paths)
+        Assert.Equal("", err)
+    End Sub
+
     Private Function NewRegSetFile() As frm_RegSetFile
-        File.WriteAllText(root & "\S\B\r1.pdf", "x")
-        File.WriteAllText(root & "\S\B\r2.pdf", "x")
+        Directory.CreateDirectory(root & "/" & Oct)
+        File.WriteAllText(root & "/" & Oct & "/r1.pdf", "x")
+        File.WriteAllText(root & "/" & Oct & "/r2.pdf", "x")
+        Dim tsv = TestEnv.NewDir() & "/set.tsv"   ' a registration file with its item values filled in (the header line is skipped)
+        File.WriteAllLines(tsv, {kind & vbTab & "取引先" & vbTab & "件名" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "文書の格納パス",
+            kind & vbTab & "R社" & vbTab & "件名R1" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "本社\経理\2025年度\１０月\r1.pdf",
+            kind & vbTab & "S社" & vbTab & "件名R2" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "本社\経理\2025年度\１０月\r2.pdf"}, sjis)
         Dim f As New frm_RegSetFile()
         f.Show()
-        Dim list As New List(Of String) From {
-            kind & vbTab & "R社" & vbTab & "件名R1" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "S\B\r1.pdf",
-            kind & vbTab & "S社" & vbTab & "件名R2" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "S\B\r2.pdf"}
-        f.GetType().GetField("DocRegFilelist", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, list)
-        f.Show_Datagridview()
+        f.OpenFileDialog1.FileName = tsv
+        CloseWhenShown("DialogForm", Sub(d) CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.OpenFileDialog1), Button).PerformClick(), DialogResult.OK)   ' 参照: 開く on the given name
+        f.GetType().GetMethod("btn_RegSaveFile_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
         Return f
     End Function
 
     <Fact>
     Public Sub RegSetFile_registers_each_row_of_the_tsv()
         Dim f = NewRegSetFile()
+        Assert.Equal({"本社", "経理", "2025年度", "１０月"}, {f.lb_StorageName.Text, f.lb_SyokoName.Text, f.lb_CabinetName.Text, f.lb_FolderName.Text})
         Assert.True(f.btn_DocReg.Visible)
         Click(f, "btn_DocReg_m_MouseClick")
         Assert.Equal("検索用データベースに追加しました", f.InfoMsg1.Text)
         f.Dispose()
-        Assert.Equal({kind & "||R社|件名R1"}, Rows("S\B\r1.pdf"))
-        Assert.Equal({kind & "||S社|件名R2"}, Rows("S\B\r2.pdf"))
+        Assert.Equal({kind & "||R社|件名R1"}, Rows("本社\経理\2025年度\１０月\r1.pdf"))
+        Assert.Equal({kind & "||S社|件名R2"}, Rows("本社\経理\2025年度\１０月\r2.pdf"))
     End Sub
 
     <Fact>

@@ -130,24 +130,6 @@ Public Class DocSearchTests
         f.Dispose()
     End Sub
 
-    ''' <summary>Closes the modal form whose type name contains typeName once it shows, after look(form).</summary>
-    Private Shared Sub CloseWhenShown(typeName As String, look As Action(Of Form), Optional result As DialogResult = DialogResult.Cancel)
-        Dim t As New Threading.Thread(
-            Sub()
-                Do
-                    Threading.Thread.Sleep(100)
-                    Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name.Contains(typeName) AndAlso x.Visible)
-                    If d Is Nothing Then Continue Do
-                    d.BeginInvoke(Sub()
-                                      look(d)
-                                      d.DialogResult = result
-                                  End Sub)
-                    Exit Do
-                Loop
-            End Sub) With {.IsBackground = True}
-        t.Start()
-    End Sub
-
     <Fact>
     Public Sub Viewer_shows_each_listed_document_and_says_when_one_is_missing()
         Register("DS連続", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\連続A.pdf"})
