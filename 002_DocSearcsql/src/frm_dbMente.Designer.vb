@@ -694,10 +694,10 @@ Partial Class frm_dbMente
         Me.lb_ExistCount.ForeColor = System.Drawing.Color.Navy
         Me.lb_ExistCount.Location = New System.Drawing.Point(206, 15)
         Me.lb_ExistCount.Name = "lb_ExistCount"
-        Me.lb_ExistCount.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.lb_ExistCount.Size = New System.Drawing.Size(71, 20)
         Me.lb_ExistCount.TabIndex = 1198
         Me.lb_ExistCount.Text = "999,999"
+        Me.lb_ExistCount.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label6
         '
@@ -727,10 +727,10 @@ Partial Class frm_dbMente
         Me.lb_NothingCount.ForeColor = System.Drawing.Color.Navy
         Me.lb_NothingCount.Location = New System.Drawing.Point(206, 35)
         Me.lb_NothingCount.Name = "lb_NothingCount"
-        Me.lb_NothingCount.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.lb_NothingCount.Size = New System.Drawing.Size(71, 20)
         Me.lb_NothingCount.TabIndex = 1202
         Me.lb_NothingCount.Text = "999,999"
+        Me.lb_NothingCount.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Grp_DocCount
         '

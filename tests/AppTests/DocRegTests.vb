@@ -68,6 +68,7 @@ Public Class DocRegTests
     <Fact>
     Public Sub DocReg_copies_the_file_under_the_root_adds_its_row_and_logs_it()
         Dim f = NewDocReg("A社")
+        Assert.Equal(New Drawing.Size(1264, 701), f.ClientSize)   ' fonts.conf: unscaled, as designed
         Assert.Equal("S", f.cbx_StorageName.Text)
         Assert.Equal("B", f.Cbx_SyokoName.Text)
         Assert.True(f.lb_BlankNG1.Visible)
