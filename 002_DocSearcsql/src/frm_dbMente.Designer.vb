@@ -694,7 +694,7 @@ Partial Class frm_dbMente
         Me.lb_ExistCount.ForeColor = System.Drawing.Color.Navy
         Me.lb_ExistCount.Location = New System.Drawing.Point(206, 15)
         Me.lb_ExistCount.Name = "lb_ExistCount"
-        Me.lb_ExistCount.Size = New System.Drawing.Size(71, 20)
+        Me.lb_ExistCount.Size = New System.Drawing.Size(71, 21)
         Me.lb_ExistCount.TabIndex = 1198
         Me.lb_ExistCount.Text = "999,999"
         Me.lb_ExistCount.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -727,7 +727,7 @@ Partial Class frm_dbMente
         Me.lb_NothingCount.ForeColor = System.Drawing.Color.Navy
         Me.lb_NothingCount.Location = New System.Drawing.Point(206, 35)
         Me.lb_NothingCount.Name = "lb_NothingCount"
-        Me.lb_NothingCount.Size = New System.Drawing.Size(71, 20)
+        Me.lb_NothingCount.Size = New System.Drawing.Size(71, 21)
         Me.lb_NothingCount.TabIndex = 1202
         Me.lb_NothingCount.Text = "999,999"
         Me.lb_NothingCount.TextAlign = System.Drawing.ContentAlignment.TopRight
