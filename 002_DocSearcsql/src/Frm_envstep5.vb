@@ -25,6 +25,7 @@ Public Class Frm_envstep5
         ' file replaces them; the backup path and host always start from these values.
         txb_Scanfolder.Text = System.Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & "\Scan"
         txb_BackUpRootPath.Text = "C:\Fenvibex\DocSearchsqldb\Backup"
+        If Not Directory.Exists("C:\") Then txb_BackUpRootPath.Text = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Fenvibex\DocSearchsqldb\Backup"
         txb_SQLServerHostName.Text = "localhost"
         If System.IO.File.Exists(TempSystemctlfile) Then
             Get_TempSystemCtl_ini()

@@ -22,6 +22,7 @@ Public Class frm_envstep1
         ' nothing if it already exists.
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Fenvibex\docsearchsqldb\ini")
         txb_envfolder.Text = "C:\Fenvibex\DocSearchsqldb\env"
+        If Not Directory.Exists("C:\") Then txb_envfolder.Text = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Fenvibex\DocSearchsqldb\env"
         If File.Exists(TempSystemctlfile) = True Then Get_TempSystemCtl_ini()
     End Sub
     Sub Get_TempSystemCtl_ini()

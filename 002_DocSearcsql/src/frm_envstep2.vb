@@ -22,6 +22,7 @@ Public Class Frm_envstep2
         ErrMsg1.Text = ""
         ' Shown as the default unless the temp settings file holds a non-empty log folder.
         txb_logfolder.Text = "C:\Fenvibex\DocSearchsqldb\log"
+        If Not Directory.Exists("C:\") Then txb_logfolder.Text = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Fenvibex\DocSearchsqldb\log"
 
         ' Without the temp settings file the other fields stay unset, and only SystemLogFolder is
         ' saved.

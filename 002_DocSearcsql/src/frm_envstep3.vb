@@ -26,6 +26,7 @@ Public Class frm_envstep3
     Private Sub frm_envstep4_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ErrMsg1.Text = ""
         txb_Datafolder.Text = "C:\Fenvibex\DocSearchsqldb\Data"
+        If Not Directory.Exists("C:\") Then txb_Datafolder.Text = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Fenvibex\DocSearchsqldb\Data"
 
         ' Without the file, all kept values stay Nothing, and Put_TempSystemCtl then writes only
         ' SystemDataFolder.

@@ -24,6 +24,7 @@ Public Class frm_envstep4
     Private Sub frm_envstep3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ErrMsg1.Text = ""
         txb_StorageRootPath.Text = "C:\Fenvibex\DocSearchsqldb\DocumentRoot"
+        If Not System.IO.Directory.Exists("C:\") Then txb_StorageRootPath.Text = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Fenvibex\DocSearchsqldb\DocumentRoot"
 
         ' Without the temporary file, only the default path is shown and no earlier settings are
         ' loaded.
