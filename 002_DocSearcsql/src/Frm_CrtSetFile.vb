@@ -86,6 +86,7 @@ Public Class Frm_CrtSetFile
         info_RegSaveFile.Text = ""
 
         cbx_DocKind.Text = ""
+        cbx_DocKind.SelectedIndex = -1
         lb_RegFileName_Count.Text = ""
         lb_RegSaveFile_Count.Text = ""
         lb_dgvrow_Count.Text = ""

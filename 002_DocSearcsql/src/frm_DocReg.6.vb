@@ -121,6 +121,7 @@ Partial Public Class frm_DocReg
         txb_ScanFilePath.Text = ""
         txb_DocName.Text = ""
         cbx_DocKind.Text = ""
+        cbx_DocKind.SelectedIndex = -1
         btn_DocReg_Active()
     End Sub
 

@@ -312,6 +312,7 @@ Partial Public Class frm_DocSearch
         txb_DocName.Text = ""
         lb_DocExtension.Text = ""
         cbx_DocKind.Text = ""
+        cbx_DocKind.SelectedIndex = -1
 
         txb_DocRegDateS.Text = ""
         txb_DocRegDateE.Text = ""

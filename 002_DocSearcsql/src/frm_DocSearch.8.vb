@@ -389,7 +389,7 @@ Partial Public Class frm_DocSearch
     Public Sub Show_Keyword()
         ' Grid columns 6 to 13 are keyword items 1 to 8. Each is copied to its start box, its key
         ' box and its combo box.
-        If DataGridView1.SelectedRows.Count = 0 Then
+        If DataGridView1.CurrentCell Is Nothing Then
             Exit Sub
         End If
         Dim RowIndex As Integer = DataGridView1.CurrentCell.RowIndex
