@@ -4,30 +4,36 @@ Imports DocSearcsql
 
 ''' <summary>
 ''' AppTests.exe as a program of its own (WizardTests starts it, since 完了 ends the process that it
-''' runs in): the program as it starts, its set-up wizard filled in step by step from the first
-''' screen to 完了. The run that 完了 starts anew finds SystemCtl.ini written and leaves a mark.
+''' runs in, with the SQL Server host as args(0)): the program as it starts, its set-up wizard gone
+''' through from the first screen to 完了 with every default folder. The run that 完了 starts anew
+''' (same args) writes its PID, logs in as admin / admin and leaves a mark once the main screen is reached.
 ''' </summary>
 Public Module WizardRun
     Public Sub Main(args As String())
         Dim ini = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Fenvibex/docsearchsqldb/ini/"
-        If File.Exists(ini & "SystemCtl.ini") Then
-            File.WriteAllText(ini & "restarted", "")
-            Return
-        End If
-        Dim d = args(0)
+        Dim restarted = File.Exists(ini & "SystemCtl.ini")
+        If restarted Then File.WriteAllText(ini & "restarted.pid", CStr(Process.GetCurrentProcess().Id))
         Dialogs.Watch()
+        Dim clicked As New HashSet(Of Form)
         Dim tm As New Timer With {.Interval = 200}
         AddHandler tm.Tick, Sub()
                                 Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible)
-                                If TypeOf f Is frm_envstep1 Then NextStep(f, CType(f, frm_envstep1).txb_envfolder, d & "/env")
-                                If TypeOf f Is Frm_envstep2 Then NextStep(f, CType(f, Frm_envstep2).txb_logfolder, d & "/log")
-                                If TypeOf f Is frm_envstep3 Then NextStep(f, CType(f, frm_envstep3).txb_Datafolder, d & "/data")
-                                If TypeOf f Is frm_envstep4 Then NextStep(f, CType(f, frm_envstep4).txb_StorageRootPath, d & "/root")
+                                If TypeOf f Is Frm_Syslogin AndAlso clicked.Add(f) Then
+                                    CType(f, Frm_Syslogin).txb_loginID.Text = "admin"
+                                    CType(f, Frm_Syslogin).txb_Passwd.Text = "admin"
+                                    NextStep(f, "btn_Login")
+                                End If
+                                If restarted AndAlso TypeOf f Is Frm_main AndAlso CType(f, Frm_main).ErrMsg1.Text = "" AndAlso File.Exists(ini & "currentlogin.ini") Then
+                                    File.WriteAllText(ini & "restarted", "")
+                                    End
+                                End If
+                                If TypeOf f Is frm_envstep1 OrElse TypeOf f Is Frm_envstep2 OrElse TypeOf f Is frm_envstep3 OrElse TypeOf f Is frm_envstep4 Then
+                                    If clicked.Add(f) Then NextStep(f, "btn_Next")
+                                End If
                                 If TypeOf f Is Frm_envstep5 Then
                                     tm.Stop()
                                     Dim s5 = CType(f, Frm_envstep5)
-                                    s5.txb_Scanfolder.Text = d & "/scan"
-                                    s5.txb_BackUpRootPath.Text = d & "/backup"
+                                    s5.txb_SQLServerHostName.Text = args(0)
                                     Dim click As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
                                     For Each name In {"btn_Set_m_MouseClick", "btn_End_m_MouseClick"}
                                         GetType(Frm_envstep5).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(s5, {s5, click})
@@ -38,9 +44,7 @@ Public Module WizardRun
         Call New DocSearcsql.My.MyApplication().Run(args)
     End Sub
 
-    Private Sub NextStep(f As Form, box As TextBox, folder As String)
-        If box.Text = folder Then Return
-        box.Text = folder
-        f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("btn_Next", True)(0), Button).PerformClick))
+    Private Sub NextStep(f As Form, buttonName As String)
+        f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find(buttonName, True)(0), Button).PerformClick))
     End Sub
 End Module
