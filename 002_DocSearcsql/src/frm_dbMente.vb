@@ -1460,8 +1460,8 @@ ListEnd:
 
         ' Re-running the search with the same filters rebuilds the grid and the arrays from the
         ' database. The deleted rows disappear and the old row indices stop being used.
-        Call 検索ボタンクリック()
         Call Clear_Field()
+        Call 検索ボタンクリック()
         ' This is set after the search because Show_DocSearch_DataGridview overwrites InfoMsg2.
         InfoMsg2.Text = "検索データと登録済文書の両方を削除しました"
 
@@ -1506,8 +1506,8 @@ ListEnd:
             End If
         Next
 
-        Call 検索ボタンクリック()
         Call Clear_Field()
+        Call 検索ボタンクリック()
         ' This is set after the re-search for the same reason as in delete_All.
         InfoMsg2.Text = "文書が存在しない検索データのみを削除しました"
 
