@@ -70,9 +70,36 @@ Public Class MaintenanceTests
             Assert.Equal("1", form.lb_ExistCount.Text)
             form.rbt_Action1.Checked = True
             form.exec_Delete()
+            Assert.False(form.grp_OpeAction.Visible)
         End Using
         Assert.False(File.Exists(f))
         Assert.Equal(0, Sql("SELECT COUNT(*) FROM tbl_DocRegdb WHERE tbl_DocKind='MT削除'"))
+    End Sub
+
+    <Fact>
+    Public Sub DbMente_after_a_delete_offers_no_execute_until_a_new_check()
+        Doc("M2\A\C1\F1\a.pdf")
+        InsertRow("2026-1201-100011", "MT再削除", "M2\A\C1\F1\a.pdf")
+        InsertRow("2026-1201-100012", "MT再削除", "M2\A\C1\F1\gone.pdf")
+        File.WriteAllLines(EnvDir & "/文書の種類.csv", {"MT再削除"}, SJIS)
+        Using form As New DocSearcsql.frm_dbMente()
+            form.Show()
+            form.cbx_DocKind.Text = "MT再削除"
+            form.検索ボタンクリック()
+            form.DataGridView1.Rows(0).Selected = True
+            form.DataGridView1.Rows(1).Selected = True
+            Dialogs.Watch()
+            Dialogs.Replies.Enqueue(DialogResult.Yes)
+            Dialogs.Replies.Enqueue(DialogResult.Yes)
+            Click(form, "btn_delete_m_MouseClick")
+            Assert.Equal("1", form.lb_NothingCount.Text)
+            form.rbt_Action2.Checked = True
+            form.exec_Delete()
+            Assert.Equal(1, form.DataGridView1.Rows.Count)
+            Assert.Equal("文書が存在しない検索データのみを削除しました", form.InfoMsg2.Text)
+            Assert.False(form.grp_OpeAction.Visible)
+            Assert.False(form.Grp_DocCount.Visible)
+        End Using
     End Sub
 
     <Fact>
