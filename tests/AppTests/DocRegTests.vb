@@ -36,6 +36,15 @@ Public Class DocRegTests
             {Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
     End Sub
 
+    ''' <summary>A pick in the open list as Mono's list makes it: SelectedIndex, SelectionChangeCommitted, and SelectedIndexChanged again when the index was already that one.</summary>
+    Private Shared Sub Choose(box As ComboBox, item As String)
+        Dim same = box.SelectedIndex = box.Items.IndexOf(item)
+        box.SelectedIndex = box.Items.IndexOf(item)
+        For Each raise In If(same, {"OnSelectionChangeCommitted", "OnSelectedIndexChanged"}, {"OnSelectionChangeCommitted"})
+            GetType(ComboBox).GetMethod(raise, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+        Next
+    End Sub
+
     Private Shared Function Rows(regfilepath As String) As List(Of String)
         Dim cs = ""
         Call New stfEditConectStr.EditConectStr().ContctionStrings(TestEnv.SqlHost, cs)
@@ -108,6 +117,27 @@ Public Class DocRegTests
         Assert.Equal("old", File.ReadAllText(root & "\S\B\同名.pdf"))
         Assert.True(File.Exists(root & "\S\B\同名_0002.pdf"))
         Assert.Equal({kind & "|u10|B社|件名1"}, Rows("S\B\同名_0002.pdf"))
+    End Sub
+
+    <Fact(Skip:="issue 26: after クリア, Mono raises no TextChanged when the same kind is picked (the combo's own text stays the kind); 22e7592 does not mend this")>
+    Public Sub DocReg_after_Clear_the_same_kind_shows_its_items_again_and_registers_the_next_document()
+        Dim f = NewDocReg("A社")
+        f.txb_DocName.Text = "一件目"
+        Click(f, "btn_DocReg_m_MouseClick")
+        Click(f, "btn_Clear_m_Click")   ' クリア: to the next document
+        Assert.False(f.txb_KeyItem1.Visible)
+        Choose(f.cbx_DocKind, kind)   ' the same kind again
+        Assert.True(f.txb_KeyItem1.Visible AndAlso f.txb_KeyItem2.Visible)
+        f.txb_ScanFilePath.Text = TestEnv.NewDir() & "\scan2.pdf"
+        File.WriteAllText(f.txb_ScanFilePath.Text, "%PDF-1.4")
+        f.txb_DocName.Text = "二件目"
+        f.txb_KeyItem1.Text = "B社"
+        f.txb_KeyItem2.Text = "件名2"
+        Click(f, "btn_DocReg_m_MouseClick")
+        Assert.Equal("登録しました", f.Infomsg1.Text)
+        f.Dispose()
+        Assert.Equal({kind & "|u10|A社|件名1"}, Rows("S\B\一件目.pdf"))
+        Assert.Equal({kind & "|u10|B社|件名2"}, Rows("S\B\二件目.pdf"))
     End Sub
 
     Private Const Oct As String = "本社/経理/2025年度/１０月"
@@ -185,6 +215,18 @@ Public Class DocRegTests
         f.Dispose()
         Assert.Equal({"本社\経理\2025年度\１０月\z.pdf"}, paths)
         Assert.Equal("", err)
+    End Sub
+
+    <Fact>
+    Public Sub CrtSetFile_after_a_second_browse_the_same_kind_goes_to_the_new_rows()
+        Dim f = NewCrtSetFile("a.pdf", "b.pdf")
+        Browse(f, root & "/" & Oct, DialogResult.Yes)   ' a second 参照
+        Choose(f.cbx_DocKind, kind)
+        For i = 0 To f.lbx_RegFileName.Items.Count - 1 : f.lbx_RegFileName.SetSelected(i, True) : Next
+        Click(f, "btn_fileAppend_MouseClick")
+        Dim kinds = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+        f.Dispose()
+        Assert.Equal({kind, kind}, kinds)
     End Sub
 
     Private Function NewRegSetFile() As frm_RegSetFile

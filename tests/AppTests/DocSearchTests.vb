@@ -178,6 +178,28 @@ Public Class DocSearchTests
     End Sub
 
     <Fact>
+    Public Sub Update_after_one_click_on_a_row_changes_only_the_edited_keyword()
+        Register("DS一押", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\一押A.pdf", "件名A"}, {"2024-0115-103001", "大阪商会", "S1\B1\C1\F1\一押B.pdf", "件名B"})
+        File.WriteAllLines(env & "/DS一押/項目定義_DS一押.csv", {"KeyItem1,1,取引先,T,10,H,L", "KeyItem2,1,件名,T,10,H,L"}.Concat(Enumerable.Range(3, 6).Select(Function(i) "KeyItem" & i & ",0,,T,10,H,L")), sjis)
+        Dim f = Open()
+        Search(f, "DS一押")
+        ' one click as Mono raises it: the mouse-down sets the current cell, raises CellClick, then selects the row
+        Dim grid = f.DataGridView1
+        Dim cell = grid.GetCellDisplayRectangle(1, 1, False)
+        Dim down As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+        Invoke(grid, "OnMouseDown", down)
+        Invoke(grid, "OnMouseUp", down)
+        Assert.Equal({"大阪商会", "件名B"}, {f.txb_KeyItem1.Text, f.txb_KeyItem2.Text})
+        f.txb_KeyItem1.Text = "京都商事"
+        Dialogs.Replies.Enqueue(DialogResult.Yes)
+        f.exec_Update()
+        Assert.Equal("", f.ErrMsg1.Text)
+        Assert.Equal("京都商事|件名B", Row("S1\B1\C1\F1\一押B.pdf", "tbl_KeyItem1, tbl_KeyItem2"))
+        Assert.Equal("東京商事|件名A", Row("S1\B1\C1\F1\一押A.pdf", "tbl_KeyItem1, tbl_KeyItem2"))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Move_moves_the_file_to_the_chosen_folder_and_updates_the_row()
         Register("DS移動", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\移動A.pdf"})
         Dim f = Open()
