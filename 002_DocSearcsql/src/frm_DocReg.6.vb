@@ -37,7 +37,7 @@ Partial Public Class frm_DocReg
         btn_Rtn_m.Location = btn_Rtn.Location
     End Sub
 
-    Private Sub cbx_DocKind_TextChanged(sender As Object, e As EventArgs) Handles cbx_DocKind.TextChanged
+    Private Sub cbx_DocKind_TextChanged(sender As Object, e As EventArgs) Handles cbx_DocKind.TextChanged, cbx_DocKind.SelectionChangeCommitted
         AllKeyItem_Hide()
         If cbx_DocKind.Text = "" Then Exit Sub
         Show_KeyPreview()

@@ -670,7 +670,7 @@ Partial Public Class frm_DocSearch
 
     End Sub
 
-    Private Sub cbx_DocKind_TextChanged(sender As Object, e As EventArgs) Handles cbx_DocKind.TextChanged
+    Private Sub cbx_DocKind_TextChanged(sender As Object, e As EventArgs) Handles cbx_DocKind.TextChanged, cbx_DocKind.SelectionChangeCommitted
         ' Clearing and hiding everything before showing the new kind's fields keeps the previous
         ' kind's fields and markers from staying visible. TextChanged fires on every keystroke as
         ' well as on selection.

@@ -119,7 +119,7 @@ Public Class DocRegTests
         Assert.Equal({kind & "|u10|B社|件名1"}, Rows("S\B\同名_0002.pdf"))
     End Sub
 
-    <Fact(Skip:="issue 26: after クリア, Mono raises no TextChanged when the same kind is picked (the combo's own text stays the kind); 22e7592 does not mend this")>
+    <Fact>
     Public Sub DocReg_after_Clear_the_same_kind_shows_its_items_again_and_registers_the_next_document()
         Dim f = NewDocReg("A社")
         f.txb_DocName.Text = "一件目"
