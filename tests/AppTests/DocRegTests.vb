@@ -187,14 +187,14 @@ Public Class DocRegTests
         Assert.Equal("", err)
     End Sub
 
-    Private Function NewRegSetFile() As frm_RegSetFile
+    Private Function NewRegSetFile(Optional name As String = "r") As frm_RegSetFile
         Directory.CreateDirectory(root & "/" & Oct)
-        File.WriteAllText(root & "/" & Oct & "/r1.pdf", "x")
-        File.WriteAllText(root & "/" & Oct & "/r2.pdf", "x")
+        File.WriteAllText(root & "/" & Oct & "/" & name & "1.pdf", "x")
+        File.WriteAllText(root & "/" & Oct & "/" & name & "2.pdf", "x")
         Dim tsv = TestEnv.NewDir() & "/set.tsv"   ' a registration file with its item values filled in (the header line is skipped)
         File.WriteAllLines(tsv, {kind & vbTab & "取引先" & vbTab & "件名" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "文書の格納パス",
-            kind & vbTab & "R社" & vbTab & "件名R1" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "本社\経理\2025年度\１０月\r1.pdf",
-            kind & vbTab & "S社" & vbTab & "件名R2" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "本社\経理\2025年度\１０月\r2.pdf"}, sjis)
+            kind & vbTab & "R社" & vbTab & "件名R1" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "本社\経理\2025年度\１０月\" & name & "1.pdf",
+            kind & vbTab & "S社" & vbTab & "件名R2" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "本社\経理\2025年度\１０月\" & name & "2.pdf"}, sjis)
         Dim f As New frm_RegSetFile()
         f.Show()
         f.OpenFileDialog1.FileName = tsv
@@ -213,6 +213,39 @@ Public Class DocRegTests
         f.Dispose()
         Assert.Equal({kind & "||R社|件名R1"}, Rows("本社\経理\2025年度\１０月\r1.pdf"))
         Assert.Equal({kind & "||S社|件名R2"}, Rows("本社\経理\2025年度\１０月\r2.pdf"))
+    End Sub
+
+    ''' <summary>Lets the message loop run for ms (Mono's X events, e.g. the pointer's, reach the forms).</summary>
+    Private Shared Sub Pump(ms As Integer)
+        Dim until = Now.AddMilliseconds(ms)
+        Do While Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' 登録 clicked under the real pointer, with the program's message filter in place: once it has
+    ''' registered, 登録 stays grey (Mono's mouse-leave on the hidden picture must not bring it back).
+    ''' </summary>
+    <Fact>
+    Public Sub RegSetFile_register_is_not_clickable_once_it_has_registered()
+        Dim filter As New DocSearcsql.My.MyApplication()
+        Application.AddMessageFilter(filter)
+        Dim f = NewRegSetFile("g")   ' files of its own: the rows it adds stay in the database
+        Dim away = Cursor.Position
+        Cursor.Position = f.btn_DocReg.PointToScreen(New Drawing.Point(40, 20))
+        Pump(300)
+        Dim hovered = f.btn_DocReg_m.Visible
+        Click(f, "btn_DocReg_m_MouseClick")
+        Pump(300)
+        Dim active = f.btn_DocReg.Visible OrElse f.btn_DocReg_m.Visible
+        Application.RemoveMessageFilter(filter)
+        f.Dispose()
+        Cursor.Position = away   ' the next forms open where this one was
+        Assert.True(hovered)
+        Assert.Equal("検索用データベースに追加しました", f.InfoMsg1.Text)
+        Assert.False(active)
     End Sub
 
     <Fact>

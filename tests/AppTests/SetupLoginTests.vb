@@ -234,6 +234,29 @@ Public Class SetupLoginTests
         Assert.Equal({True, True, True}, enabled)
     End Sub
 
+    ''' <summary>
+    ''' The program as it starts, the login typed a moment after its screen shows: right after it, before
+    ''' any click, the main screen is in 起動モード (検索, 登録 and チェックリスト not grey).
+    ''' </summary>
+    <Fact>
+    Public Sub The_admin_login_brings_the_main_screen_up_in_start_mode()
+        Dim main = DocSearcsql.My.MyProject.Forms.Frm_main
+        Dim grey As New List(Of Boolean)
+        AddHandler main.Shown, Sub() After(300, Sub()
+                                                    grey.AddRange({Showing(main.Pic_DocSearch_e), Showing(main.Pic_DocReg_e), Showing(main.Pic_CheckList_e)})
+                                                    Handler(main, "btn_End_m_MouseClick", main.btn_End_m, LeftClick)
+                                                End Sub)
+        Using WhenOpen(Of Frm_Syslogin)(Sub(f) After(300, Sub()
+                                                              f.txb_loginID.Text = "admin"
+                                                              f.txb_Passwd.Text = "admin"
+                                                              f.btn_Login.PerformClick()
+                                                          End Sub))
+            Call New DocSearcsql.My.MyApplication().Run(New String() {})
+        End Using
+        Assert.Equal("", main.ErrMsg1.Text)
+        Assert.Equal({False, False, False}, grey)
+    End Sub
+
     <Fact>
     Public Sub Login_refuses_an_empty_field_a_wrong_password_and_an_unknown_id()
         AddUser("i8known", "right", "利用者（一般）", "111110000")
