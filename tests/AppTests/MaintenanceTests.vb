@@ -97,6 +97,7 @@ Public Class MaintenanceTests
             form.exec_Delete()
             Assert.Equal(1, form.DataGridView1.Rows.Count)
             Assert.Equal("文書が存在しない検索データのみを削除しました", form.InfoMsg2.Text)
+            Assert.Equal("検索結果：1件", form.InfoMsg1.Text)
             Assert.False(form.grp_OpeAction.Visible)
             Assert.False(form.Grp_DocCount.Visible)
         End Using
