@@ -102,6 +102,7 @@ Partial Public Class frm_DocReg
         btn_inputfile_m.Visible = False
     End Sub
     Private Sub btn_inputfile_m_Click(sender As Object, e As EventArgs) Handles btn_inputfile_m.Click
+        ErrMsg1.Text = ""
         OpenFileDialog1.InitialDirectory = ScanFolderPath
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then txb_ScanFilePath.Text = OpenFileDialog1.FileName
     End Sub
