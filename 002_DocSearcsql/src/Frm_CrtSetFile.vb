@@ -433,6 +433,10 @@ Public Class Frm_CrtSetFile
         Try
             If cbx_DocKind.Text = "" Then
                 Exit Sub
+            ElseIf DataGridView1.Rows.Count = 0 AndAlso lbx_RegFileName.Items.Count > 0 Then
+                btn_fileAppend_active()
+                btn_allSelect_active()
+                Exit Sub
             ElseIf DataGridView1.Rows.Count = 0 Then
                 ErrMsg1.Text = "登録対象フォルダ内にファイルが存在していません"
                 Exit Sub

@@ -140,6 +140,28 @@ Public Class DocRegTests
         Assert.Equal({kind & "|u10|B社|件名2"}, Rows("S\B\二件目.pdf"))
     End Sub
 
+    <Fact>
+    Public Sub DocReg_refused_for_no_file_registers_once_the_file_is_chosen_with_Browse()
+        Dim f = NewDocReg("C社")
+        Dim scan = f.txb_ScanFilePath.Text
+        f.txb_ScanFilePath.Text = ""
+        Click(f, "btn_DocReg_MouseMove")
+        Click(f, "btn_DocReg_m_MouseClick")
+        Assert.Equal("登録ファイルが指定されていません", f.ErrMsg1.Text)
+        Click(f, "btn_DocReg_m_MouseLeave")
+        f.OpenFileDialog1.FileName = scan
+        CloseWhenShown("DialogForm", Sub(d) CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.OpenFileDialog1), Button).PerformClick(), DialogResult.OK)   ' 参照: 開く on the scan
+        Click(f, "btn_inputfile_m_Click")
+        Click(f, "btn_DocReg_MouseMove")   ' 登録 again, with no クリア
+        Dim offered = f.btn_DocReg_m.Visible
+        Click(f, "btn_DocReg_m_MouseClick")
+        Dim info = f.Infomsg1.Text
+        f.Dispose()
+        Assert.True(offered)
+        Assert.Equal("登録しました", info)
+        Assert.Equal({kind & "|u10|C社|件名1"}, Rows("S\B\C社_0001.pdf"))
+    End Sub
+
     Private Const Oct As String = "本社/経理/2025年度/１０月"
 
     ''' <summary>参照 as a person does it: Mono's folder dialog gives the folder with "/"; its boxes get the replies.</summary>
@@ -155,8 +177,9 @@ Public Class DocRegTests
         Dim f As New Frm_CrtSetFile()
         f.Show()
         Browse(f, root & "/" & Oct, DialogResult.Yes)   ' 登録先の確認: the lowest folder
-        For i = 0 To f.lbx_RegFileName.Items.Count - 1 : f.lbx_RegFileName.SetSelected(i, True) : Next
-        f.cbx_DocKind.Text = kind
+        Choose(f.cbx_DocKind, kind)   ' then 全て選択 and 一覧に追加, once the screen offers them
+        Assert.True(f.btn_allSelect.Enabled AndAlso f.btn_fileAppend.Enabled)
+        Click(f, "btn_allSelect_MouseClick")
         Click(f, "btn_fileAppend_MouseClick")
         f.txb_RegSaveFile.Text = TestEnv.NewDir() & "\set.tsv"
         f.SaveFileDialog1.FileName = f.txb_RegSaveFile.Text
