@@ -45,6 +45,11 @@ Public Class DocRegTests
         Next
     End Sub
 
+    ''' <summary>Presses 開く in the file dialog once it shows, on the name it was given.</summary>
+    Private Shared Sub OpenWhenShown(dialog As OpenFileDialog)
+        CloseWhenShown("DialogForm", Sub(d) CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick(), DialogResult.OK)
+    End Sub
+
     Private Shared Function Rows(regfilepath As String) As List(Of String)
         Dim cs = ""
         Call New stfEditConectStr.EditConectStr().ContctionStrings(TestEnv.SqlHost, cs)
@@ -150,7 +155,7 @@ Public Class DocRegTests
         Assert.Equal("登録ファイルが指定されていません", f.ErrMsg1.Text)
         Click(f, "btn_DocReg_m_MouseLeave")
         f.OpenFileDialog1.FileName = scan
-        CloseWhenShown("DialogForm", Sub(d) CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.OpenFileDialog1), Button).PerformClick(), DialogResult.OK)   ' 参照: 開く on the scan
+        OpenWhenShown(f.OpenFileDialog1)   ' 参照: 開く on the scan
         Click(f, "btn_inputfile_m_Click")
         Click(f, "btn_DocReg_MouseMove")   ' 登録 again, with no クリア
         Dim offered = f.btn_DocReg_m.Visible
@@ -263,7 +268,7 @@ Public Class DocRegTests
         Dim f As New frm_RegSetFile()
         f.Show()
         f.OpenFileDialog1.FileName = tsv
-        CloseWhenShown("DialogForm", Sub(d) CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.OpenFileDialog1), Button).PerformClick(), DialogResult.OK)   ' 参照: 開く on the given name
+        OpenWhenShown(f.OpenFileDialog1)   ' 参照: 開く on the given name
         f.GetType().GetMethod("btn_RegSaveFile_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
         Return f
     End Function
