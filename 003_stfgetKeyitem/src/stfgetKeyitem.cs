@@ -109,7 +109,7 @@ namespace stfgetKeyitem
                     string[] wk = DocKindlist[i].Split(',');
             		if (wk.Length < 2)
                     {
-						return;
+						continue;
             		}
 
                     if (DocKindName == wk[0])
@@ -140,6 +140,12 @@ namespace stfgetKeyitem
         public void GetKeyitemDef(string DocKindName ,List<string> ItemDeflist,string ItemNo, ref int Result)
         {
             Result = 0;
+            KeyDsp = "";
+            KeyName = "";
+            KeyType = "";
+            KeyWidth = "";
+            Keyime = "";
+            KeyAlign = "";
 
             try
             {

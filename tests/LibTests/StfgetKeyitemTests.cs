@@ -59,12 +59,16 @@ namespace LibTests
         [Fact]
         public void GetSetFileName_takes_the_rule_of_the_kind_or_gives_20()
         {
-            Stack(MakeEnv(), "請求書");
+            var env = MakeEnv();
+            Stack(env, "請求書");
             int r = -1;
             k.GetSetFileName("請求書", ref kinds, ref r);
             Assert.Equal(("請求_rule", 0), (k.SetFileName, r));
             k.GetSetFileName("領収書", ref kinds, ref r);
             Assert.Equal(("", 20), (k.SetFileName, r));
+            TestEnv.WriteSjis(Path.Combine(env, "文書の種類.csv"), "見積書", "請求書,請求_rule");
+            k.GetSetFileName("請求書", ref kinds, ref r);
+            Assert.Equal(("請求_rule", 0), (k.SetFileName, r));
         }
 
         [Fact]
@@ -75,6 +79,8 @@ namespace LibTests
             k.GetKeyitemDef("請求書", defs, "2", ref r);
             Assert.Equal(0, r);
             Assert.Equal(new[] { "金額", "Kingaku", "K", "8", "D", "R" }, new[] { k.KeyDsp, k.KeyName, k.KeyType, k.KeyWidth, k.Keyime, k.KeyAlign });
+            k.GetKeyitemDef("請求書", defs, "3", ref r);
+            Assert.Equal((0, "", ""), (r, k.KeyName, k.KeyType));
             k.GetKeyitemDef("請求書", defs, "", ref r);
             Assert.Equal(30, r);
             k.GetKeyitemDef("請求書", defs, "二", ref r);
