@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports DocSearcsql
 
 ''' <summary>
-''' Issue 8's jobs through the forms' own code: the set-up wizard, start-up, login, the main menu
+''' The start-up jobs through the forms' own code: the set-up wizard, start-up, login, the main menu
 ''' by rights, the settings screen, user management, the operation log and the licence check.
 ''' </summary>
 Public Class SetupLoginTests
