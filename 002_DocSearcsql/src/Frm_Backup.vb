@@ -554,6 +554,7 @@ Public Class Frm_Backup
             ErrParam1 = ex.Message
             ErrParam2 = ex.StackTrace
             PutErrlog.PutErrlog(System_Log_Folder, ErrAction, ErrParam1, ErrParam2)
+            Continuflag = "NG"
 
         End Try
     End Sub
@@ -613,6 +614,7 @@ Public Class Frm_Backup
     ''' <remarks></remarks>
     Public Sub Directory_Size(ByVal TargetDir, ByRef DspSize)
         Dim strTargetDir As String
+        DspSize = "0.00"
 
         If TargetDir = "" Then
             Exit Sub
@@ -658,8 +660,12 @@ Public Class Frm_Backup
     Public Sub Directory_FileCount(ByVal strTargetDir, ByRef FileCount)
         Dim strFileCount As Integer
         Dim strFile As String
-        ' This counts files only, not folders, across all subfolders. The path must exist, because
-        ' GetFiles throws for a missing one.
+        ' This counts files only, not folders, across all subfolders. A missing path counts as 0,
+        ' because GetFiles throws for a missing one.
+        If Not System.IO.Directory.Exists(strTargetDir) Then
+            FileCount = 0
+            Exit Sub
+        End If
         Dim strFiles() As String = System.IO.Directory.GetFiles(strTargetDir, "*", System.IO.SearchOption.AllDirectories)
         For Each strFile In strFiles
             strFileCount += 1
@@ -863,6 +869,7 @@ Public Class Frm_Backup
                           "エラー内容：" & ex.Message & vbCrLf & "エラーの対処を行ってから再度実行してください。",
                          "Create_Backupini", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' If the file cannot be opened, the whole screen is closed.
+            Continuflag = "NG"
             Me.Dispose()
             Exit Sub
         End Try
@@ -1177,7 +1184,7 @@ Public Class Frm_Backup
     ''' <remarks></remarks>
     Public Sub ExecClic()
         Dim result As DialogResult
-        ' This is cleared so that only a folder step failing during this run can stop it.
+        ' This is cleared so that only a step failing during this run can stop it.
         Continuflag = ""
         ''実行処理の確認
         If BackUpRootPath = "" Then
@@ -1204,6 +1211,9 @@ Public Class Frm_Backup
             ' folder is copied right after, so the backup first receives an incomplete
             ' RkBackup.ini. RkBackupini_Copy at the end replaces it with the finished file.
             Create_Backupini()                  ',.ini
+            If Continuflag = "NG" Then
+                Exit Sub
+            End If
             Backup_iniFolder()                  'iniフォルダを退避
             If Continuflag = "NG" Then
                 Exit Sub
@@ -1221,13 +1231,16 @@ Public Class Frm_Backup
                 Exit Sub
             End If
 
-            ' These two steps do not set Continuflag, so nothing is checked after them.
+            ' Backup_DataBase sets Continuflag when a table read fails; Backup_Storage does not.
             Backup_DataBase()                   '検索用テーブルをtsv形式で退避
+            If Continuflag = "NG" Then
+                Exit Sub
+            End If
             Backup_Storage()                    '文書格納フォルダを退避
 
             ' This sets Backup_EndTime and BkResult, which Put_Log reads next, so it has to run
             ' before Put_Log. BkResult is set to 0 on every call. The run reaches this point only
-            ' when no folder step above has set Continuflag to "NG".
+            ' when no step above has set Continuflag to "NG".
             Result_Backupini()                  ',.iniの書き込み
             Put_Log()                           'logの書き込み
             Put_OpeLog()
@@ -1485,13 +1498,22 @@ Public Class Frm_Backup
         '' SQLサーバから検索用データベース格納テーブルのレコード数を取得する
         Dim targetTable As String = "tbl_DocRegdb"
         Get_TableCount(targetTable, DocRegDBCount)
+        If Continuflag = "NG" Then
+            Exit Sub
+        End If
 
         '' SQLサーバから取得した検索用データベース格納テーブルを、tsvに書き込む
         Export_DocRegDBTable()
+        If Continuflag = "NG" Then
+            Exit Sub
+        End If
 
         '' SQLサーバから利用者情報テーブルのレコード数を取得する
         targetTable = "tbl_UserAccount"
         Get_TableCount(targetTable, UserAccountCount)
+        If Continuflag = "NG" Then
+            Exit Sub
+        End If
 
         '' SQLサーバから取得した利用者情報テーブルを、tsvに書き込む
         Export_UserAccountTable()
@@ -1520,12 +1542,13 @@ Public Class Frm_Backup
                 command.CommandText = "SELECT COUNT(*) FROM [" & Replace(CStr(targetTable), "]", "]]") & "]"
                 command.ExecuteNonQuery()
                 ' COUNT(*) returns an Integer, which reaches the caller's variable through ByRef.
-                ' On an error, only a message box appears and the caller's count keeps its
-                ' previous value.
+                ' On an error, a message box appears, Continuflag is set to "NG" and the
+                ' caller's count keeps its previous value.
                 TableCount = command.ExecuteScalar()
             End Using
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Continuflag = "NG"
         End Try
     End Sub
     Public Sub Export_DocRegDBTable()
@@ -1665,6 +1688,7 @@ Public Class Frm_Backup
             MessageBox.Show("検索用データベーステーブルの格納処理でエラーが発生しました。" & vbCrLf &
                         "エラー内容：" & ex.Message & vbCrLf &
                     "プログラムの問題が考えられます。恐れ入りますが開発元にお問い合わせ願います。", " Export_DocRegDBTable", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Continuflag = "NG"
             Exit Sub
         End Try
         '' SQLサーバから取得した検索用データベース格納テーブルを、tsvに書き込む
@@ -1820,6 +1844,7 @@ Public Class Frm_Backup
                         "エラー内容：" & ex.Message & vbCrLf & "行番号　：" & ex.StackTrace &
                     vbCrLf & vbCrLf &
                     "プログラムの問題が考えられます。恐れ入りますが開発元にお問い合わせ願います。", " Export_UserAccountTable", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Continuflag = "NG"
             Exit Sub
         End Try
 
