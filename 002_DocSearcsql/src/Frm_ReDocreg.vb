@@ -86,6 +86,7 @@ Public Class Frm_ReDocreg
 
     Dim FromDocPath As String
     Dim ToDocPath As String
+    Dim BackupDocPath As String = ""
 
     Dim log_OpeAction As String = ""
     Dim log_UserAccount As String = ""
@@ -387,6 +388,7 @@ Public Class Frm_ReDocreg
     Public Sub Move_ReDocRegFile(TargetDelFilePath)
         Infomsg1.Text = ""
         Continuflag = ""
+        BackupDocPath = ""
         Try
             ' DUSTBOX keeps only the file name, so two deleted entries with the same name share
             ' one recycle file.
@@ -426,9 +428,10 @@ Public Class Frm_ReDocreg
                     MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
                 Select Case ans1     '上書きを確認する
                     Case DialogResult.Yes
-                        ' File.Move throws when the target exists, so the old file is deleted
-                        ' first.
-                        File.Delete(ToDocPath)
+                        ' File.Move throws when the target exists, so the old file is set
+                        ' aside first and put back if the record cannot be added.
+                        BackupDocPath = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+                        File.Move(ToDocPath, BackupDocPath)
                     Case DialogResult.No
                         Infomsg1.Text = "復活処理をキャンセルしました"
                         Continuflag = "NG"
@@ -464,6 +467,8 @@ Public Class Frm_ReDocreg
             Move_ReDocRegFile(TargetDelFilePath)
             ' Stops the whole batch; rows handled earlier in this loop are already restored.
             If Continuflag = "NG" Then
+                Me.PutMasterlist.PutDBlist(DeleteFilePath, AllDeletelist)
+                Show_DeleteRec()
                 Exit Sub
             End If
             Edit_OthersDelrec(Row, log_文書の種類, log_文書名)
@@ -471,9 +476,13 @@ Public Class Frm_ReDocreg
             DB_OthersAppend(regstatus)
             If regstatus = False Then  '元データの新規追加ができなかったときは
                 File.Move(ToDocPath, FromDocPath) 'PDFファイルを元に戻して終了
+                If BackupDocPath <> "" Then File.Move(BackupDocPath, ToDocPath)
                 ErrMsg1.Text = "削除データを復活できませんでした"
+                Me.PutMasterlist.PutDBlist(DeleteFilePath, AllDeletelist)
+                Show_DeleteRec()
                 Exit Sub
             End If
+            If BackupDocPath <> "" Then File.Delete(BackupDocPath)
             Delete_Others_AllDeletelist(TargetTimeStamp, TargetDelFilePath)
             log_OpeAction = "削除データの復活"
             log_OpeParam1 = log_OpeParam1
@@ -481,7 +490,7 @@ Public Class Frm_ReDocreg
             Me.PutOpelog.PutOpelog(System_Log_Folder, log_OpeAction, log_UserAccount, log_文書の種類, log_文書名, log_OpeParam1, log_OpeParam2)
         Next
 
-        ' The TSV is rewritten once, after every selected row has been handled.
+        ' The TSV is rewritten after every selected row has been handled, or when the batch stops.
         Me.PutMasterlist.PutDBlist(DeleteFilePath, AllDeletelist)
         Show_DeleteRec()
         MessageBox.Show("データを復活しました。" & vbCrLf & "念のため、復活したデータを検索で確認してください")
@@ -644,9 +653,13 @@ Public Class Frm_ReDocreg
         Dim CopyToPDF As String
         For ix As Integer = 0 To rowless.Count - 1
             Row = rowless(ix)
-            ' Relies on the grid row index equalling the list index. Blanking instead of removing
-            ' keeps later indexes valid during this loop, and the blanks are filtered out below.
-            AllDeletelist(Row) = ""  '選択されている行を空白にする。
+            ' Entries are matched by deletion time and file path, so a sorted grid still blanks
+            ' the right ones, and the blanks are filtered out below.
+            For r As Integer = 0 To AllDeletelist.Count - 1
+                If AllDeletelist(r) <> "" AndAlso AllDeletelist(r).Split(vbTab)(0) = CStr(DataGridView1.Item(0, Row).Value) AndAlso AllDeletelist(r).Split(vbTab)(15) = CStr(DataGridView1.Item(13, Row).Value) Then
+                    AllDeletelist(r) = ""  '選択されている行を空白にする。
+                End If
+            Next
             CopyToPDF = StorageRootPath & "\DUSTBOX\" & Path.GetFileName(DataGridView1.Item(13, Row).Value)
             ' A recycle file that is already gone is skipped, and the entry is still purged.
             If File.Exists(CopyToPDF) = True Then
