@@ -47,6 +47,7 @@ Public Class Frm_Restore
     Dim TotalFileCount As Integer = 0
 
     Dim Continue_Flg As String = ""
+    Dim CopyErrFlg As Boolean = False
 
     Dim Restore_StartTime As String
     Dim Restore_EndTime As String
@@ -252,7 +253,11 @@ Public Class Frm_Restore
 
             ' Finds folders with "Backup" anywhere in the name at the drive root. Results are
             ' added without removing duplicates, so a folder found by both searches appears twice.
-            directories = System.IO.Directory.GetDirectories(cbx_BukDrives.Text, "*Backup*", System.IO.SearchOption.TopDirectoryOnly)
+            Try
+                directories = System.IO.Directory.GetDirectories(cbx_BukDrives.Text, "*Backup*", System.IO.SearchOption.TopDirectoryOnly)
+            Catch ex As IO.IOException
+                directories = New String() {}
+            End Try
             For i As Integer = 0 To directories.Count - 1
                 ' ディレクトリ名を取得する
                 Dim Backupini As String() = System.IO.Directory.GetFiles(directories(i), "RkBackup.ini", System.IO.SearchOption.AllDirectories)
@@ -358,7 +363,7 @@ Public Class Frm_Restore
             End If
 
             If buffer.StartsWith("DataFolderSize=") Then
-                If s - 11 > 0 Then
+                If s - 15 > 0 Then
                     DataFolderSize = buffer.Substring(15, s - 15)
                     lb_BukDataFileSize.Text = Math.Round(DataFolderSize, 2).ToString
                 End If
@@ -983,12 +988,18 @@ Public Class Frm_Restore
             AllDel_DocRegDB()        ' 登録DBをすべてクリア
 
             Import_DocRegDB()        ' 登録DBインポート
+            If ErrMsg1.Text <> "" Then
+                InfoMsg1.Text = "復元処理を中断しました"
+                InfoMsg1.Update()
+                Exit Sub
+            End If
         End If
 
         ' Runs after the database step, so RestoreStartTime marks the start of the folder copies,
         ' not the table reload. FileMode.Create truncates RkRestore.ini and Result_Restoreini
         ' appends to it, so this call must come first.
         Create_Restoreini()          ' RkRestore.ini を新規作成(開始日時等)
+        CopyErrFlg = False
         If chk_DocumentRoot.Checked = True Then
             Restore_Storage()            ' Backup DocumentRootフォルダを復元元の格納フォルダにコピー
         End If
@@ -1005,6 +1016,12 @@ Public Class Frm_Restore
         ' by them.
         If chk_Log.Checked = True Then
             Restore_LogFolder()             ' Backup Logフォルダを復元先のLogフォルダにコピー
+        End If
+        If CopyErrFlg = True Then
+            ErrMsg1.Text = "ファイルのコピーでエラーが発生しました"
+            InfoMsg1.Text = "復元処理を中断しました"
+            InfoMsg1.Update()
+            Exit Sub
         End If
 
         ' Sets Restore_EndTime and BkResult, which Put_Log writes next, so it must stay before
@@ -1099,6 +1116,7 @@ Public Class Frm_Restore
                 CopyDirectory(SubdirName, destDirName & System.IO.Path.GetFileName(SubdirName))
             Next
         Catch ex As System.Exception
+            CopyErrFlg = True
             MessageBox.Show(ex.ToString)
         End Try
 
