@@ -95,6 +95,7 @@ Public Class Frm_Syslogin
 
                     If ContinueFlg = "NG" Then
                         abenddispose()
+                        Exit Sub
                     Else
                         strDeEncript.DeEncryption(Passwordencript, PasswordDeEncript) '20200416
                     End If
@@ -124,10 +125,12 @@ Public Class Frm_Syslogin
             Exit Sub
         Else
             Try
+                ContinueFlg = ""
                 Search_loginID(txb_loginID.Text, Passwordencript, loginUserName, Privilege, LastUpdate)
 
                 If ContinueFlg = "NG" Then
                     abenddispose()
+                    Exit Sub
                 Else
                     strDeEncript.DeEncryption(Passwordencript, PasswordDeEncript)   '20200416
                 End If
@@ -198,6 +201,7 @@ Public Class Frm_Syslogin
                             "エラー内容：" & ex.Message & vbCrLf & vbCrLf &
                             "行番号　：" & ex.StackTrace & vbCrLf & vbCrLf &
                             "プログラムの問題が考えられます。恐れ入りますが開発元にお問い合わせ願います。", "Get_SystemCommon", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ContinueFlg = "NG"
         End Try
     End Sub
     Public Sub Get_SystemCtl_ini()
@@ -245,6 +249,9 @@ Public Class Frm_Syslogin
                 '該当データ取得と格納
                 Dim udr1 As SqlDataReader
                 udr1 = cmd.ExecuteReader()
+                For Each tbl As String() In {TBL_UserID, TBL_UserPW, TBL_UserName, TBL_UserPrivilege, TBL_UserRegDate, TBL_UserLastUpdate, TBL_UserReg, TBL_UserSearch, TBL_UserDocOpen, TBL_UserUpdate, TBL_UserMove, TBL_UserDelete, TBL_UserBackup, TBL_UserRestore, TBL_UserManager}
+                    Array.Clear(tbl, 0, tbl.Length)
+                Next
                 Dim i As Integer = 0
                 While udr1.Read()           '20200417
                     If udr1("UserID").ToString <> "" Then
