@@ -253,6 +253,7 @@ Public Class Frm_TableAllRecordDel
 
         ' sqlserver tbl_DocRegdb テーブル　レコード全件削除
         ' 接続オブジェクト
+        Try
         Using SqlConnection As New SqlClient.SqlConnection
 
             '接続文字列を指定する
@@ -261,12 +262,17 @@ Public Class Frm_TableAllRecordDel
 
             '接続を開く
             SqlConnection.Open()
-            ' There is no WHERE clause, so every row is removed. This method has no Try, so an
-            ' error from Open or ExecuteNonQuery skips the result labels below.
+            ' There is no WHERE clause, so every row is removed. An error from Open or
+            ' ExecuteNonQuery is shown and skips the result labels below.
             sqlCommand.CommandText = "DELETE FROM tbl_DocRegdb"
             'コマンドオブジェクトの実行
             sqlCommand.ExecuteNonQuery()
         End Using
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "全件削除", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            InfoMsg1.Text = ""
+            Exit Sub
+        End Try
 
 
         InfoMsg1.Text = ""
@@ -299,6 +305,7 @@ Public Class Frm_TableAllRecordDel
 
         ' sqlserver Tbl_UserAccount テーブル　レコード全件削除
         ' 接続オブジェクト
+        Try
         Using SqlConnection As New SqlClient.SqlConnection
 
             '接続文字列を指定する
@@ -311,6 +318,11 @@ Public Class Frm_TableAllRecordDel
             'コマンドオブジェクトの実行
             sqlCommand.ExecuteNonQuery()
         End Using
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "全件削除", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            InfoMsg1.Text = ""
+            Exit Sub
+        End Try
 
 
         InfoMsg1.Text = ""
