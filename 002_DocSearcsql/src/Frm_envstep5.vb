@@ -62,7 +62,7 @@ Public Class Frm_envstep5
         End Try
     End Sub
     Private Sub frm_envstep5_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If System.IO.File.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini") = True Then
+        If e.CloseReason = CloseReason.UserClosing AndAlso System.IO.Directory.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini") = True Then
             Dim r As DialogResult = MessageBox.Show("⑤動作環境セットアップを中断します" _
                                     & vbCrLf & "動作環境の設定を中断しますか？" _
                                     & vbCrLf _
@@ -213,6 +213,7 @@ Public Class Frm_envstep5
                 btn_Set_m.Visible = False
                 btn_End_m.Visible = True
             Catch ex As Exception
+                ErrMsg1.Text = ex.Message
 
             End Try
         End If
