@@ -120,6 +120,8 @@ Public Class frm_BcpExport
             '
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             'エクスポート実行
+            ' A file left from an earlier run on the same day counts only if bcp wrote it again.
+            Dim LastWrite As Date = IO.File.GetLastWriteTime(txb_Backupfilepath.Text)
             Shell(appfullname, AppWinStyle.MinimizedFocus, True)
             '
             '出力結果のファイル行数チェック
@@ -128,7 +130,7 @@ Public Class frm_BcpExport
             Master.StackDBlist(txb_Backupfilepath.Text, packMaster)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             ' An empty table also gives zero lines, so it is reported as a failed backup.
-            If packMaster.Count = 0 Then
+            If packMaster.Count = 0 OrElse IO.File.GetLastWriteTime(txb_Backupfilepath.Text) = LastWrite Then
                 Info_Backupfilepath.Text = ""
                 Err_Backupfilepath.Text = "検索用データベースのバックアップが正しく行なわれませんでした"
             Else
