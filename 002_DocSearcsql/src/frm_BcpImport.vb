@@ -119,6 +119,10 @@ Public Class frm_BcpImport
         Dim result As DialogResult
         Info_Import.Text = ""
         Errt_Importfilepath.Text = ""
+        If Continuflag = "NG" Then
+            Errt_Importfilepath.Text = "インポート処理をキャンセルしました"
+            GoTo Label_RTN
+        End If
         'インポートファイルが存在するか確認
         If System.IO.File.Exists(txb_Importfilepath.Text) = False Then
             Errt_Importfilepath.Text = "インポート用ファイルが存在しません"
@@ -136,7 +140,12 @@ Public Class frm_BcpImport
         '対象テーブル tbl_DocRegdb
         Dim targetTable As String = "tbl_DocRegdb"
         Info_ImportEx.Text = "現在のデータベース登録済件数を取得しています"
+        DocRegDBcount = -1
         Call Get_TableCount(targetTable, DocRegDBcount)
+        If DocRegDBcount < 0 Then
+            Errt_Importfilepath.Text = "インポート処理をキャンセルしました"
+            GoTo Label_RTN
+        End If
         Info_ImportEx.Text = "現在のデータベースに登録されている検索データ件数は " + DocRegDBcount.ToString + "件です"
 
         '登録件数　＜＞　インポート件数　で続行の可否を聞く
