@@ -70,6 +70,10 @@ Public Class frm_DocKindRename
 
     Private Sub btn_exec_m_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_exec_m.MouseClick
         ErrMsg1.Text = ""
+        If txb_NewDocKind.Text = "" Then
+            ErrMsg1.Text = "新しい名前が入力されていません"
+            Exit Sub
+        End If
         Dim idx As Integer
         Dim newline As String
         DocKindfile = System_Env_Folder + "\文書の種類.csv"
@@ -134,7 +138,9 @@ Public Class frm_DocKindRename
                 ' Every occurrence of the old name in the file name is replaced; RenameFile takes
                 ' a bare name, not a path.
                 FilePath = System.IO.Path.GetFileName(flist(idx).Replace(lb_CurrentDocKindName.Text, txb_NewDocKind.Text))
-                My.Computer.FileSystem.RenameFile(flist(idx), FilePath)
+                If FilePath <> System.IO.Path.GetFileName(flist(idx)) Then
+                    My.Computer.FileSystem.RenameFile(flist(idx), FilePath)
+                End If
             Next
 
             frm_SearchItemEdit.cbx_DocKind.Text = txb_NewDocKind.Text
