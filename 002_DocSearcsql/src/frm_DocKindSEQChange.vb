@@ -61,10 +61,12 @@ Public Class frm_DocKindSEQChange
 
         DocKindfile = System_Env_Folder & "\文書の種類.csv"
 
-        ' Any read error is swallowed, leaving the list box with whatever was added before it.
+        ' On a read error a message is shown and saving is turned off, so a partial list is not written back.
         Try
 
             Master.StackDBlist(DocKindfile, DocKindlist)
+            ' A locked file raises nothing here and leaves the list empty, so saving is turned off then too.
+            If DocKindlist.Count = 0 Then btn_SaveDocKind_m.Enabled = False
 
             For Each readData As String In DocKindlist
                 Dim field As String() = readData.Split(","c)
@@ -72,7 +74,9 @@ Public Class frm_DocKindSEQChange
             Next
 
         Catch ex As Exception
-
+            InfoMsg1.Text = "文書の種類の読み込みに失敗しました"
+            btn_SaveDocKind_m.Enabled = False
+            MessageBox.Show(ex.Message, "文書の種類", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
