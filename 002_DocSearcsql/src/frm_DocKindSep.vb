@@ -190,6 +190,7 @@ Public Class frm_DocKindSep
         ' With Maximum equal to the record count, Value = i + 1 reaches Maximum on the last
         ' record. An empty file gives 0 and skips the loop.
         ProgressBar1.Maximum = DocRegBackuplist.Count
+        btn_Exec_m.Enabled = False
 
         For i As Integer = 0 To DocRegBackuplist.Count - 1
 
@@ -198,9 +199,11 @@ Public Class frm_DocKindSep
             ' after this loop. The grid stays cleared and the progress bar stops part way.
             If datas.Length <> 14 Then
                 ErrMsg1.Text = "分割対象ファイルの項目数が14以外のため処理を中断します。"
+                btn_Exec_m.Enabled = True
                 Exit Sub
             End If
 
+            datalen = 99
             For j As Integer = 0 To DocKindlist.Count - 1
 
                 ' 99 is the "no match" marker. It must stay outside 0–19 so that an unmatched
@@ -268,6 +271,7 @@ Public Class frm_DocKindSep
             Application.DoEvents()
 
         Next
+        btn_Exec_m.Enabled = True
 
         'DataGridView設定
         Dim DocCountlist As List(Of String)
