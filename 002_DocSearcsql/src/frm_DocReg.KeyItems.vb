@@ -411,15 +411,16 @@ Partial Public Class frm_DocReg
                                           "書庫フォルダ： " & Cbx_SyokoName.Text & " を作成しますか？" & vbCrLf &
                     "「はい」を応答すると、書庫フォルダを作成します。", "確認", MessageBoxButtons.YesNo,
                                           MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
-                ' Only an explicit No skips creation. Creation errors are swallowed, and ErrMsg1
-                ' then keeps its earlier text. Because this runs on every MouseLeave, the prompt
+                ' Only an explicit No skips creation. Creation errors are logged and shown in
+                ' ErrMsg1. Because this runs on every MouseLeave, the prompt
                 ' repeats each time the pointer leaves while the folder is missing.
                 If answer <> DialogResult.No Then
                     Try
                         System.IO.Directory.CreateDirectory(wkKanriFolder)
                         ErrMsg1.Text = ""
                     Catch ex As Exception
-
+                        ErrMsg1.Text = "書庫フォルダの作成に失敗しました"
+                        PutErrlog.PutErrlog(System_Log_Folder, "Cbx_SyokoName_MouseLeave", ex.Message, ex.StackTrace)
                     End Try
                 End If
             End If
@@ -448,13 +449,14 @@ Partial Public Class frm_DocReg
                     "「はい」を応答すると、キャビネットフォルダを作成します。", "確認", MessageBoxButtons.YesNo,
                                           MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 ' Same rule as the archive handler: any answer other than No creates the folder,
-                ' and failures are ignored.
+                ' and failures are logged and shown in ErrMsg1.
                 If answer <> DialogResult.No Then
                     Try
                         System.IO.Directory.CreateDirectory(wkKanriFolder)
                         ErrMsg1.Text = ""
                     Catch ex As Exception
-
+                        ErrMsg1.Text = "キャビネットフォルダの作成に失敗しました"
+                        PutErrlog.PutErrlog(System_Log_Folder, "cbx_CabinetName_MouseLeave", ex.Message, ex.StackTrace)
                     End Try
                 End If
             End If
@@ -494,13 +496,14 @@ Partial Public Class frm_DocReg
                     "「はい」を応答すると、フォルダを作成します。", "確認", MessageBoxButtons.YesNo,
                                           MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 ' Same rule as the archive handler: any answer other than No creates the folder,
-                ' and failures are ignored.
+                ' and failures are logged and shown in ErrMsg1.
                 If answer <> DialogResult.No Then
                     Try
                         System.IO.Directory.CreateDirectory(wkKanriFolder)
                         ErrMsg1.Text = ""
                     Catch ex As Exception
-
+                        ErrMsg1.Text = "フォルダの作成に失敗しました"
+                        PutErrlog.PutErrlog(System_Log_Folder, "cbx_FolderName_MouseLeave", ex.Message, ex.StackTrace)
                     End Try
                 End If
             End If
