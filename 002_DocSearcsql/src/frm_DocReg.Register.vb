@@ -46,6 +46,7 @@ Partial Public Class frm_DocReg
             End If
             If bunkatu(z).StartsWith("[") Then Me.stfEditFname.EditDocKind(cbx_DocKind.Text, EditCvtFname)
             If bunkatu(z).StartsWith("%") Then
+                ItemContent = ""
                 EditKeyItem(cbx_DocKind.Text, bunkatu(z), KeyType, ItemContent)
                 If ErrMsg1.Text <> "" Then Exit Sub
                 EditCvtFname = ItemContent
@@ -143,9 +144,13 @@ Partial Public Class frm_DocReg
 
         If KeyType = "D" Then
             If ItemContent <> "" Then
-                ' DateTime.Parse uses the current culture and throws on text it cannot read, and
-                ' nothing here catches that. The result is eight digits: year, month, day.
-                Dim myDate As DateTime = DateTime.Parse(ItemContent)
+                ' DateTime.TryParse uses the current culture. Text it cannot read sets an error
+                ' message. The result is eight digits: year, month, day.
+                Dim myDate As DateTime
+                If DateTime.TryParse(ItemContent, myDate) = False Then
+                    ErrMsg1.Text = "日付の形式が正しくありません"
+                    Exit Sub
+                End If
                 ItemContent = myDate.ToString("yyyyMMdd")
             End If
         End If
@@ -590,16 +595,6 @@ Partial Public Class frm_DocReg
 
             deletefile = ""
 
-            ' When chk_eDocSave is unchecked, the scanned source is removed after the copy. A
-            ' failed delete is ignored, and deletefile keeps the path.
-            If chk_eDocSave.Checked = False Then
-                deletefile = txb_ScanFilePath.Text
-                Try
-                    File.Delete(txb_ScanFilePath.Text)
-                Catch ex As Exception
-                End Try
-            End If
-
             Dim StrParam As String
             ' This gives the path below the root, e.g. root\A\B\x.pdf becomes A\B\x.pdf. The
             ' database row and the checks below use this form.
@@ -613,8 +608,19 @@ Partial Public Class frm_DocReg
             If myError <> 0 Then
                 If File.Exists(StorageRootPath & "\" & StrParam) = True Then
                     File.Delete(StorageRootPath & "\" & StrParam)
-                    Exit Sub
                 End If
+                ErrMsg1.Text = "データベースに登録できませんでした"
+                Exit Sub
+            End If
+
+            ' When chk_eDocSave is unchecked, the scanned source is removed after the insert. A
+            ' failed delete is ignored, and deletefile keeps the path.
+            If chk_eDocSave.Checked = False Then
+                deletefile = txb_ScanFilePath.Text
+                Try
+                    File.Delete(txb_ScanFilePath.Text)
+                Catch ex As Exception
+                End Try
             End If
 
             Dim outResult As Boolean
