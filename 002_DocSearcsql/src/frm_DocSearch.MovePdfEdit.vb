@@ -100,6 +100,9 @@ Partial Public Class frm_DocSearch
             End If
 
             MoveNewFilePath = StorageRootPath & "\" & MoveToDirectoryName & "\" & System.IO.Path.GetFileName(DataGridView1.Item(14, rowindex).Value)
+            If String.Compare(CurrentFilePath, MoveNewFilePath, True) = 0 Then
+                Continue For
+            End If
             '移動先フォルダが存在しない場合には処理をやめてこのままDataGrvevIew１を表示
             If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(MoveNewFilePath)) = False Then
                 MessageBox.Show("移動先のフォルダ " & System.IO.Path.GetDirectoryName(MoveNewFilePath) & "がありません" & vbCrLf & "移動先のフォルダを確認してください" & vbCrLf & vbCrLf & "移動処理は行われません", "移動先フォルダの確認", MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -378,10 +381,10 @@ TestOpen:
                 If IsNumeric(txb_KeyItem3.Text) = False Then
                     Continue For
                 End If
-                ' A key item that is not an integer throws here. The message box is shown, and
-                ' rows not yet reached are not copied back.
-                ixKI2 = Integer.Parse(szKI2(rn1))
-                ixKI3 = Integer.Parse(szKI3(rn1))
+                ' A row whose key item is not an integer is skipped.
+                If Integer.TryParse(szKI2(rn1), ixKI2) = False OrElse Integer.TryParse(szKI3(rn1), ixKI3) = False Then
+                    Continue For
+                End If
                 ' A row is kept when its KeyItem2 is at least the first box and its KeyItem3 is at
                 ' most the second. With 100 and 200, a row with 150/180 is kept and a row with
                 ' 90/180 is dropped.
@@ -509,8 +512,8 @@ TestOpen:
 
         ElseIf ans = DialogResult.No Then
             InfoMsg1.Text = "修正処理をキャンセルしました"
-            ' Continuflag tells the caller the change was cancelled. A successful run does not
-            ' reset it.
+            ' Continuflag tells the caller the change was cancelled. A successful run leaves it
+            ' as "".
             Continuflag = "NG"
             Exit Sub
         End If
@@ -525,7 +528,12 @@ TestOpen:
         For i As Integer = 0 To rowindexList.Count - 1
             rowindex = rowindexList(i)
             '更新SQL実行
+            Continuflag = ""
             Call dbUpdate_DocKind(rowindex)
+            If Continuflag = "NG" Then
+                ErrMsg1.Text = "エラーが発生したため文書の種類の変更は行われませんでした"
+                Exit Sub
+            End If
             '更新データで表のデータを更新
             DataGridView1.Item(1, rowindex).Value = cbx_DocKind.Text
         Next
@@ -556,6 +564,7 @@ TestOpen:
         Catch ex As Exception
 
             MessageBox.Show("文書の種類の変更処理でエラーが発生しました。" & vbCrLf & "エラー内容：" & ex.Message & vbCrLf & "エラーの対処を行ってから再度実行してください。", "dbUpdate_DocKind", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Continuflag = "NG"
             ErrAction = "dbUpdate_DocKind"
             ErrParam1 = ex.Message
             ErrParam2 = ex.StackTrace
