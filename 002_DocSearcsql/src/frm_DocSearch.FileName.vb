@@ -127,6 +127,9 @@ Partial Public Class frm_DocSearch
             CheckKinsokuStr.ReplaceStr(txb_DocName.Text, PreERR, ReplaceResult)
             If ReplaceResult = True Then
                 txb_DocName.Text = PreERR
+            Else
+                Continuflag = "NG"
+                Return
             End If
         ElseIf res = DialogResult.No Then
             Continuflag = "NG"
@@ -192,6 +195,7 @@ Partial Public Class frm_DocSearch
                 stfEditFname.EditDocKind(cbx_DocKind.Text, CvtFname)
             End If
             If SplitName(i).StartsWith("%") Then  '項目セットの場合
+                EditItemContent = ""
                 EditKeyItem(cbx_DocKind.Text, SplitName(i), EditKeyType, EditItemContent)
                 ' ErrMsg1 was cleared at the start, so any text here was set by EditKeyItem.
                 If ErrMsg1.Text <> "" Then
@@ -292,12 +296,15 @@ Partial Public Class frm_DocSearch
                     End If
                 End If
             Next
-            ' Date items are reformatted as yyyyMMdd. DateTime.Parse reads the text using the
+            ' Date items are reformatted as yyyyMMdd. DateTime.TryParse reads the text using the
             ' current culture.
             If KeyType = "D" Then
                 If ItemContent <> "" Then
                     Dim dtime As DateTime
-                    dtime = DateTime.Parse(ItemContent)
+                    If Not DateTime.TryParse(ItemContent, dtime) Then
+                        ErrMsg1.Text = "日付の形式が正しくありません"
+                        Return
+                    End If
                     ItemContent = dtime.ToString("yyyyMMdd")
                 End If
             End If
