@@ -64,7 +64,7 @@ Partial Public Class frm_DocSearch
             DataGridView1.Size = New Size(SplitContainer1.Panel2.Size.Width - 60, currentFormHeight - 112)
             ' This needs at least 15 grid columns. With a Panel2 width of 900, the grid becomes
             ' 840 wide and this column 500.
-            DataGridView1.Columns(14).Width = SplitContainer1.Panel2.Size.Width - 400
+            DataGridView1.Columns(14).Width = Math.Max(DataGridView1.Columns(14).MinimumWidth, SplitContainer1.Panel2.Size.Width - 400)
             btn_PdfEdit.Location = New Point(35, SplitContainer1.Panel2.Size.Height - 160)
             btn_PdfEdit_m.Location = New Point(35, SplitContainer1.Panel2.Size.Height - 160)
             btn_PdfEdit_e.Location = New Point(35, SplitContainer1.Panel2.Size.Height - 160)
@@ -197,7 +197,9 @@ Partial Public Class frm_DocSearch
                 cbx_DocKind.Items.Add(docks(0))
             Next
         Catch ex As Exception
-            Exit Sub
+            MessageBox.Show("文書の種類.csvの読込処理でエラーが発生しました。" & vbCrLf &
+                            "エラー内容：" & ex.Message,
+                            "Stack_DocKind", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
