@@ -178,6 +178,7 @@ Partial Public Class frm_DocSearch
         ' The check passes if any one input or saved key item is non-empty. Text made only of
         ' spaces counts as given.
         str = cbx_StorageName.Text & Cbx_SyokoName.Text & cbx_CabinetName.Text & cbx_FolderName.Text &
+              txb_DocName.Text &
               cbx_DocKind.Text &
               txb_DocRegDateS.Text &
               txb_DocRegDateE.Text &
@@ -432,7 +433,8 @@ Partial Public Class frm_DocSearch
         文書名 = 文書名.Replace("　", " ")
         ' Full-width spaces are turned into half-width ones first, so both kinds of space split
         ' the input into words.
-        Dim searchWord() As String = 文書名.Split(" ")
+        Dim searchWord() As String = 文書名.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+        If searchWord.Length = 0 Then Exit Sub
 
         '文書名をひとつのキーワードとして検索する
         If CrtCommand = "" Then
@@ -482,7 +484,7 @@ Partial Public Class frm_DocSearch
         If 町名 = "" And 町名 = "" Then
         Else
             町名 = 町名.Replace("　", " ")
-            Dim searchWord() As String = 町名.Split(" ")
+            Dim searchWord() As String = 町名.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
             'キーワード検索をひとつのANDとしてコマンドを追加する
 
@@ -521,7 +523,7 @@ Partial Public Class frm_DocSearch
         If 字名 = "" And 字名 = "" Then
         Else
             字名 = 字名.Replace("　", " ")
-            Dim searchWord() As String = 字名.Split(" ")
+            Dim searchWord() As String = 字名.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
             'キーワード検索をひとつのANDとしてコマンドを追加する
 
