@@ -47,6 +47,9 @@ Partial Public Class frm_EvtSet
         Else
             ' SystemCommon.iniが存在しないので初期値で作成する
             Default_Systemcommon_ini()
+            If Me.IsDisposed Then
+                Exit Sub
+            End If
             ' 基本設定ファイル(SystemCommon.ini)からSystem環境情報を取得する
             Get_SystemCommon()
         End If
@@ -58,6 +61,9 @@ Partial Public Class frm_EvtSet
         Else
             ' 初期化情報をデフォルト値にする
             Default_RkSystemCtl_ini()
+            If Me.IsDisposed Then
+                Exit Sub
+            End If
             ' SystemCtl.iniから設定情報を取得する
             Get_SystemCtl_ini()
         End If
@@ -625,6 +631,9 @@ Update_Error:
 
         Call Put_SystemCommon()
         Call Put_SystemCtl()
+        If Me.IsDisposed Then
+            Exit Sub
+        End If
 
         Call Put_保守開始日()
 
