@@ -327,14 +327,18 @@ Partial Public Class frm_EvtSet
     End Sub
 
     Private Sub btn_EditPgmEx_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_EditPgmEx.MouseClick
-        ' Precondition: the box holds a program path, because Start throws on an empty file name.
+        ' Start throws on an empty or unknown program path; that is reported in ErrMsg1.
         ' SynchronizingObject runs process events such as Exited on this form's thread, and
         ' EnableRaisingEvents is needed for Exited to fire at all.
         Dim p As System.Diagnostics.Process = New System.Diagnostics.Process()
         p.StartInfo.FileName = txb_PdfEditPgmPath.Text
         p.SynchronizingObject = Me
         p.EnableRaisingEvents = True
-        p.Start()
+        Try
+            p.Start()
+        Catch ex As Exception
+            ErrMsg1.Text = "プログラムが見つかりません"
+        End Try
     End Sub
 
     Private Sub btn_BackUpRootPath_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_BackUpRootPath.MouseClick
