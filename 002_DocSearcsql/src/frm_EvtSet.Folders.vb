@@ -115,6 +115,7 @@ Partial Public Class frm_EvtSet
                 Directory.Delete(TargetPath)
                 lb_CreateFolder.Text = "フォルダを削除しました"
             Catch ex As Exception
+                lb_RegPathErr.Text = "フォルダを削除できませんでした：" + ex.Message
             End Try
         End If
     End Sub
