@@ -149,6 +149,7 @@ Public Class frm_IDManager
                             & "行番号　：" & ex.StackTrace & vbCrLf & vbCrLf _
                             & "プログラムの問題が考えられます。恐れ入りますが開発元にお問い合わせ願います。",
                             "Get_SystemCommon", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Continuflag = "NG"
         End Try
 
     End Sub
@@ -396,7 +397,9 @@ Public Class frm_IDManager
             Call Check_InputData()
             If ErrMsg1.Text <> "" Then Exit Sub
 
+            Continuflag = ""
             Call Insert_UserAccount()
+            If Continuflag = "NG" Then Exit Sub
             Call Update_Datagridview()
             Call Edit_log_OpeParam1(log_OpeParam1)      '操作ログ詳細情報１の編集
             log_OpeAction = "利用者情報登録"
@@ -753,7 +756,9 @@ Public Class frm_IDManager
             Call Check_InputData()
             If ErrMsg1.Text <> "" Then Exit Sub
 
+            Continuflag = ""
             Call Update_UserAccount()
+            If Continuflag = "NG" Then Exit Sub
             Call Update_Datagridview()
 
             Call Edit_log_OpeParam1(log_OpeParam1)      '操作ログ詳細情報１の編集
@@ -779,8 +784,8 @@ Public Class frm_IDManager
         End Try
     End Sub
     ''' <summary>
-    ''' Errors are shown here and not passed on, so UpdateExecClic still refreshes the grid and
-    ''' writes the log.
+    ''' Errors are shown here and not rethrown. They mark Continuflag as NG, so UpdateExecClic
+    ''' skips the grid refresh and the log.
     ''' </summary>
     Public Sub Update_UserAccount()
         Try
@@ -839,7 +844,10 @@ Public Class frm_IDManager
                 cmd.Parameters.AddWithValue("@Restore", CStr(TrnRestore))
                 cmd.Parameters.AddWithValue("@Management", CStr(TrnManagement))
 
-                cmd.ExecuteNonQuery()
+                If cmd.ExecuteNonQuery() = 0 Then
+                    ErrMsg1.Text = txb_loginID.Text & "の更新対象が見つかりません"
+                    Continuflag = "NG"
+                End If
 
             End Using
         Catch ex As Exception
@@ -847,6 +855,7 @@ Public Class frm_IDManager
                             & "エラー内容：" & ex.Message & vbCrLf _
                             & "エラーの対処を行ってから再度実行してください",
                             "UPDATE Exception", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Continuflag = "NG"
 
 
         End Try
@@ -896,6 +905,7 @@ Public Class frm_IDManager
                 Dim log_OpeActjp As String      '操作項目（日本語）
                 Dim log_DocKindjp As String      '文書種類（日本語）
 
+                Continuflag = ""
                 Call Delete_UserAccount()
                 ' On failure Delete_UserAccount has already shown the error. The grid and the
                 ' operation log are left untouched.
