@@ -85,8 +85,8 @@ Public Class frm_Opelog
         DataGridView1.Size = New Size(frmW - 40, frmH - 187)
         ' Columns(n) indexes by creation order, so this still targets the detail columns after the
         ' user reorders them. At form width 1280 each is 300 wide.
-        DataGridView1.Columns(7).Width = frmW - 980
-        DataGridView1.Columns(8).Width = frmW - 980
+        DataGridView1.Columns(7).Width = Math.Max(DataGridView1.Columns(7).MinimumWidth, frmW - 980)
+        DataGridView1.Columns(8).Width = Math.Max(DataGridView1.Columns(8).MinimumWidth, frmW - 980)
     End Sub
 
     Public Sub Clear_Field()
@@ -287,7 +287,7 @@ Public Class frm_Opelog
         Dim i As Integer
         For i = 0 To UserAccountCount - 1
 
-            cbx_LoginID.Items.Add(TBL_UserID(i))
+            If TBL_UserID(i) IsNot Nothing Then cbx_LoginID.Items.Add(TBL_UserID(i))
 
         Next
 
