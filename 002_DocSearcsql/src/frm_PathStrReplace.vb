@@ -26,8 +26,8 @@ Public Class frm_PathStrReplace
         ' The grid follows the form size. At a width of 1264 the grid is 1134 wide and each column
         ' is 534.
         Me.DataGridView1.Size = New System.Drawing.Size(f_width - 130, f_height - 290)
-        Me.DataGridView1.Columns(0).Width = f_width - 730
-        Me.DataGridView1.Columns(1).Width = f_width - 730
+        Me.DataGridView1.Columns(0).Width = Math.Max(Me.DataGridView1.Columns(0).MinimumWidth, f_width - 730)
+        Me.DataGridView1.Columns(1).Width = Math.Max(Me.DataGridView1.Columns(1).MinimumWidth, f_width - 730)
     End Sub
     Private Sub frm_R3DirRename_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Me.ActiveControl = Nothing
@@ -154,7 +154,7 @@ Public Class frm_PathStrReplace
             ' Every line must split into exactly 14 tab fields. One bad line stops the run before
             ' anything is written, leaving only the rows already added to the grid.
             If mrecord.Length <> 14 Then
-                ErrMsg1.Text = "置換対象ファイルの項目数が14以外　Len=" + mrecord.Length.ToString + " レコード位置s=" + (i + 1.ToString)
+                ErrMsg1.Text = "置換対象ファイルの項目数が14以外　Len=" + mrecord.Length.ToString + " レコード位置s=" + (i + 1).ToString
                 Exit Sub
             End If
             ' Comparing lengths after removing the search text tests whether field 13 contains it.
