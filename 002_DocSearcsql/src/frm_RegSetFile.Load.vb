@@ -60,6 +60,7 @@ Partial Public Class frm_RegSetFile
         cbx_DocKind.Text = ""
         lbx_RegFileName.Items.Clear()
         DataGridView1.Rows.Clear()
+        btn_DocReg_grayout()
         lb_RegFileName_Count.Text = ""
         lb_dgvrow_Count.Text = ""
         ' Column 0 stays in view while the grid scrolls sideways. It must be set again after every
@@ -305,6 +306,7 @@ Partial Public Class frm_RegSetFile
             ' it blank.
             InfoMsg1.Text = "[登録]ボタンで一覧に表示されているキーワードをデータベースに登録します"
         Catch ex As Exception
+            Me.Cursor = System.Windows.Forms.Cursors.Default
             ' The stack trace is shown under the 行番号 label.
             MessageBox.Show("文書格納フォルダ参照処理でエラーが発生しました。" + vbCrLf + "エラー内容：" + ex.Message + vbCrLf + vbCrLf +
                                "行番号　：" + ex.StackTrace + vbCrLf + vbCrLf +
