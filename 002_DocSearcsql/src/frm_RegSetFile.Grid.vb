@@ -353,6 +353,11 @@ Partial Public Class frm_RegSetFile
             Else
                 btn_fileDelete_active()
             End If
+            If Errmsg1.Text <> "" OrElse DataGridView1.Rows.Count = 0 Then
+                btn_DocReg_grayout()
+            Else
+                btn_DocReg_Active()
+            End If
 
         Catch ex As Exception
             MessageBox.Show("登録対象文書の一覧追加処理でエラーが発生しました。" & vbCrLf &
