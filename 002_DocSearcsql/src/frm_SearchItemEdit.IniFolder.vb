@@ -300,6 +300,10 @@ Label_Reset:
         For i = 0 To DocKindlist.Count - 1
             DocKind_doclist.Add(DocKindlist(i))
             DocKindVal = DocKindlist(i).Split(",")
+            If DocKindVal(0) = DocKind_copy Then
+                ErrMsg1.Text = "文書の種類 " & DocKind_copy & " は既に存在します"
+                Exit Sub
+            End If
             ' Each row is "name[,field[,field]]". The copy row is added right after its source
             ' row, so the copy sits next to it in the list.
             If DocKindVal(0) = cbx_DocKind.Text Then
@@ -350,6 +354,7 @@ Label_Reset:
             ErrNum = cbx_DocKind.FindString(DocKind_copy)
             cbx_DocKind.SelectedIndex = ErrNum
         Catch ex As Exception
+            ErrMsg1.Text = ex.Message
         End Try
     End Sub
 
@@ -358,6 +363,9 @@ Label_Reset:
         DocKindAction = "Delete"
         Dim SelectedCount As Integer
         Call Search_DocKind(cbx_DocKind.Text, SelectedCount)
+        If SelectedCount < 0 Then
+            Exit Sub
+        End If
         ' A type with any registered documents in tbl_DocRegdb cannot be deleted, which keeps
         ' those rows' type names valid.
         If SelectedCount > 0 Then
@@ -378,7 +386,7 @@ Label_Reset:
     End Sub
     ''' <summary>
     ''' Counts matching rows one by one and adds them to SelectedCount. On a query failure the
-    ''' message is shown and SelectedCount keeps the value it came in with.
+    ''' message is shown and SelectedCount is set to -1.
     ''' </summary>
     Public Sub Search_DocKind(DocKind, ByRef SelectedCount)
         Try
@@ -405,6 +413,7 @@ Label_Reset:
             End Using
         Catch ex As Exception
             MsgBox(ex.Message)
+            SelectedCount = -1
         End Try
     End Sub
     Public Sub Delete_DocKind()
@@ -450,6 +459,7 @@ Label_Reset:
             System.IO.Directory.Delete(System_Env_Folder & "\" & cbx_DocKind.Text)
 
         Catch ex As Exception
+            ErrMsg1.Text = ex.Message
         End Try
     End Sub
 
@@ -457,6 +467,9 @@ Label_Reset:
         DocKindAction = "Rename"
         Dim SelectedCount As Integer
         Call Search_DocKind(cbx_DocKind.Text, SelectedCount)
+        If SelectedCount < 0 Then
+            Exit Sub
+        End If
         ' Renaming is blocked for the same reason as deletion.
         If SelectedCount > 0 Then
             ErrMsg1.Text = "文書の種類が " & cbx_DocKind.Text & " の検索データが既に" & SelectedCount.ToString & "件存在するため変更できません"
