@@ -113,7 +113,8 @@ Partial Public Class frm_SearchItemEdit
                     imeMode8 = ar(5)
                     TextAlign8 = ar(6)
                 Catch ex As Exception
-
+                    ErrMsg1.Text = "項目定義ファイルの形式が正しくないためプレビューを表示できません"
+                    Exit Sub
                 End Try
 
                 ' Each name goes to both the editable box and the label, so the two always match
