@@ -68,6 +68,7 @@ Partial Public Class frm_SearchItemEdit
 
         If System.IO.File.Exists(SysComPath & "\SystemCtl.ini") = False Then
             ErrMsg1.Text = "「環境設定」ボタンから動作環境の設定を行ってください"
+            continueflag = "NG"
             Exit Sub
         End If
 
@@ -111,7 +112,9 @@ Partial Public Class frm_SearchItemEdit
                 cbx_DocKind.Items.Add(stArrayData(0))
             Next
         Catch ex As Exception
-
+            MessageBox.Show("文書の種類.csvの読込処理でエラーが発生しました。" & vbCrLf &
+                            "エラー内容：" & ex.Message,
+                            "Stack_DocKind", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
 
     End Sub
