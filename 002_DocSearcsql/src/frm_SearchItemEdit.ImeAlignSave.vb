@@ -539,7 +539,7 @@ endhandl:
             ' An empty count is allowed and skips the range check. A filled one must be numeric
             ' and from 1 to 24, the same rule for all eight rows.
             If txb_chr1.Text <> "" Then
-                If Not IsNumeric(txb_chr1.Text) Then
+                If Not Integer.TryParse(txb_chr1.Text, Nothing) Then
                     ErrMsg1.Text = "項目名１の文字数が数値ではありません"
                     Exit Sub
                 Else
@@ -572,7 +572,7 @@ endhandl:
                 Exit Sub
             End If
             If txb_chr2.Text <> "" Then
-                If Not IsNumeric(txb_chr2.Text) Then
+                If Not Integer.TryParse(txb_chr2.Text, Nothing) Then
                     ErrMsg1.Text = "項目名２の文字数が数値ではありません"
                     Exit Sub
                 Else
@@ -604,7 +604,7 @@ endhandl:
                 Exit Sub
             End If
             If txb_chr3.Text <> "" Then
-                If Not IsNumeric(txb_chr3.Text) Then
+                If Not Integer.TryParse(txb_chr3.Text, Nothing) Then
                     ErrMsg1.Text = "項目名３の文字数が数値ではありません"
                     Exit Sub
                 Else
@@ -636,7 +636,7 @@ endhandl:
                 Exit Sub
             End If
             If txb_chr4.Text <> "" Then
-                If Not IsNumeric(txb_chr4.Text) Then
+                If Not Integer.TryParse(txb_chr4.Text, Nothing) Then
                     ErrMsg1.Text = "項目名４の文字数が数値ではありません"
                     Exit Sub
                 Else
@@ -668,7 +668,7 @@ endhandl:
                 Exit Sub
             End If
             If txb_chr5.Text <> "" Then
-                If Not IsNumeric(txb_chr5.Text) Then
+                If Not Integer.TryParse(txb_chr5.Text, Nothing) Then
                     ErrMsg1.Text = "項目名５の文字数が数値ではありません"
                     Exit Sub
                 Else
@@ -700,7 +700,7 @@ endhandl:
                 Exit Sub
             End If
             If txb_chr6.Text <> "" Then
-                If Not IsNumeric(txb_chr6.Text) Then
+                If Not Integer.TryParse(txb_chr6.Text, Nothing) Then
                     ErrMsg1.Text = "項目名６の文字数が数値ではありません"
                     Exit Sub
                 Else
@@ -732,7 +732,7 @@ endhandl:
                 Exit Sub
             End If
             If txb_chr7.Text <> "" Then
-                If Not IsNumeric(txb_chr7.Text) Then
+                If Not Integer.TryParse(txb_chr7.Text, Nothing) Then
                     ErrMsg1.Text = "項目名７の文字数が数値ではありません"
                     Exit Sub
                 Else
@@ -764,7 +764,7 @@ endhandl:
                 Exit Sub
             End If
             If txb_chr8.Text <> "" Then
-                If Not IsNumeric(txb_chr8.Text) Then
+                If Not Integer.TryParse(txb_chr8.Text, Nothing) Then
                     ErrMsg1.Text = "項目名８の文字数が数値ではありません"
                     Exit Sub
                 Else
