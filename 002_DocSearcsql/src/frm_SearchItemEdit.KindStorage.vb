@@ -26,7 +26,7 @@ Partial Public Class frm_SearchItemEdit
             Dim stT As StreamReader = Nothing
             Try
                 '34.ファイルをオープン
-                Dim objFS As New FileStream(FileName, FileMode.Open)
+                Dim objFS As New FileStream(FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 ' The value files are read as Shift-JIS. Files saved in another encoding would
                 ' show garbled names.
                 stT = New StreamReader(objFS, System.Text.Encoding.GetEncoding("shift_jis"))
@@ -70,7 +70,7 @@ Partial Public Class frm_SearchItemEdit
             Dim stT2 As StreamReader = Nothing
             Try
                 '34.ファイルをオープン
-                Dim objFS2 As New FileStream(FileName2, FileMode.Open)
+                Dim objFS2 As New FileStream(FileName2, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 stT2 = New StreamReader(objFS2, System.Text.Encoding.GetEncoding("shift_jis"))
                 '37.CSVファイルから１行読み込む
             Catch ex As IOException
@@ -105,7 +105,7 @@ Partial Public Class frm_SearchItemEdit
             Dim stT3 As StreamReader = Nothing
             Try
                 '34.ファイルをオープン
-                Dim objFS3 As New FileStream(FileName3, FileMode.Open)
+                Dim objFS3 As New FileStream(FileName3, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 stT3 = New StreamReader(objFS3, System.Text.Encoding.GetEncoding("shift_jis"))
                 '37.CSVファイルから１行読み込む
             Catch ex As IOException
@@ -141,7 +141,7 @@ Partial Public Class frm_SearchItemEdit
             Dim stT4 As StreamReader = Nothing
             Try
                 '34.ファイルをオープン
-                Dim objFS4 As New FileStream(FileName4, FileMode.Open)
+                Dim objFS4 As New FileStream(FileName4, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 stT4 = New StreamReader(objFS4, System.Text.Encoding.GetEncoding("shift_jis"))
                 '37.CSVファイルから１行読み込む
             Catch ex As IOException
@@ -179,7 +179,7 @@ Partial Public Class frm_SearchItemEdit
             Dim stT5 As StreamReader = Nothing
             Try
                 '34.ファイルをオープン
-                Dim objFS5 As New FileStream(FileName5, FileMode.Open)
+                Dim objFS5 As New FileStream(FileName5, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 stT5 = New StreamReader(objFS5, System.Text.Encoding.GetEncoding("shift_jis"))
                 '37.CSVファイルから１行読み込む
             Catch ex As IOException
@@ -215,7 +215,7 @@ Partial Public Class frm_SearchItemEdit
             Dim stT6 As StreamReader = Nothing
             Try
                 '34.ファイルをオープン
-                Dim objFS6 As New FileStream(FileName6, FileMode.Open)
+                Dim objFS6 As New FileStream(FileName6, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 stT6 = New StreamReader(objFS6, System.Text.Encoding.GetEncoding("shift_jis"))
                 '37.CSVファイルから１行読み込む
             Catch ex As IOException
@@ -254,7 +254,7 @@ Partial Public Class frm_SearchItemEdit
             Dim stT7 As StreamReader = Nothing
             Try
                 '34.ファイルをオープン
-                Dim objFS7 As New FileStream(FileName7, FileMode.Open)
+                Dim objFS7 As New FileStream(FileName7, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 stT7 = New StreamReader(objFS7, System.Text.Encoding.GetEncoding("shift_jis"))
                 '37.CSVファイルから１行読み込む
             Catch ex As IOException
@@ -288,7 +288,7 @@ Partial Public Class frm_SearchItemEdit
             Dim stT8 As StreamReader = Nothing
             Try
                 '34.ファイルをオープン
-                Dim objFS8 As New FileStream(FileName8, FileMode.Open)
+                Dim objFS8 As New FileStream(FileName8, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 stT8 = New StreamReader(objFS8, System.Text.Encoding.GetEncoding("shift_jis"))
                 '37.CSVファイルから１行読み込む
             Catch ex As IOException
