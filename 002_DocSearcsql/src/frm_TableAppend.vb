@@ -160,7 +160,7 @@ Public Class frm_TableAppend
             btn_UserAccount.Enabled = False
             txb_UserAccount.Enabled = False
             ProgressBar3.Enabled = False
-            lb_UserAccount.Text = ""
+            lb_UserAccountCount.Text = ""
 
         End If
 
@@ -282,7 +282,9 @@ Public Class frm_TableAppend
         End If
 
         If chk_UserAccount.Checked = True Then
+            Dim DocRegErrMsg As String = ErrMsg1.Text
             Call Import_UserAccount()
+            If ErrMsg1.Text = "" Then ErrMsg1.Text = DocRegErrMsg
             TargetTable = "tbl_UserAccount"
             Call Get_TableCount(TargetTable, UserAccountCount)
             lb_UserAccountCount.Text = "現在のデータベース登録済件数　" & UserAccountCount.ToString & "件"
@@ -292,7 +294,9 @@ Public Class frm_TableAppend
         btn_exec_m.Visible = False
         btn_exec_e.Visible = False
 
-        InfoMsg1.Text = "テーブルへの追加処理が完了しました"
+        If ErrMsg1.Text = "" Then
+            InfoMsg1.Text = "テーブルへの追加処理が完了しました"
+        End If
 
     End Sub
 
@@ -412,6 +416,9 @@ Public Class frm_TableAppend
             Tbl_DocRegdbTableAdapter.Update(DocsearchsqldbDataSet.tbl_DocRegdb)
 
         Catch ex As Exception
+            DocsearchsqldbDataSet.tbl_DocRegdb.RejectChanges()
+            ErrCount += 1
+            ErrMsg1.Text = ex.Message
             MsgBox(ex.Message)
 
         End Try
@@ -520,6 +527,9 @@ Public Class frm_TableAppend
             Tbl_UserAccountTableAdapter.Update(DocsearchsqldbDataSet.tbl_UserAccount)
 
         Catch ex As Exception
+            DocsearchsqldbDataSet.tbl_UserAccount.RejectChanges()
+            ErrCount += 1
+            ErrMsg1.Text = ex.Message
             MsgBox(ex.Message)
 
         End Try
