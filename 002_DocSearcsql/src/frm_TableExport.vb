@@ -276,8 +276,8 @@ Public Class frm_TableExport
             Exit Sub
         End If
         ' Each array gets DocRegDBCount + 1 slots (indexes 0 to N), sized from the count read when
-        ' the checkbox changed. The read loop uses one slot per row, so the table must not have
-        ' grown by more than one row since then.
+        ' the checkbox changed. The read loop uses one slot per row and grows the arrays if the
+        ' table has grown since then.
         ReDim Backup_TimeStamp(DocRegDBCount)
         ReDim Backup_DocKind(DocRegDBCount)
         ReDim Backup_Regsya(DocRegDBCount)
@@ -318,6 +318,22 @@ Public Class frm_TableExport
                 rdr = command.ExecuteReader()
                 i = 0
                 While rdr.Read
+                    If i > UBound(Backup_TimeStamp) Then
+                        ReDim Preserve Backup_TimeStamp(i)
+                        ReDim Preserve Backup_DocKind(i)
+                        ReDim Preserve Backup_Regsya(i)
+                        ReDim Preserve Backup_access(i)
+                        ReDim Preserve Backup_HozonKigen(i)
+                        ReDim Preserve Backup_kwd1(i)
+                        ReDim Preserve Backup_kwd2(i)
+                        ReDim Preserve Backup_kwd3(i)
+                        ReDim Preserve Backup_kwd4(i)
+                        ReDim Preserve Backup_kwd5(i)
+                        ReDim Preserve Backup_kwd6(i)
+                        ReDim Preserve Backup_kwd7(i)
+                        ReDim Preserve Backup_kwd8(i)
+                        ReDim Preserve Backup_regfilepath(i)
+                    End If
                     ' A NULL column gives "" through ToString, so NULL and empty both export as an
                     ' empty field. Other values are converted to String by VB's implicit
                     ' conversion.
@@ -407,6 +423,8 @@ Public Class frm_TableExport
                     End If
                     i = i + 1
                 End While
+                DocRegDBCount = i
+                ProgressBar1.Maximum = DocRegDBCount
             End Using
         Catch ex As Exception
             MessageBox.Show("検索用データベーステーブルの格納処理でエラーが発生しました。" & vbCrLf _
@@ -426,7 +444,8 @@ Public Class frm_TableExport
             fs1 = New FileStream(ExportDocRegDB, FileMode.Create)
             ' The file is written in Shift-JIS.
             sw1 = New StreamWriter(fs1, System.Text.Encoding.GetEncoding("shift_jis"))
-        Catch ioex As IOException
+        Catch ioex As Exception
+            If fs1 IsNot Nothing Then fs1.Close()
             MessageBox.Show(txb_DocRegDB.Text & "　のOpen処理でエラーが発生しました。" & vbCrLf _
                             & "エラー内容：" & ioex.Message & vbCrLf _
                             & "エラーの対処を行ってから再度実行してください",
@@ -434,8 +453,9 @@ Public Class frm_TableExport
             Exit Sub
         End Try
         Dim sWT1 As String
-        ' Writes exactly DocRegDBCount lines, using the count taken at checkbox time rather than
-        ' the rows actually read. For example, a count of 3 writes slots 0 to 2.
+        ' Writes exactly DocRegDBCount lines, which is set to the rows actually read. For example,
+        ' a count of 3 writes slots 0 to 2.
+        Try
         For cnt = 0 To DocRegDBCount - 1
             ' Fourteen tab-separated fields with no trailing tab. tbl_ID and tbl_xxxflag are not
             ' written, so the column order here is the file format.
@@ -452,6 +472,17 @@ Public Class frm_TableExport
         Next
         ' Closing the writer also closes fs1 and flushes the buffered lines.
         sw1.Close()
+        Catch ex As Exception
+            Try
+                sw1.Close()
+            Catch
+            End Try
+            MessageBox.Show(txb_DocRegDB.Text & "　の出力処理でエラーが発生しました。" & vbCrLf _
+                            & "エラー内容：" & ex.Message & vbCrLf _
+                            & "エラーの対処を行ってから再度実行してください",
+                           " Export_DocRegDBTable", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
 
         lb_DocRegDB.Text = "検索用データベースをtsv形式で出力しました"
 
@@ -514,7 +545,7 @@ Public Class frm_TableExport
         ProgressBar2.Minimum = 0
         ' The maximum is one less than the row count. PerformStep does not go past Maximum, so
         ' with 3 rows the steps go 1, 2 and then stay at 2.
-        ProgressBar2.Maximum = UserAccountCount - 1
+        ProgressBar2.Maximum = Math.Max(0, UserAccountCount - 1)
         ProgressBar2.Step = 1
         ProgressBar2.Value = 0
         Try
@@ -532,6 +563,23 @@ Public Class frm_TableExport
                 Dim i As Integer
                 i = 0
                 While rdr.Read
+                    If i > UBound(tUserID) Then
+                        ReDim Preserve tUserID(i)
+                        ReDim Preserve tPassword(i)
+                        ReDim Preserve tUser(i)
+                        ReDim Preserve tUserSige(i)
+                        ReDim Preserve tTourokubi(i)
+                        ReDim Preserve tLastTourokubi(i)
+                        ReDim Preserve tDocRego(i)
+                        ReDim Preserve tSearcho(i)
+                        ReDim Preserve tLooko(i)
+                        ReDim Preserve tIdoo(i)
+                        ReDim Preserve tFixo(i)
+                        ReDim Preserve tDeleto(i)
+                        ReDim Preserve tTaihio(i)
+                        ReDim Preserve tFukugeno(i)
+                        ReDim Preserve tAdmino(i)
+                    End If
                     ' These arrays are not preset to "", so empty columns stay Nothing and are
                     ' written as empty fields by the concatenation.
                     If rdr("UserID").ToString = "" Then
@@ -613,6 +661,8 @@ Public Class frm_TableExport
                     End If
                     i = i + 1
                 End While
+                UserAccountCount = i
+                ProgressBar2.Maximum = Math.Max(0, UserAccountCount - 1)
             End Using
         Catch ex As Exception
             ' The message includes the exception stack trace as well as its text.
@@ -630,7 +680,8 @@ Public Class frm_TableExport
         Try
             fs2 = New FileStream(ExportUserAccount, FileMode.Create)
             sw2 = New StreamWriter(fs2, System.Text.Encoding.GetEncoding("shift_jis"))
-        Catch ioex As IOException
+        Catch ioex As Exception
+            If fs2 IsNot Nothing Then fs2.Close()
             MessageBox.Show(txb_UserAccount.Text & "　のOpen処理でエラーが発生しました。" & vbCrLf _
                             & "エラー内容：" & ioex.Message & vbCrLf _
                             & "エラーの対処を行ってから再度実行してください",
@@ -656,7 +707,7 @@ Public Class frm_TableExport
         Next
         sw2.Close()
         ' Fills the bar even when the loop above stops early at an empty UserID.
-        ProgressBar2.Value = UserAccountCount - 1
+        ProgressBar2.Value = Math.Max(0, UserAccountCount - 1)
         lb_UserAccount.Text = "利用者情報テーブルをtsv形式で出力しました"
         Application.DoEvents()
     End Sub
