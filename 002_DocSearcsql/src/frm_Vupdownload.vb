@@ -75,7 +75,10 @@ Public Class Frm_VupDownLoad
             PutMasterlist.PutDBlist(SystemIniFile, Systeminilist)
 
         Catch ex As Exception
-
+            MessageBox.Show("Systemctl.iniの更新中にエラーが発生しました。" + vbCrLf +
+                            "エラー内容：" + ex.Message + vbCrLf + vbCrLf +
+                            "設定は保存されていません。",
+                            "Systemctl.iniの更新", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
