@@ -208,8 +208,9 @@ Public Class frm_dbMente
                 cbx_DocKind.Items.Add(lineValue(0))
             Next
         Catch ex As Exception
-            ' A read error leaves the combo empty or partly filled, and no message is shown.
-            Exit Sub
+            MessageBox.Show("文書の種類.csvの読込処理でエラーが発生しました。" & vbCrLf &
+                            "エラー内容：" & ex.Message,
+                            "Stack_DocKind", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -701,7 +702,7 @@ Public Class frm_dbMente
             Else
                 CrtCommand = CrtCommand & "AND "
             End If
-            CrtCommand = CrtCommand & "tbl_DocKind=" & "'" & cbx_DocKind.Text & "' "
+            CrtCommand = CrtCommand & "tbl_DocKind=" & "'" & Replace(cbx_ToDocKind.Text, "'", "''") & "' "
         End If
 
         If ErrMsg1.Text = "" Then
@@ -726,9 +727,9 @@ Public Class frm_dbMente
                     '5-3-2 配列に格納したデータを一覧表フォームのデータグリッドビューに格納
 
                     Call Show_DocSearch_DataGridview()
-                    Me.Cursor = Cursors.Default
                 End If
             End If
+            Me.Cursor = Cursors.Default
         End If
     End Sub
 
@@ -1447,10 +1448,11 @@ ListEnd:
             ' (tbl_regfilepath), which holds a path relative to StorageRootPath. Example: root
             ' D:\Store and S1\A\C1\F1\doc.pdf give D:\Store\S1\A\C1\F1\doc.pdf.
             PathDoc = StorageRootPath & "\" & DataGridView1.Item(14, JoNum).Value
-            ' Delete_DocRegRec shows and logs its own errors and returns normally, so the loop
-            ' always runs over the whole selection.
+            ' Delete_DocRegRec shows and logs its own errors, sets Continuflag to "NG" and returns
+            ' normally, so the loop runs over the whole selection and keeps the file of a row it could
+            ' not delete.
             Call Delete_DocRegRec(Selectedindexlist(i))
-            If IO.File.Exists(PathDoc) Then      'ファイルが存在する
+            If Continuflag <> "NG" AndAlso IO.File.Exists(PathDoc) Then      'ファイルが存在する
 
                 System.IO.File.Delete(PathDoc)
             End If
@@ -1519,6 +1521,8 @@ ListEnd:
     ''' </summary>
     Public Sub Delete_DocRegRec(ByVal Row)
 
+        Continuflag = ""
+
         'データベースにアクセス
         Try
             'usingによりDBへの接続が自動的に切断される
@@ -1552,6 +1556,7 @@ ListEnd:
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Continuflag = "NG"
             ErrAction = "Delete_DocRegRec"
             ErrParam1 = ex.Message
             ErrParam2 = ex.StackTrace
@@ -1651,6 +1656,10 @@ ListEnd:
         ' after that are not included.
         For i As Integer = 0 To Selectedindexlist.Count - 1
             Call Update_DocKind(Selectedindexlist(i))
+            If Continuflag = "NG" Then
+                ErrMsg1.Text = "文書の種類の変更でエラーが発生しました"
+                Exit Sub
+            End If
             ProgressBar1.Value = i + 1
             Application.DoEvents()
         Next
@@ -1661,6 +1670,8 @@ ListEnd:
 
 
     Public Sub Update_DocKind(ByVal Row)
+
+        Continuflag = ""
 
         'データベースにアクセス
         Try
@@ -1689,6 +1700,13 @@ ListEnd:
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            ErrAction = "Update_DocKind"
+            ErrParam1 = ex.Message
+            ErrParam2 = ex.StackTrace
+
+            'エラーログにエラー内容を書き出し
+            Call PutErrlog.PutErrlog(System_Log_Folder, ErrAction, ErrParam1, ErrParam2)
+            Continuflag = "NG"
         End Try
 
 
