@@ -54,7 +54,7 @@ Public Class frm_envstep1
     End Sub
 
     Private Sub frm_envstep1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Fenvibex\docsearchsqldb\ini") = True Then
+        If e.CloseReason = CloseReason.UserClosing AndAlso Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Fenvibex\docsearchsqldb\ini") = True Then
             Dim result = MessageBox.Show("①動作環境セットアップを中断します" + vbCrLf +
                                              "動作環境の設定を中断しますか？" + vbCrLf + vbCrLf +
                                              "「はい」を応答すると、これまでの設定は保存されません。" + vbCrLf +
