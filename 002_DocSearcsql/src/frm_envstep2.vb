@@ -68,7 +68,7 @@ Public Class Frm_envstep2
     Private Sub frm_envstep2_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         Dim strpath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Fenvibex\docsearchsqldb\ini"
-        If System.IO.File.Exists(strpath) Then
+        If e.CloseReason = CloseReason.UserClosing AndAlso System.IO.Directory.Exists(strpath) Then
 
             Dim result = MessageBox.Show("②動作環境セットアップを中断します" & vbCrLf & "動作環境の設定を中断しますか？" & vbCrLf & vbCrLf & "「はい」を応答すると、これまでの設定は保存されません。" & vbCrLf & "「いいえ」を応答した場合は、終了せずに動作環境の設定を続行します。", "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
 
@@ -128,7 +128,7 @@ Public Class Frm_envstep2
             Me.Hide()
             Frm_envstep3.ShowDialog()
         Catch ex As Exception
-
+            ErrMsg1.Text = ex.Message
         End Try
 
     End Sub
