@@ -76,7 +76,7 @@ Public Class frm_envstep3
     End Sub
 
     Private Sub frm_envstep4_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        If (File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini")) Then
+        If e.CloseReason = CloseReason.UserClosing AndAlso (Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini")) Then
             Dim result As DialogResult = MessageBox.Show("④動作環境セットアップを中断します" &
                                                                       vbCrLf & "動作環境の設定を中断しますか？" &
                                                                       vbCrLf &
@@ -144,6 +144,7 @@ Public Class frm_envstep3
             frm_envstep4.ShowDialog()
 
         Catch ex As Exception
+            ErrMsg1.Text = ex.Message
         End Try
     End Sub
     Public Sub Put_TempSystemCtl()
