@@ -75,7 +75,7 @@ Public Class frm_envstep4
     Private Sub frm_envstep3_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         'アプリケーション終了処理
 
-        If Not System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini") Then
+        If e.CloseReason <> CloseReason.UserClosing OrElse Not System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Fenvibex\docsearchsqldb\ini") Then
             Return
         End If
 
@@ -162,7 +162,7 @@ Public Class frm_envstep4
 
 
         Catch ex As Exception
-
+            ErrMsg1.Text = ex.Message
         End Try
 
 
