@@ -65,7 +65,7 @@ Public Class frm_filelist
         Me.DataGridView1.Size = New System.Drawing.Size(formWidth - 499, formheight - 230)
         ' Column 0 takes the width left after the fixed columns. At a form width of 1280 the grid
         ' is 1280 - 499 = 781 and this column is 1280 - 740 = 540, matching the designer layout.
-        Me.DataGridView1.Columns(0).Width = formWidth - 740
+        Me.DataGridView1.Columns(0).Width = Math.Max(Me.DataGridView1.Columns(0).MinimumWidth, formWidth - 740)
 
         'Treeview
         Me.TreeView1.Size = New System.Drawing.Size(400, formheight - 230)
@@ -179,13 +179,15 @@ Public Class frm_filelist
     ''' </summary>
     Private Sub btn_exec_m_MouseClick(sender As Object, e As MouseEventArgs) Handles btn_exec_m.MouseClick
         Clerafield()
+        Continuflag = ""
         Show_Treeview()
+        If Continuflag <> "" Then Exit Sub
         Put_filelistTXT()
-        ' Only ErrMsg1 gates the next steps. Declining the overwrite of the text list leaves it
-        ' empty, so the CSV is still written and shown.
+        ' ErrMsg1 and Continuflag gate the next steps. Declining the overwrite of the text list
+        ' leaves ErrMsg1 empty, so the CSV is still written and shown.
         If ErrMsg1.Text = "" Then
             Put_filelistCSV()
-            Show_Datagridview()
+            If Continuflag = "" Then Show_Datagridview()
         End If
     End Sub
 
@@ -215,6 +217,7 @@ Public Class frm_filelist
                             "エラー内容：" + ex.Message + vbCrLf +
                             "プログラムの問題が考えられます。開発元へお問い合わせください。",
                             "Show_Treeview", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Cursor = Cursors.Default
             Continuflag = "NG"
             Exit Sub
         End Try
@@ -251,7 +254,7 @@ Public Class frm_filelist
 
         ' Put_filelistCSV rebuilds full paths as StorageRootPath + "\" + relative path. This must
         ' be the same root that the prefix is stripped with below.
-        StorageRootPath = txb_StorageRootPath.Text
+        StorageRootPath = txb_StorageRootPath.Text.TrimEnd("\"c)
         flielistarray = Directory.GetFiles(txb_StorageRootPath.Text, "*", SearchOption.AllDirectories)
         If flielistarray.Length = 0 Then
             InfoMsg1.Text = ""
@@ -271,7 +274,7 @@ Public Class frm_filelist
         filepathlist.Sort()
 
         ' The text list sits beside the CSV, e.g. ...\ファイル一覧リスト.csv becomes ...\ファイル一覧リスト.txt.
-        filelistpath_txt = txb_filelistpath.Text.Replace("csv", "txt")
+        filelistpath_txt = Path.ChangeExtension(txb_filelistpath.Text, "txt")
 
         ' 既に同名のファイルが存在するか否かを判別する
         '真の場合のみ、上書きの問い合わせを行う
@@ -370,6 +373,7 @@ Public Class frm_filelist
                         If result = DialogResult.No Then
                             '「いいえ」は処理を抜ける
                             Me.Cursor = Cursors.Default
+                            Continuflag = "NG"
                             Exit Sub
                         End If
 
@@ -400,8 +404,8 @@ Public Class frm_filelist
         filepathlist = New List(Of String)
 
         Dim flielistpath_TXT As String = txb_filelistpath.Text
-        ' Reads back the file at the CSV path, not the text list. If the write was cancelled, the
-        ' grid shows whatever file already sits there.
+        ' Reads back the file at the CSV path, not the text list. It is called only after the
+        ' write has finished.
         Master.StackDBlist(flielistpath_TXT, filepathlist)
 
         Dim flielistcsv(2) As String
