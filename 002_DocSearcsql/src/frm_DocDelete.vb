@@ -43,7 +43,7 @@ Public Class frm_DocDelete
         DataGridView1.Size = New Size(frmWidth - 120, frmHeight - 206)
 
         '列1の幅変更
-        DataGridView1.Columns(0).Width = frmWidth - 180
+        DataGridView1.Columns(0).Width = Math.Max(DataGridView1.Columns(0).MinimumWidth, frmWidth - 180)
     End Sub
 
     Public Sub Clerafield()
