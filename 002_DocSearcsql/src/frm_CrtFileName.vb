@@ -1208,14 +1208,14 @@ Public Class frm_CrtFileName
         End If
 
         ''桁数が数値で無い場合
-        If Not IsNumeric(cbx_Countercolum.Text) Then
+        If Not Integer.TryParse(cbx_Countercolum.Text, Nothing) Then
 
             ErrMsg1.Text = "桁数が数値ではありません"
             Exit Sub
         End If
 
         ''初期値が数値で無い場合
-        If Not IsNumeric(cbx_CounterDefalut.Text) Then
+        If Not Integer.TryParse(cbx_CounterDefalut.Text, Nothing) Then
 
             ErrMsg1.Text = "初期値が数値ではありません"
             Exit Sub
