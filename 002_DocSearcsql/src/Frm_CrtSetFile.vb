@@ -325,6 +325,7 @@ Public Class Frm_CrtSetFile
             End If
 
         Catch ex As Exception
+            Cursor = Cursors.Default
             MessageBox.Show("文書格納フォルダ参照処理でエラーが発生しました。" & vbCrLf &
                             "エラー内容：" & ex.Message & vbCrLf & vbCrLf &
                             "行番号　：" & ex.StackTrace & vbCrLf & vbCrLf &
