@@ -151,6 +151,7 @@ Public Class BackupTableTests
             Next
             C(Of Control)(f, "txb_DocRegDB").Text = doc
             C(Of Control)(f, "txb_UserAccount").Text = usr
+            AddRows("EX", 2)   ' registered by someone else after the count was shown
             f.Exec_Click()
         End Using
         Assert.Equal(Count(), File.ReadAllLines(doc, Sjis).Length)

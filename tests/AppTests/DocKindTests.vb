@@ -64,6 +64,9 @@ Public Class DocKindTests
         Dim f = AddKind("見積書")
         Assert.Equal("", C(f, "ErrMsg1").Text)
         Assert.Equal("設定内容を項目定義ファイルに保存しました。", C(f, "SavedMsg2").Text)
+        C(f, "txb_chr2").Text = "1.5"   ' a number, but no whole one
+        Invoke(f, "btn_SaveDocKind_m_Click", f, EventArgs.Empty)
+        Assert.Equal("項目名２の文字数が数値ではありません", C(f, "ErrMsg1").Text)
         f.Dispose()
         Dim kinds As New List(Of String), items As New List(Of String), result = -1
         Call New stfgetKeyitem.stfgetKeyitem().StackKeyitem(env, "見積書", kinds, items, result)
@@ -134,6 +137,8 @@ Public Class DocKindTests
         Dim r As New frm_DocKindRename
         C(r, "lb_CurrentDocKindName").Text = "納品書"
         r.Show()
+        Invoke(r, "btn_exec_m_MouseClick", r, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Equal("新しい名前が入力されていません", C(r, "ErrMsg1").Text)
         C(r, "txb_NewDocKind").Text = "領収書"
         Invoke(r, "btn_exec_m_MouseClick", r, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.Equal("既に同じ名前が存在します", C(r, "ErrMsg1").Text)

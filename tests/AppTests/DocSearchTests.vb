@@ -105,6 +105,9 @@ Public Class DocSearchTests
         Assert.Equal("条件に合致したレコードはありません", f.InfoMsg2.Text)
         f.txb_KeyItem2.Text = "大阪"
         Assert.Equal(1, Search(f, "DS検索"))
+        f.txb_KeyItem2.Text = ""
+        f.txb_DocName.Text = "見積A "   ' the trailing space is no word of its own
+        Assert.Equal(1, Search(f, "DS検索"))
         f.Dispose()
     End Sub
 
@@ -201,16 +204,24 @@ Public Class DocSearchTests
 
     <Fact>
     Public Sub Move_moves_the_file_to_the_chosen_folder_and_updates_the_row()
-        Register("DS移動", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\移動A.pdf"})
+        Register("DS移動", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\移動A.pdf"}, {"2024-0116-103000", "大阪商会", "S1\B1\C1\F2\移動B.pdf"})
         Dim f = Open()
         Search(f, "DS移動")
-        Pick(f, 0)
+        Dim inF1 = If(CStr(f.DataGridView1(14, 0).Value).Contains("F1"), 0, 1)
+        ' a row that already lies in the destination is selected too; its file must stay. The row
+        ' selected last comes first in SelectedRows, and its folder is the one compared.
+        Pick(f, 1 - inF1)
+        f.DataGridView1.Rows(inF1).Selected = True
         f.cbx_FolderName.Text = "F2"
         Dialogs.Watch()
+        ' 移動 is confirmed; a later box (overwrite, then "still open" for a file that is gone) ends it
         Dialogs.Replies.Enqueue(DialogResult.Yes)
+        Dialogs.Replies.Enqueue(DialogResult.Yes)
+        Dialogs.Replies.Enqueue(DialogResult.No)
         f.exec_Move()
         Assert.Equal("選択されている文書を移動しました", f.InfoMsg1.Text)
         Assert.True(File.Exists(root & "/S1/B1/C1/F2/移動A.pdf"))
+        Assert.True(File.Exists(root & "/S1/B1/C1/F2/移動B.pdf"))
         Assert.Equal("DS移動|東京商事", Row("S1\B1\C1\F2\移動A.pdf"))
         Assert.Contains("文書移動", File.ReadAllText(logdir & "/RkOpelog.csv", sjis))
         f.Dispose()

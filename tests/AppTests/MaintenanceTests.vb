@@ -128,6 +128,27 @@ Public Class MaintenanceTests
         Assert.Empty(File.ReadAllLines(LogDir & "/DocSearchDeleteRec.tsv"))
     End Sub
 
+    <Fact>
+    Public Sub ReDocreg_purges_the_entry_and_file_selected_in_a_sorted_list()
+        Directory.CreateDirectory(Root & "/DUSTBOX")
+        Dim entries = {"p1", "p2"}.Select(Function(n, i) String.Join(vbTab, {"2026/12/0" & (i + 1) & " 10:00:00",
+            "2026-1201-09000" & i, "MT消去", "mtuser", "", "", n, "", "", "", "", "", "", "", "", "P1\" & n & ".pdf", ""})).ToArray()
+        File.WriteAllLines(LogDir & "/DocSearchDeleteRec.tsv", entries, SJIS)
+        File.WriteAllText(Root & "/DUSTBOX/p1.pdf", "%PDF")
+        File.WriteAllText(Root & "/DUSTBOX/p2.pdf", "%PDF")
+        Dialogs.Watch()
+        Using form As New DocSearcsql.Frm_ReDocreg()
+            form.Show()
+            ' as a click on the header does: the newest deletion comes first
+            form.DataGridView1.Sort(form.DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Descending)
+            form.DataGridView1.ClearSelection()
+            form.DataGridView1.Rows(0).Selected = True
+            Click(form, "btn_delete_m_MouseClick")
+        End Using
+        Assert.Equal({entries(0)}, File.ReadAllLines(LogDir & "/DocSearchDeleteRec.tsv", SJIS))
+        Assert.Equal({True, False}, {File.Exists(Root & "/DUSTBOX/p1.pdf"), File.Exists(Root & "/DUSTBOX/p2.pdf")})
+    End Sub
+
     Private Function ChangeFolderForm(newFolder As String) As DocSearcsql.frm_ChangeFolder
         Dim form As New DocSearcsql.frm_ChangeFolder()
         form.Show()
