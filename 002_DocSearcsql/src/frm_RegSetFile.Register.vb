@@ -110,11 +110,11 @@ Partial Public Class frm_RegSetFile
                 TimeStamp = TimeStamp.AddSeconds(1)
 
                 TimeStampFormart = TimeStamp.ToString("yyyy-MMdd-HHmmss")
-                regfilepath = DataGridView1.Item(0, Rowindex).Value
+                DocKind = DataGridView1.Item(0, Rowindex).Value
 
                 ' Insert_DocRegDB reads these class fields rather than taking them as arguments,
                 ' so they must be set for this row before the call below. Columns 4 to 11 hold key
-                ' items 1 to 8, column 0 the path and column 12 the document kind.
+                ' items 1 to 8, column 0 the document kind and column 12 the path.
                 KeyItem1 = DataGridView1.Item(4, Rowindex).Value
                 KeyItem2 = DataGridView1.Item(5, Rowindex).Value
                 KeyItem3 = DataGridView1.Item(6, Rowindex).Value
@@ -124,10 +124,10 @@ Partial Public Class frm_RegSetFile
                 KeyItem7 = DataGridView1.Item(10, Rowindex).Value
                 KeyItem8 = DataGridView1.Item(11, Rowindex).Value
 
-                DocKind = DataGridView1.Item(12, Rowindex).Value
+                regfilepath = DataGridView1.Item(12, Rowindex).Value
 
                 'tbl_DocRegdb　フォルダー単位のファイル文書を追加
-                Call Insert_DocRegDB(TimeStampFormart, regfilepath, DocKind, Isreturn)
+                Call Insert_DocRegDB(TimeStampFormart, DocKind, regfilepath, Isreturn)
 
                 ' A failed insert ends the run at once, but rows inserted before it stay in the
                 ' table because nothing here rolls them back. The success message and the full
