@@ -203,12 +203,10 @@ Public Class frm_DocKindSep
                 Exit Sub
             End If
 
+            ' 99 is the "no match" marker. It must stay outside 0–19 so that an unmatched
+            ' record falls through to Case 99 and lands in the unassigned list.
             datalen = 99
             For j As Integer = 0 To DocKindlist.Count - 1
-
-                ' 99 is the "no match" marker. It must stay outside 0–19 so that an unmatched
-                ' record falls through to Case 99 and lands in the unassigned list.
-                datalen = 99
                 ' Column 1 holds the document type. The first matching entry wins, so if a type
                 ' name appears twice in the CSV, the later entry never receives records.
                 If datas(1) = DocKindlist(j) Then
