@@ -653,28 +653,16 @@ Public Class Frm_ReDocreg
         Dim CopyToPDF As String
         For ix As Integer = 0 To rowless.Count - 1
             Row = rowless(ix)
-            ' Entries are matched by deletion time and file path, so a sorted grid still blanks
-            ' the right ones, and the blanks are filtered out below.
-            For r As Integer = 0 To AllDeletelist.Count - 1
-                If AllDeletelist(r) <> "" AndAlso AllDeletelist(r).Split(vbTab)(0) = CStr(DataGridView1.Item(0, Row).Value) AndAlso AllDeletelist(r).Split(vbTab)(15) = CStr(DataGridView1.Item(13, Row).Value) Then
-                    AllDeletelist(r) = ""  '選択されている行を空白にする。
-                End If
-            Next
+            ' Entries are removed by deletion time and file path, so a sorted grid still purges
+            ' the right ones.
+            Delete_Others_AllDeletelist(DataGridView1.Item(0, Row).Value, DataGridView1.Item(13, Row).Value)
             CopyToPDF = StorageRootPath & "\DUSTBOX\" & Path.GetFileName(DataGridView1.Item(13, Row).Value)
             ' A recycle file that is already gone is skipped, and the entry is still purged.
             If File.Exists(CopyToPDF) = True Then
                 File.Delete(CopyToPDF) 'ゴミ箱からPDFファイルを削除する
             End If
         Next
-        Dim newDeletelist As New List(Of String)
-        For ix As Integer = 0 To AllDeletelist.Count - 1
-            If AllDeletelist(ix) <> "" Then
-                newDeletelist.Add(AllDeletelist(ix))
-            End If
-        Next
-        ' Writes newDeletelist. AllDeletelist still holds the blanks until Show_DeleteRec reloads
-        ' it.
-        Me.PutMasterlist.PutDBlist(DeleteFilePath, newDeletelist)
+        Me.PutMasterlist.PutDBlist(DeleteFilePath, AllDeletelist)
         Show_DeleteRec()
     End Sub
 #End Region
