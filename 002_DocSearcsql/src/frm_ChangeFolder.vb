@@ -688,28 +688,29 @@ Public Class frm_ChangeFolder
         Dim SqlSelect As String
         SqlSelect = "SELECT * FROM dbo.tbl_DocRegdb" & " WHERE tbl_regfilepath" & " LIKE'"
         Dim SqlWhere As String = ""
-        Dim SqlLike As String = "'"
+        Dim SqlLike As String = "\%' ESCAPE '!'"
 
         If cbx_StorageName.Text <> "" Then
-            SqlWhere = cbx_StorageName.Text & "%"
+            SqlWhere = cbx_StorageName.Text
         End If
 
         If cbx_SyokoName.Text <> "" Then
-            SqlWhere = cbx_StorageName.Text & "\" & cbx_SyokoName.Text & "%"
+            SqlWhere = cbx_StorageName.Text & "\" & cbx_SyokoName.Text
         End If
 
         If cbx_CabinetName.Text <> "" Then
-            SqlWhere = cbx_StorageName.Text & "\" & cbx_SyokoName.Text & "\" & cbx_CabinetName.Text & "%"
+            SqlWhere = cbx_StorageName.Text & "\" & cbx_SyokoName.Text & "\" & cbx_CabinetName.Text
         End If
 
         If cbx_FolderName.Text <> "" Then
-            SqlWhere = cbx_StorageName.Text & "\" & cbx_SyokoName.Text & "\" & cbx_CabinetName.Text & "\" & cbx_FolderName.Text & "%"
+            SqlWhere = cbx_StorageName.Text & "\" & cbx_SyokoName.Text & "\" & cbx_CabinetName.Text & "\" & cbx_FolderName.Text
         End If
 
-        ' Single quotes are doubled because the names are concatenated into the SQL text. The
-        ' pattern has no trailing separator, so it matches every stored path that begins with this
-        ' text.
-        SqlCommand = SqlSelect & SqlWhere.Replace("'", "''") & SqlLike
+        ' Single quotes are doubled because the names are concatenated into the SQL text, and
+        ' LIKE's own characters in the names are escaped with !. The pattern ends with the
+        ' separator, so it matches the stored paths under this folder and not a sibling folder
+        ' whose name begins with the same text.
+        SqlCommand = SqlSelect & SqlWhere.Replace("'", "''").Replace("!", "!!").Replace("%", "!%").Replace("_", "!_").Replace("[", "![") & SqlLike
 
     End Sub
 
@@ -1045,7 +1046,7 @@ Public Class frm_ChangeFolder
                 SaveCurrentDocPath = TBL_regfilepath(i)
 
                 'テーブルのパス情報を置き換える
-                TBL_regfilepath(i) = TBL_regfilepath(i).Replace(SaveCurrentPathString, SaveUpdatePathString)
+                TBL_regfilepath(i) = SaveUpdatePathString & TBL_regfilepath(i).Substring(SaveCurrentPathString.Length)
 
                 '変更元に文書ファイルが存在するかチェックする
                 Check_ExistsDocument(SaveCurrentDocPath, TBL_regfilepath(i))
@@ -1193,7 +1194,7 @@ Public Class frm_ChangeFolder
 
     End Sub
 
-    Sub Move_ExistsDocument(ByVal SaveCurrentDocPath, ByVal NewDocPath)
+    Sub Move_ExistsDocument(ByVal SaveCurrentDocPath, ByRef NewDocPath)
 
         Dim CurrentFullPath As String
         Dim NewFullPath As String
@@ -1203,10 +1204,12 @@ Public Class frm_ChangeFolder
 
         Try
             ' File.Move fails when the target already exists or the source is missing. The error
-            ' is shown and processing continues with the caller's next step.
+            ' is shown and NewDocPath goes back to the current path, so the caller's update keeps
+            ' the row on the file that did not move.
             System.IO.File.Move(CurrentFullPath, NewFullPath)
         Catch ex As Exception
             MsgBox(ex.Message)
+            NewDocPath = SaveCurrentDocPath
         End Try
 
     End Sub
@@ -1275,27 +1278,27 @@ Public Class frm_ChangeFolder
         Dim SqlSelect As String
         SqlSelect = "SELECT * FROM dbo.tbl_DocRegdb" & " WHERE tbl_regfilepath" & " LIKE'"
         Dim SqlWhere As String = ""
-        Dim SqlLike As String = "'"
+        Dim SqlLike As String = "\%' ESCAPE '!'"
 
         If cbx_NewStorageName.Text <> "" Then
-            SqlWhere = cbx_NewStorageName.Text & "%"
+            SqlWhere = cbx_NewStorageName.Text
         End If
 
         If cbx_NewSyokoName.Text <> "" Then
-            SqlWhere = cbx_NewStorageName.Text & "\" & cbx_NewSyokoName.Text & "%"
+            SqlWhere = cbx_NewStorageName.Text & "\" & cbx_NewSyokoName.Text
         End If
 
         If cbx_NewCabinetName.Text <> "" Then
-            SqlWhere = cbx_NewStorageName.Text & "\" & cbx_NewSyokoName.Text & "\" & cbx_NewCabinetName.Text & "%"
+            SqlWhere = cbx_NewStorageName.Text & "\" & cbx_NewSyokoName.Text & "\" & cbx_NewCabinetName.Text
         End If
 
         If cbx_NewFolderName.Text <> "" Then
-            SqlWhere = cbx_NewStorageName.Text & "\" & cbx_NewSyokoName.Text & "\" & cbx_NewCabinetName.Text & "\" & cbx_NewFolderName.Text & "%"
+            SqlWhere = cbx_NewStorageName.Text & "\" & cbx_NewSyokoName.Text & "\" & cbx_NewCabinetName.Text & "\" & cbx_NewFolderName.Text
         End If
 
         ' Stored paths are relative to StorageRootPath, so the prefix starts with the storage
         ' name.
-        SqlCommand = SqlSelect & SqlWhere.Replace("'", "''") & SqlLike
+        SqlCommand = SqlSelect & SqlWhere.Replace("'", "''").Replace("!", "!!").Replace("%", "!%").Replace("_", "!_").Replace("[", "![") & SqlLike
 
     End Sub
 

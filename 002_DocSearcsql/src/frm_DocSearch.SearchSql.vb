@@ -208,7 +208,7 @@ Partial Public Class frm_DocSearch
 
             ' The most specific level given decides the prefix, and all levels above it are always
             ' included even when empty. Storage "S1", shelf "B", cabinet "C" and no folder gives
-            ' LIKE 'S1\B\C%'.
+            ' LIKE 'S1\B\C\%'. The closing separator keeps out a sibling whose name begins with the same text.
             If cbx_FolderName.Text <> "" Then
 
 
@@ -219,7 +219,7 @@ Partial Public Class frm_DocSearch
                 End If
 
                 ' Single quotes are doubled so the names stay inside the SQL string literal.
-                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & cbx_StorageName.Text.Replace("'", "''") & "\" & Cbx_SyokoName.Text.Replace("'", "''") & "\" & cbx_CabinetName.Text.Replace("'", "''") & "\" & cbx_FolderName.Text.Replace("'", "''") & "%' "
+                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & cbx_StorageName.Text.Replace("'", "''") & "\" & Cbx_SyokoName.Text.Replace("'", "''") & "\" & cbx_CabinetName.Text.Replace("'", "''") & "\" & cbx_FolderName.Text.Replace("'", "''") & "\%' "
 
 
             Else
@@ -233,7 +233,7 @@ Partial Public Class frm_DocSearch
                         CrtCommand &= "AND "
                     End If
 
-                    CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & cbx_StorageName.Text.Replace("'", "''") & "\" & Cbx_SyokoName.Text.Replace("'", "''") & "\" & cbx_CabinetName.Text.Replace("'", "''") & "%' "
+                    CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & cbx_StorageName.Text.Replace("'", "''") & "\" & Cbx_SyokoName.Text.Replace("'", "''") & "\" & cbx_CabinetName.Text.Replace("'", "''") & "\%' "
 
                 Else
                     'キャビネット名とフォルダー名なし
@@ -246,7 +246,7 @@ Partial Public Class frm_DocSearch
                             CrtCommand &= "AND "
                         End If
 
-                        CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & cbx_StorageName.Text.Replace("'", "''") & "\" & Cbx_SyokoName.Text.Replace("'", "''") & "%' "
+                        CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & cbx_StorageName.Text.Replace("'", "''") & "\" & Cbx_SyokoName.Text.Replace("'", "''") & "\%' "
 
                     Else
 
@@ -258,7 +258,7 @@ Partial Public Class frm_DocSearch
                                 CrtCommand &= "AND "
                             End If
 
-                            CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & cbx_StorageName.Text.Replace("'", "''") & "%' "
+                            CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & cbx_StorageName.Text.Replace("'", "''") & "\%' "
                         End If
 
                     End If

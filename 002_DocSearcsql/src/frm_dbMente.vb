@@ -736,15 +736,15 @@ Public Class frm_dbMente
     ''' <summary>
     ''' This builds one LIKE prefix condition on tbl_regfilepath from the deepest level chosen:
     ''' folder, else cabinet, else 書庫, else storage. Example: storage S1 and 書庫 A alone give "WHERE
-    ''' tbl_regfilepath LIKE 'S1\A%' ".
+    ''' tbl_regfilepath LIKE 'S1\A\%' ESCAPE '!' ".
     ''' </summary>
     Public Sub Create_Treepath_SQLCommand(ByRef CrtCommand)
 
         'SQL文字列リテラル用に単一引用符をエスケープ
-        Dim StorageName As String = Replace(cbx_StorageName.Text, "'", "''")
-        Dim SyokoName As String = Replace(cbx_SyokoName.Text, "'", "''")
-        Dim CabinetName As String = Replace(cbx_CabinetName.Text, "'", "''")
-        Dim FolderName As String = Replace(cbx_FolderName.Text, "'", "''")
+        Dim StorageName As String = Replace(cbx_StorageName.Text.Replace("!", "!!").Replace("%", "!%").Replace("_", "!_").Replace("[", "!["), "'", "''")
+        Dim SyokoName As String = Replace(cbx_SyokoName.Text.Replace("!", "!!").Replace("%", "!%").Replace("_", "!_").Replace("[", "!["), "'", "''")
+        Dim CabinetName As String = Replace(cbx_CabinetName.Text.Replace("!", "!!").Replace("%", "!%").Replace("_", "!_").Replace("[", "!["), "'", "''")
+        Dim FolderName As String = Replace(cbx_FolderName.Text.Replace("!", "!!").Replace("%", "!%").Replace("_", "!_").Replace("[", "!["), "'", "''")
 
         ' With no storage chosen nothing is added here. Unless a document kind is also set, the
         ' search then covers the whole table.
@@ -755,30 +755,31 @@ Public Class frm_dbMente
                 Else
                     CrtCommand = CrtCommand & "AND "
                 End If
-                ' SQL Server LIKE gives backslash no special meaning without an ESCAPE clause, so
-                ' the separators match literally.
-                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & StorageName & "\" & SyokoName & "\" & CabinetName & "\" & FolderName & "%' "
+                ' SQL Server LIKE gives backslash no special meaning, and LIKE's own characters in the
+                ' names are escaped with !, so the names match literally. The pattern ends with the
+                ' separator, so a sibling whose name begins with the same text is not matched.
+                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & StorageName & "\" & SyokoName & "\" & CabinetName & "\" & FolderName & "\%' ESCAPE '!' "
             ElseIf cbx_CabinetName.Text <> "" Then
                 If CrtCommand = "" Then
                     CrtCommand = "WHERE "
                 Else
                     CrtCommand = CrtCommand & "AND "
                 End If
-                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & StorageName & "\" & SyokoName & "\" & CabinetName & "%' "
+                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & StorageName & "\" & SyokoName & "\" & CabinetName & "\%' ESCAPE '!' "
             ElseIf cbx_SyokoName.Text <> "" Then
                 If CrtCommand = "" Then
                     CrtCommand = "WHERE "
                 Else
                     CrtCommand = CrtCommand & "AND "
                 End If
-                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & StorageName & "\" & SyokoName & "%' "
+                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & StorageName & "\" & SyokoName & "\%' ESCAPE '!' "
             ElseIf cbx_StorageName.Text <> "" Then
                 If CrtCommand = "" Then
                     CrtCommand = "WHERE "
                 Else
                     CrtCommand = CrtCommand & "AND "
                 End If
-                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & StorageName & "%' "
+                CrtCommand = CrtCommand & "tbl_regfilepath LIKE '" & StorageName & "\%' ESCAPE '!' "
             End If
         End If
 

@@ -87,7 +87,8 @@ Public Class DocSearchTests
 
     <Fact>
     Public Sub Search_by_storage_kind_name_and_key_shows_the_rows_and_count_and_says_when_none()
-        Register("DS検索", {"2024-0115-103000", "120000", "S1\B1\C1\F1\見積A.pdf", "東京商事"}, {"2024-0116-090000", "35000", "S1\B1\C1\F1\見積B.pdf", "大阪商会"})
+        Directory.CreateDirectory(root & "/S1/B1/C1/F10")   ' a folder whose name begins with F1: not under F1
+        Register("DS検索", {"2024-0115-103000", "120000", "S1\B1\C1\F1\見積A.pdf", "東京商事"}, {"2024-0116-090000", "35000", "S1\B1\C1\F1\見積B.pdf", "大阪商会"}, {"2024-0117-090000", "8000", "S1\B1\C1\F10\見積C.pdf", "京都商店"})
         ' 金額 (K) and 取引先 (T) with 文字数 left empty, as the item editor allows (省略値12)
         File.WriteAllLines(env & "/DS検索/項目定義_DS検索.csv", {"KeyItem1,1,金額,K,,D,R", "KeyItem2,1,取引先,T,,H,L"}.Concat(Enumerable.Range(3, 6).Select(Function(i) "KeyItem" & i & ",0,,T,10,H,L")), sjis)
         Dim f = Open()
@@ -95,6 +96,7 @@ Public Class DocSearchTests
         Assert.Empty(Dialogs.Shown)
         Assert.True(f.txb_KeyItem1.Visible AndAlso f.txb_KeyItem1.Width > 0 AndAlso f.txb_KeyItem2.Visible)
         f.cbx_StorageName.Text = "S1"
+        f.Cbx_SyokoName.Text = "B1" : f.cbx_CabinetName.Text = "C1" : f.cbx_FolderName.Text = "F1"
         f.txb_DocName.Text = "見積"
         Assert.Equal(2, Search(f, "DS検索"))
         Assert.Equal("検索結果：2件", f.lb_dgvcount.Text)

@@ -55,10 +55,13 @@ Public Class MaintenanceTests
     Public Sub DbMente_checks_the_chosen_rows_and_deletes_rows_and_files()
         Dim f = Doc("M1\A\C1\F1\m1.pdf")
         InsertRow("2026-1201-100001", "MT削除", "M1\A\C1\F1\m1.pdf")
+        Dim other = Doc("M1\A\C1\F10\m2.pdf")   ' a folder whose name begins with F1: not under F1
+        InsertRow("2026-1201-100002", "MT削除", "M1\A\C1\F10\m2.pdf")
         File.WriteAllLines(EnvDir & "/文書の種類.csv", {"MT削除"}, SJIS)
         Using form As New DocSearcsql.frm_dbMente()
             form.Show()
             Assert.Equal("M1", form.cbx_StorageName.Text)
+            form.cbx_CabinetName.Text = "C1" : form.cbx_FolderName.Text = "F1"
             form.cbx_DocKind.Text = "MT削除"
             form.検索ボタンクリック()
             Assert.Equal(1, form.DataGridView1.Rows.Count)
@@ -73,7 +76,8 @@ Public Class MaintenanceTests
             Assert.False(form.grp_OpeAction.Visible)
         End Using
         Assert.False(File.Exists(f))
-        Assert.Equal(0, Sql("SELECT COUNT(*) FROM tbl_DocRegdb WHERE tbl_DocKind='MT削除'"))
+        Assert.True(File.Exists(other))
+        Assert.Equal("M1\A\C1\F10\m2.pdf", Sql("SELECT tbl_regfilepath FROM tbl_DocRegdb WHERE tbl_DocKind='MT削除'"))
     End Sub
 
     <Fact>
@@ -170,6 +174,31 @@ Public Class MaintenanceTests
         Assert.True(File.Exists(Root & "/S9/A/C1/F2/c.pdf"))
         Assert.False(Directory.Exists(Root & "/S9/A/C1/F1"))
         Assert.Equal("S9\A\C1\F2\c.pdf", Sql("SELECT tbl_regfilepath FROM tbl_DocRegdb WHERE tbl_TimeStamp='2026-1201-100003'"))
+    End Sub
+
+    <Fact>
+    Public Sub ChangeFolder_moves_only_the_chosen_storage_and_keeps_the_row_of_a_file_that_cannot_move()
+        Doc("S_5\A\C1\F1\S_5a.pdf") : InsertRow("2026-1201-100031", "MT変更", "S_5\A\C1\F1\S_5a.pdf")
+        Doc("S_5\A\C1\F1\c.pdf") : InsertRow("2026-1201-100032", "MT変更", "S_5\A\C1\F1\c.pdf")
+        File.WriteAllText(Doc("T_5\A\C1\F1\c.pdf"), "other")
+        Doc("S_50\A\C1\F1\d.pdf") : InsertRow("2026-1201-100033", "MT変更", "S_50\A\C1\F1\d.pdf")
+        Doc("SX5\A\C1\F1\e.pdf") : InsertRow("2026-1201-100034", "MT変更", "SX5\A\C1\F1\e.pdf")
+        Using form As New DocSearcsql.frm_ChangeFolder()
+            form.Show()
+            form.cbx_StorageName.Text = "S_5" : form.cbx_NewStorageName.Text = "T_5"
+            Dialogs.Watch()
+            Dialogs.Replies.Enqueue(DialogResult.Yes)
+            Click(form, "btn_exec_m_MouseClick")
+        End Using
+        Dim rowOf = Function(n As Integer) Sql("SELECT tbl_regfilepath FROM tbl_DocRegdb WHERE tbl_TimeStamp='2026-1201-10003" & n & "'")
+        Assert.Equal("T_5\A\C1\F1\S_5a.pdf", rowOf(1))
+        Assert.True(File.Exists(Root & "/T_5/A/C1/F1/S_5a.pdf"))
+        ' the target already held a c.pdf: the file stays, and so does its row
+        Assert.Equal("S_5\A\C1\F1\c.pdf", rowOf(2))
+        Assert.True(File.Exists(Root & "/S_5/A/C1/F1/c.pdf"))
+        Assert.Equal("other", File.ReadAllText(Root & "/T_5/A/C1/F1/c.pdf"))
+        Assert.Equal({"S_50\A\C1\F1\d.pdf", "SX5\A\C1\F1\e.pdf"}, {rowOf(3), rowOf(4)})
+        Assert.True(File.Exists(Root & "/S_50/A/C1/F1/d.pdf") AndAlso File.Exists(Root & "/SX5/A/C1/F1/e.pdf"))
     End Sub
 
     <Fact>
