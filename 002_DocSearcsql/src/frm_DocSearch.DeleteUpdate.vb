@@ -103,7 +103,8 @@ Partial Public Class frm_DocSearch
         Dim Prntfilepath As String
         SaveFileDialog1.InitialDirectory = System_data_Folder
         SaveFileDialog1.Filter = "|*.csv"
-        SaveFileDialog1.ShowDialog()
+        ' A cancel leaves FileName at the earlier choice, so it ends here instead of writing that file.
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Prntfilepath = SaveFileDialog1.FileName
         ' An empty file name means the dialog was closed without choosing a file.
         If Prntfilepath = "" Then

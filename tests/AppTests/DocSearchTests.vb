@@ -253,9 +253,15 @@ Public Class DocSearchTests
         Pick(f, 0)
         Dim csv = TestEnv.NewDir() & "/out.csv"
         f.SaveFileDialog1.FileName = csv
-        CloseWhenShown("DialogForm", Sub(d) d.Tag = Nothing, DialogResult.OK)   ' Mono's save dialog is a form: OK keeps the given name
+        ' Mono's save dialog is a form: its save button keeps the given name
+        CloseWhenShown("DialogForm", Sub(d) CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.SaveFileDialog1), Button).PerformClick(), DialogResult.OK)
         Invoke(f, "btn_Savefile_m_Click", f, EventArgs.Empty)
         Assert.Equal("2024-0115-103000,DS保存,保存A,東京商事,,,,,,,,S1\B1\C1\F1\保存A.pdf", File.ReadAllText(csv, sjis).TrimEnd())
+        ' a second save that is cancelled leaves the earlier file as it is
+        File.WriteAllText(csv, "earlier", sjis)
+        CloseWhenShown("DialogForm", Sub(d) d.Tag = Nothing)
+        Invoke(f, "btn_Savefile_m_Click", f, EventArgs.Empty)
+        Assert.Equal("earlier", File.ReadAllText(csv, sjis))
         f.Dispose()
     End Sub
 
