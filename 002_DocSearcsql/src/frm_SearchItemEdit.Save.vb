@@ -371,11 +371,12 @@ Partial Public Class frm_SearchItemEdit
         For i = 0 To DocKindlist.Count - 1
             Dim lec() = DocKindlist(i).Split(",")
             If lec.Count > 0 Then
-                ' In Copy mode, the line whose first column is the copy source is rewritten under
-                ' the selected name; no new line is added. Replace swaps every occurrence of the
-                ' source name in that line, not only the first column. The Copy test runs before
-                ' the name test on each line, so it takes precedence.
-                If lec(0) = DocKindCopyName AndAlso DocKindAction = "Copy" Then
+                ' In Copy mode, the "<kind> - コピー" line that Copy_DocKind added is rewritten under
+                ' the typed name; no new line is added. A kind picked from the list instead keeps its
+                ' own line, as the typed name of a copy is never in the list. Replace swaps every
+                ' occurrence of the copy's name in that line, not only the first column. The Copy
+                ' test runs before the name test on each line, so it takes precedence.
+                If lec(0) = DocKindCopyName AndAlso DocKindAction = "Copy" AndAlso cbx_DocKind.FindStringExact(cbx_DocKind.Text) = -1 Then
                     DocKindlist(i) = DocKindlist(i).Replace(DocKindCopyName, cbx_DocKind.Text)
                     Chk = True
                     Exit For
