@@ -208,7 +208,8 @@ Partial Public Class frm_DocSearch
 
             ' The most specific level given decides the prefix, and all levels above it are always
             ' included even when empty. Storage "S1", shelf "B", cabinet "C" and no folder gives
-            ' LIKE 'S1\B\C\%'. The closing separator keeps out a sibling whose name begins with the same text.
+            ' LIKE 'S1\B\C\%'. The closing separator keeps out a sibling whose name begins with the
+            ' same text.
             If cbx_FolderName.Text <> "" Then
 
 

@@ -154,23 +154,18 @@ Public Class DocKindTests
     Public Sub A_copy_is_saved_under_its_typed_name_and_a_copy_left_for_another_kind_renames_none()
         AddKind("注文書").Dispose()
         AddKind("注文請書").Dispose()
-        Dim f As New frm_SearchItemEdit
-        f.Show()
-        C(f, "cbx_DocKind").Text = "注文書"
-        Invoke(f, "コピーToolStripMenuItem_Click", f, EventArgs.Empty)
-        C(f, "cbx_DocKind").Text = "注文書2"
-        Invoke(f, "btn_SaveDocKind_m_Click", f, EventArgs.Empty)
-        Assert.Equal({"注文書", "注文書2", "注文請書"}, KindNames())
+        ' a typed name takes the copy; then a copy is left, and another kind is picked and saved
+        For Each name In {"注文書2", "注文請書"}
+            Using f As New frm_SearchItemEdit
+                f.Show()
+                C(f, "cbx_DocKind").Text = "注文書"
+                Invoke(f, "コピーToolStripMenuItem_Click", f, EventArgs.Empty)
+                C(f, "cbx_DocKind").Text = name
+                Invoke(f, "btn_SaveDocKind_m_Click", f, EventArgs.Empty)
+            End Using
+            Assert.Equal({"注文書", "注文書2", "注文請書"}, KindNames())
+        Next
         Assert.True(File.Exists(Path.Combine(env, "注文書2", "項目名１_注文書2.csv")))
-        f.Dispose()
-        Dim g As New frm_SearchItemEdit
-        g.Show()
-        C(g, "cbx_DocKind").Text = "注文書"
-        Invoke(g, "コピーToolStripMenuItem_Click", g, EventArgs.Empty)
-        C(g, "cbx_DocKind").Text = "注文請書"   ' the copy is left, and another kind is picked and saved
-        Invoke(g, "btn_SaveDocKind_m_Click", g, EventArgs.Empty)
-        Assert.Equal({"注文書", "注文書2", "注文請書"}, KindNames())
-        g.Dispose()
     End Sub
 
     <Fact>
