@@ -199,6 +199,9 @@ Partial Public Class frm_DocSearch
                 ' The deletion record is written before any of the confirmations below. A later No
                 ' answer or error still leaves this line in the tsv file.
                 Append_DelRec(delRec)
+                ' Append_DelRec disposes this form when the record file cannot be opened, and the
+                ' deletion stops there.
+                If IsDisposed Then Exit Sub
                 '削除用フォルダが存在するかチェック(無ければ作る)
                 Dim DELETE_DOC_Folder As String
                 DELETE_DOC_Folder = StorageRootPath + "\DUSTBOX"
@@ -292,6 +295,7 @@ SKIP_FILE_MOVE:
                 'SQLを発行してレコードを削除
 400:
                 Delete_DocRegRec(intselIx)
+                If ErrMsg1.Text <> "" Then Exit Sub
                 Dim Filename As String
 
                 log_OpeAction = "文書削除"
@@ -407,6 +411,7 @@ SKIP_FILE_MOVE:
             End Using
         Catch ex As Exception
             MsgBox(ex.Message)
+            ErrMsg1.Text = "データベースから削除できませんでした"
             ErrAction = "Delete_DocRegRec"
             ErrParam1 = ex.Message
             ErrParam2 = ex.StackTrace

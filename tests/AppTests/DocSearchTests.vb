@@ -231,10 +231,11 @@ Public Class DocSearchTests
 
     <Fact>
     Public Sub Delete_moves_the_file_to_DUSTBOX_records_the_row_and_deletes_it()
-        Register("DS削除", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\削除A.pdf"})
+        Register("DS削除", {"2024-0115-103000", "東京商事", "S1\B1\C1\F1\削除A.pdf"}, {"2024-0116-103000", "東京商事", "S1\B1\C1\F1\削除B.pdf"}, {"2024-0117-103000", "東京商事", "S1\B1\C1\F1\削除C.pdf"})
         Dim f = Open()
         Search(f, "DS削除")
-        Pick(f, 0)
+        Dim rowOf = Function(name As String) f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(14).Value).EndsWith(name)).Index
+        Pick(f, rowOf("削除A.pdf"))
         Dialogs.Watch()
         Dialogs.Replies.Enqueue(DialogResult.Yes)
         f.exec_Delete()
@@ -242,7 +243,26 @@ Public Class DocSearchTests
         Assert.Contains(vbTab & "2024-0115-103000" & vbTab & "DS削除" & vbTab, File.ReadAllText(logdir & "/DocSearchDeleteRec.tsv", sjis))
         Assert.Null(Row("S1\B1\C1\F1\削除A.pdf"))
         Assert.Matches(",文書削除,.*,DS削除,削除A.pdf,", File.ReadAllText(logdir & "/RkOpelog.csv", sjis))
-        f.Dispose()
+        ' a delete that the database refuses keeps the row on screen and logs no deletion
+        Dim connection = f.GetType().GetField("ConectionStringText", BindingFlags.NonPublic Or BindingFlags.Instance)
+        connection.SetValue(f, cs.Replace(TestEnv.SqlHost, "127.0.0.1,1"))
+        Pick(f, rowOf("削除B.pdf"))
+        Dialogs.Replies.Enqueue(DialogResult.Yes)
+        f.exec_Delete()
+        connection.SetValue(f, cs)
+        Assert.Equal("データベースから削除できませんでした", f.ErrMsg1.Text)
+        Assert.Equal(2, f.DataGridView1.RowCount)
+        Assert.DoesNotContain("削除B.pdf", File.ReadAllText(logdir & "/RkOpelog.csv", sjis))
+        ' a record file that cannot be opened closes the screen, and the deletion goes no further
+        Using lock As New FileStream(logdir & "/DocSearchDeleteRec.tsv", FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            Pick(f, rowOf("削除C.pdf"))
+            Dialogs.Replies.Enqueue(DialogResult.Yes)
+            f.exec_Delete()
+        End Using
+        Assert.True(f.IsDisposed)
+        Assert.Contains("DocSearchDeleteRec.tsv　のOpen処理でエラーが発生しました。", Dialogs.Shown.Last())
+        Assert.True(File.Exists(root & "/S1/B1/C1/F1/削除C.pdf"))
+        Assert.NotNull(Row("S1\B1\C1\F1\削除C.pdf"))
     End Sub
 
     <Fact>
