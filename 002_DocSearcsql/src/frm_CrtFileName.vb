@@ -1180,9 +1180,9 @@ Public Class frm_CrtFileName
 
                 btn_ItemIN_GrayOut()
 
-                ' No error is set here, so callers carry on as if the check had passed; only >> is
-                ' disabled.
-                Exit Sub
+                ' The counter itself is last, so only >> is disabled here and its digit count and
+                ' initial value are still checked below.
+                GoTo CheckDigits
             End If
 
             LastItemName = lbx_SelectedItem.Items.Item(LastItemNo - 1)
@@ -1195,6 +1195,7 @@ Public Class frm_CrtFileName
 
         End If
 
+CheckDigits:
         ''桁数が未入力の場合
         If cbx_Countercolum.Text = "" Then
             ErrMsg1.Text = "桁数が指定されていません"

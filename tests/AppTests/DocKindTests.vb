@@ -107,6 +107,10 @@ Public Class DocKindTests
         Assert.Equal("", C(n, "ErrMsg1").Text)
         Invoke(n, "btn_Setup_m_MouseClick", n, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.Equal("命名規則を保存しました", C(n, "InfoMsg1").Text)
+        ' with the counter last and its digit count cleared, an edit of a fixed text says so
+        C(n, "cbx_Countercolum").Text = ""
+        C(n, "txb_String1").Text = "-"
+        Assert.Equal("桁数が指定されていません", C(n, "ErrMsg1").Text)
         n.Dispose()
         Dim keyitem As New stfgetKeyitem.stfgetKeyitem, kinds As New List(Of String), items As New List(Of String), result = -1
         keyitem.StackKeyitem(env, "注文書", kinds, items, result)
