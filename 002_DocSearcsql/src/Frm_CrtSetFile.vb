@@ -1009,8 +1009,9 @@ Public Class Frm_CrtSetFile
         Call get_itemname(cbx_DocKind.Text, itemnamestring)
 
         ' The header uses the item definition of the kind currently in the combo box, not each
-        ' row's column 0. get_itemname reports problems only through ErrMsg1, and whatever it
-        ' produced is still used as the first line.
+        ' row's column 0. get_itemname reports problems only through ErrMsg1, and then no file is
+        ' written.
+        If ErrMsg1.Text <> "" Then Exit Sub
         itemnameParam.Add(itemnamestring)
 
         Try

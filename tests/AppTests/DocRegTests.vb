@@ -196,6 +196,12 @@ Public Class DocRegTests
         Dim f = NewCrtSetFile("a.pdf", "b.pdf")
         Click(f, "btn_PutSetFile_m_MouseClick")
         Dim tsv = f.txb_RegSaveFile.Text
+        ' a kind whose item definition is gone writes no file
+        File.Delete(env & "\" & kind & "\項目定義_" & kind & ".csv")
+        f.SaveFileDialog1.FileName = TestEnv.NewDir() & "\set2.tsv"
+        Click(f, "btn_PutSetFile_m_MouseClick")
+        Assert.Equal("項目定義が行われていません", f.ErrMsg1.Text)
+        Assert.False(File.Exists(f.SaveFileDialog1.FileName))
         f.Dispose()
         Assert.Contains("ストレージ：" & vbTab & "本社" & vbCrLf & "書庫名：" & vbTab & vbTab & "経理" & vbCrLf &
                         "キャビネット名：" & vbTab & "2025年度" & vbCrLf & "フォルダ名：" & vbTab & "１０月", Dialogs.Shown.Single())
