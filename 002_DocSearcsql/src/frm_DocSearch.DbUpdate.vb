@@ -264,6 +264,7 @@ Partial Public Class frm_DocSearch
                                 "エラー内容：" & ex.Message & vbCrLf &
                                 "エラーの対処を行ってから再度実行してください。", "Exec_DocRegDB_DBUpdate",
                                 MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            ErrMsg1.Text = "データベースを更新できませんでした"
             ErrAction = "Exec_DocRegDB_DBUpdate"
             ErrParam1 = ex.Message
             ErrParam2 = ex.StackTrace

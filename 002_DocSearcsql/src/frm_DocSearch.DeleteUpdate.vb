@@ -466,9 +466,9 @@ SKIP_FILE_MOVE:
         If Continuflag <> "NG" Then ' 入力パラメータにより処理を継続できる場合
             Try
                 Exec_DocRegdb_DBUpdate()
-                ' Exec_DocRegdb_DBUpdate reports failure only through ErrMsg1. It was cleared
-                ' above, so any text here means the update failed.
-                If ErrMsg1.Text <> "" Then Exit Sub
+                ' Exec_DocRegdb_DBUpdate reports failure through ErrMsg1, which was cleared above,
+                ' and the No answer to its confirmation through Continuflag "NG".
+                If ErrMsg1.Text <> "" OrElse Continuflag = "NG" Then Exit Sub
 
                 log_OpeAction = "データ修正"
                 log_文書の種類 = cbx_DocKind.Text

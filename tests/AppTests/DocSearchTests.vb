@@ -168,9 +168,15 @@ Public Class DocSearchTests
         Dim f = Open()
         Search(f, "DS修正")
         Pick(f, 0)
+        ' いいえ at 修正の確認 changes nothing and reports no update
+        f.txb_KeyItem1.Text = "東京商"
+        Dialogs.Watch()
+        Dialogs.Replies.Enqueue(DialogResult.No)
+        f.exec_Update()
+        Assert.Equal("修正処理をキャンセルしました", f.InfoMsg1.Text)
+        Assert.Equal("DS修正|東京商事", Row("S1\B1\C1\F1\修正A.pdf"))
         f.txb_DocName.Text = "修正B"
         f.txb_KeyItem1.Text = "京都商事"
-        Dialogs.Watch()
         Dialogs.Replies.Enqueue(DialogResult.Yes)
         f.exec_Update()
         Assert.Equal("", f.ErrMsg1.Text)
@@ -179,6 +185,14 @@ Public Class DocSearchTests
         Assert.Equal("DS修正|京都商事", Row("S1\B1\C1\F1\修正B.pdf"))
         Assert.Equal("ds|1|2030/12/31", Row("S1\B1\C1\F1\修正B.pdf", "tbl_登録者, tbl_アクセス権, tbl_保存期限"))
         Assert.Contains("データ修正", File.ReadAllText(logdir & "/RkOpelog.csv", sjis))
+        ' an update that the database refuses says so
+        Pick(f, 0)
+        f.txb_KeyItem1.Text = "奈良商事"
+        f.GetType().GetField("ConectionStringText", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, cs.Replace(TestEnv.SqlHost, "127.0.0.1,1"))
+        Dialogs.Replies.Enqueue(DialogResult.Yes)
+        f.exec_Update()
+        Assert.Equal("データベースを更新できませんでした", f.ErrMsg1.Text)
+        Assert.Equal("DS修正|京都商事", Row("S1\B1\C1\F1\修正B.pdf"))
         f.Dispose()
     End Sub
 
