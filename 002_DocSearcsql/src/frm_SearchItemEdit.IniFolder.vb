@@ -423,9 +423,9 @@ Label_Reset:
             Exit Sub
         End If
         Dim SelectedIDX As Integer
-        ' The combo index is used as the DocKindlist index, so the combo must list types in the
-        ' same order as DocKindlist.
-        SelectedIDX = cbx_DocKind.SelectedIndex
+        ' The index of the combo entry named by the combo's text is used as the DocKindlist index,
+        ' so the combo must list types in the same order as DocKindlist.
+        SelectedIDX = cbx_DocKind.FindStringExact(cbx_DocKind.Text)
 
         Dim DocKind_doclist As List(Of String)
         DocKind_doclist = New List(Of String)

@@ -185,7 +185,7 @@ Public Class DocKindTests
     End Sub
 
     <Fact>
-    Public Sub A_kind_with_registered_documents_is_not_deleted()
+    Public Sub A_kind_without_registered_documents_is_deleted_and_one_with_them_is_not()
         Dim f = AddKind("契約書")
         Dim cs = ""
         Call New stfEditConectStr.EditConectStr().ContctionStrings(TestEnv.SqlHost, cs)
@@ -199,5 +199,12 @@ Public Class DocKindTests
         Assert.Equal("文書の種類が 契約書 の検索データが既に1件存在するため削除できません", C(f, "ErrMsg1").Text)
         Assert.Equal({"契約書"}, KindNames())
         f.Dispose()
+        ' a kind deleted right after it is saved leaves the list with its folder
+        Dim g = AddKind("覚書")
+        Invoke(g, "削除ToolStripMenuItem_Click", g, EventArgs.Empty)
+        Assert.Equal("覚書を削除しました", C(g, "lb_DocKindMsg").Text)
+        Assert.Equal({"契約書"}, KindNames())
+        Assert.False(Directory.Exists(Path.Combine(env, "覚書")))
+        g.Dispose()
     End Sub
 End Class
